@@ -1,0 +1,44 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmEsodaEksoda
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmEsodaEksoda))
+        Me.CtlEsodaEksodaListAndPivotAndChart1 = New MeldeRio.ctlEsodaEksodaDashBoard()
+        Me.SuspendLayout()
+        '
+        'CtlEsodaEksodaListAndPivotAndChart1
+        '
+        resources.ApplyResources(Me.CtlEsodaEksodaListAndPivotAndChart1, "CtlEsodaEksodaListAndPivotAndChart1")
+        Me.CtlEsodaEksodaListAndPivotAndChart1.Name = "CtlEsodaEksodaListAndPivotAndChart1"
+        '
+        'frmEsodaEksoda
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.CtlEsodaEksodaListAndPivotAndChart1)
+        Me.Name = "frmEsodaEksoda"
+        Me.ShowIcon = False
+        Me.ShowInTaskbar = False
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents CtlEsodaEksodaListAndPivotAndChart1 As MeldeRio.ctlEsodaEksodaDashBoard
+
+End Class

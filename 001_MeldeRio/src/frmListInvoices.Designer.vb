@@ -1,0 +1,44 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmListInvoices
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmListInvoices))
+        Me.CtlListInvoices = New MeldeRio.ctlListInvoices()
+        Me.SuspendLayout()
+        '
+        'CtlListInvoices
+        '
+        resources.ApplyResources(Me.CtlListInvoices, "CtlListInvoices")
+        Me.CtlListInvoices.LoadingData = False
+        Me.CtlListInvoices.Name = "CtlListInvoices"
+        '
+        'frmListInvoices
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.CtlListInvoices)
+        Me.Name = "frmListInvoices"
+        Me.ShowIcon = False
+        Me.ShowInTaskbar = False
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents CtlListInvoices As MeldeRio.ctlListInvoices
+End Class
