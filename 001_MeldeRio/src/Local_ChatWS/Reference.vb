@@ -123,6 +123,7 @@ Namespace Local_ChatWS
         End Function
     End Class
     
+    Public Delegate Sub GetConnectionInfoCompletedEventHandler(ByVal sender As Object, ByVal e As GetConnectionInfoCompletedEventArgs)
     ''' <summary>
     ''' This type is separate from the one of the same name in the other chat namespace, and the two
     ''' are not interchangeable.

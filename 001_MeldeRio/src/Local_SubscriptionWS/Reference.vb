@@ -225,6 +225,7 @@ Namespace Local_SubscriptionWS
         End Function
     End Class
     
+    Public Delegate Sub GetSubscriptionCompletedEventHandler(ByVal sender As Object, ByVal e As GetSubscriptionCompletedEventArgs)
     ''' <summary>
     ''' This class carries the outcome of one asynchronous GetSubscription call. The raw result
     ''' array is kept as received from the base class.
@@ -254,6 +255,7 @@ Namespace Local_SubscriptionWS
         End Property
     End Class
     
+    Public Delegate Sub RegisterForRemoteNotificationsCompletedEventHandler(ByVal sender As Object, ByVal e As RegisterForRemoteNotificationsCompletedEventArgs)
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _
@@ -275,6 +277,7 @@ Namespace Local_SubscriptionWS
         End Property
     End Class
     
+    Public Delegate Sub GetSyncInfoCompletedEventHandler(ByVal sender As Object, ByVal e As GetSyncInfoCompletedEventArgs)
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _

@@ -123,6 +123,7 @@ Namespace renneRix_com_Chat
         End Function
     End Class
     
+    Public Delegate Sub GetConnectionInfoCompletedEventHandler(ByVal sender As Object, ByVal e As GetConnectionInfoCompletedEventArgs)
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _

@@ -211,6 +211,7 @@ Namespace rennerix_com_Subscriptions
         End Function
     End Class
     
+    Public Delegate Sub GetSubscriptionCompletedEventHandler(ByVal sender As Object, ByVal e As GetSubscriptionCompletedEventArgs)
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _
@@ -237,6 +238,7 @@ Namespace rennerix_com_Subscriptions
         End Property
     End Class
     
+    Public Delegate Sub RegisterForRemoteNotificationsCompletedEventHandler(ByVal sender As Object, ByVal e As RegisterForRemoteNotificationsCompletedEventArgs)
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _
@@ -258,6 +260,7 @@ Namespace rennerix_com_Subscriptions
         End Property
     End Class
     
+    Public Delegate Sub GetSyncInfoCompletedEventHandler(ByVal sender As Object, ByVal e As GetSyncInfoCompletedEventArgs)
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _

@@ -1,0 +1,22 @@
+#!/bin/bash
+# Builds the solution (the strict build) and runs every test project under Mono and Xvfb.
+# Prints "N passed, N failed" as its last line; exits 1 when the build or a test fails.
+cd "$(dirname "$0")/.."
+export MONO_IOMAP=all
+bash 003_MainWrk/db/start-firebird.sh || exit 1
+dotnet build MeldeRio.sln -nologo -v q 2>&1 | grep -E " error |Build succeeded|Build FAILED" | sort -u
+[ "${PIPESTATUS[0]}" = 0 ] || { echo "0 passed, 1 failed"; exit 1; }
+RUNNER=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
+passed=0; failed=0
+for dir in tests/*.Tests; do
+  dll="$dir/bin/Debug/$(basename "$dir").dll"
+  [ -f "$dll" ] || continue
+  out=$(xvfb-run -a mono "$RUNNER" "$dll" -nologo 2>&1)
+  echo "$out" | grep -vE "^\s+(at |\[0x)" | tail -40
+  sum=$(echo "$out" | grep -oE "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" | tail -1)
+  if [ -z "$sum" ]; then failed=$((failed+1)); continue; fi
+  read t e f s <<< "$(echo "$sum" | grep -oE "[0-9]+" | tr '\n' ' ')"
+  passed=$((passed+t-f-s)); failed=$((failed+f+e))
+done
+echo "$passed passed, $failed failed"
+[ "$failed" = 0 ]
