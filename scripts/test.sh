@@ -6,12 +6,18 @@ export MONO_IOMAP=all
 bash 003_MainWrk/db/start-firebird.sh || exit 1
 dotnet build MeldeRio.sln -nologo -v q 2>&1 | grep -E " error |Build succeeded|Build FAILED" | sort -u
 [ "${PIPESTATUS[0]}" = 0 ] || { echo "0 passed, 1 failed"; exit 1; }
+# One X server for the whole run (forms need a display).
+if [ -z "$DISPLAY" ]; then
+  exec 3< <(Xvfb -displayfd 1 -nolisten tcp 2>/dev/null & echo "pid $!")
+  read -r _ XPID <&3; read -r DNUM <&3
+  export DISPLAY=":$DNUM"; trap 'kill $XPID 2>/dev/null' EXIT
+fi
 RUNNER=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 passed=0; failed=0
 for dir in tests/*.Tests; do
   dll="$dir/bin/Debug/$(basename "$dir").dll"
   [ -f "$dll" ] || continue
-  out=$(xvfb-run -a mono "$RUNNER" "$dll" -nologo 2>&1)
+  out=$(mono "$RUNNER" "$dll" -nologo 2>&1)
   echo "$out" | grep -vE "^\s+(at |\[0x)" | tail -40
   sum=$(echo "$out" | grep -oE "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" | tail -1)
   if [ -z "$sum" ]; then failed=$((failed+1)); continue; fi

@@ -5,8 +5,8 @@ Imports System.IO
 Imports DevExpress.XtraPrinting
 Imports DevExpress.XtraBars
 Imports System.Threading
-Imports Elvovex.Async.AsyncServiceProvider
-Imports Elvovex.Synchronization
+Imports Btech.Async.AsyncServiceProvider
+Imports Btech.Synchronization
 
 Public Class ctlAppointments
     Implements MainWrk.IEpilogiAstheni
