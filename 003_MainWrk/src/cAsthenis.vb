@@ -41,6 +41,8 @@ Public Class cAsthenis
     Public Property TheraponIatros As Integer Implements IKlironomos2.TheraponIatros
     ''' <summary>The patient's chart has a perio page.</summary>
     Public Property ShowPerio As Boolean
+    ''' <summary>The dentition his chart shows.</summary>
+    Public Property EpilegmenosFragmos As cTreatmentDesigner.Fragmos
 
     ''' <summary>Loads the patient with that ID; False when there is none.</summary>
     Public Function LipsiStixeiwn(ByVal PatientID As String) As Boolean
