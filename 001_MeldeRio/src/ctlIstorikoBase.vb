@@ -83,7 +83,7 @@ Public Class ctlIstorikoBase
 
         'get updatesCounter parameter to change and read value
         Dim p3 As New FirebirdSql.Data.FirebirdClient.FbParameter
-        p3.ParameterName = "UPDATES_COUNTER"
+        p3.ParameterName = "NEW_UPDATES_COUNTER"
         p3.Direction = ParameterDirection.Output
         ' It is added after the lists are built, so the output parameter never becomes a column.
         dataParams.Add(p3)
