@@ -30,7 +30,7 @@ Public Class ctlAppointments
     ''' The caller argument is not used. The value is also stored in PubEpilegmenosAsthenis, and it
     ''' is the patient given to appointments created outside the edit dialog.
     ''' </summary>
-    Public Property EpilegmenosAsthenis(ByVal intCaller As modEnums.Source) As MainWrk.cAsthenis Implements MainWrk.IEpilogiAstheni.EpilegmenosAsthenis
+    Public Property EpilegmenosAsthenis(Optional ByVal intCaller As modEnums.Source = modEnums.Source.NotSpecified) As MainWrk.cAsthenis Implements MainWrk.IEpilogiAstheni.EpilegmenosAsthenis
         Get
             Return m_EpilegmenosAsthenis
         End Get

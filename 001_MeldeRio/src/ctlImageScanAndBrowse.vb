@@ -37,7 +37,7 @@ Public Class ctlImageScanAndBrowse
 
 #Region " Windows Form Designer generated code "
 
-Public Property EpilegmenosAsthenis(ByVal intCaller As modEnums.Source) As cAsthenis Implements IEpilogiAstheni.EpilegmenosAsthenis
+Public Property EpilegmenosAsthenis(Optional ByVal intCaller As modEnums.Source = modEnums.Source.NotSpecified) As cAsthenis Implements IEpilogiAstheni.EpilegmenosAsthenis
         Get
             Return Me.m_EpilegmenosAsthenis
         End Get

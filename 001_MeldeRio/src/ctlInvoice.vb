@@ -244,7 +244,7 @@ Public Class ctlInvoice
 
     'Patient handling
     Private m_EpilegmenosAsthenis As cAsthenis
-    Public Property EpilegmenosAsthenis(ByVal intCaller As modEnums.Source) As cAsthenis Implements IEpilogiAstheni.EpilegmenosAsthenis
+    Public Property EpilegmenosAsthenis(Optional ByVal intCaller As modEnums.Source = modEnums.Source.NotSpecified) As cAsthenis Implements IEpilogiAstheni.EpilegmenosAsthenis
         Get
             Return m_EpilegmenosAsthenis
         End Get

@@ -24,7 +24,7 @@ Public Class frmAppointmentEditDialog
     ''' The getter ignores intCaller. The setter also refreshes the name box and may preselect the
     ''' provider.
     ''' </summary>
-    Public Property EpilegmenosAsthenis(ByVal intCaller As MainWrk.modEnums.Source) As MainWrk.cAsthenis Implements MainWrk.IEpilogiAstheni.EpilegmenosAsthenis
+    Public Property EpilegmenosAsthenis(Optional ByVal intCaller As MainWrk.modEnums.Source = MainWrk.modEnums.Source.NotSpecified) As MainWrk.cAsthenis Implements MainWrk.IEpilogiAstheni.EpilegmenosAsthenis
         Get
             EpilegmenosAsthenis = m_EpilegmenosAsthenis
         End Get

@@ -16,7 +16,7 @@ Public Class frmDocument
     ''' intCaller is ignored. Setting a patient enables Save, but clearing it does not disable Save.
     ''' Either way the text change marks the data unsaved.
     ''' </summary>
-    Public Property EpilegmenosAsthenis(ByVal intCaller As MainWrk.modEnums.Source) As MainWrk.cAsthenis Implements MainWrk.IEpilogiAstheni.EpilegmenosAsthenis
+    Public Property EpilegmenosAsthenis(Optional ByVal intCaller As MainWrk.modEnums.Source = MainWrk.modEnums.Source.NotSpecified) As MainWrk.cAsthenis Implements MainWrk.IEpilogiAstheni.EpilegmenosAsthenis
         Get
             EpilegmenosAsthenis = m_EpilegmenosAsthenis
         End Get

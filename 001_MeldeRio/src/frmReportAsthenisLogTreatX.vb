@@ -13,7 +13,7 @@ Public Class frmReportAsthenisLogTreatΧ
   ''' <summary>
   ''' The caller argument is ignored by Get; on Set it decides whether the report is rebuilt.
   ''' </summary>
-  Public Property EpilegmenosAsthenis(ByVal intCaller As MainWrk.modEnums.Source) As MainWrk.cAsthenis Implements MainWrk.IEpilogiAstheni.EpilegmenosAsthenis
+  Public Property EpilegmenosAsthenis(Optional ByVal intCaller As MainWrk.modEnums.Source = MainWrk.modEnums.Source.NotSpecified) As MainWrk.cAsthenis Implements MainWrk.IEpilogiAstheni.EpilegmenosAsthenis
     Get
       Return m_EpilegmenosAsthenis
     End Get

@@ -31,7 +31,7 @@ Public Class frmReportProteinomenoSxedioTherapeias
     ''' intCaller only changes what the setter does. The getter returns the same patient for every
     ''' source.
     ''' </summary>
-    Public Property EpilegmenosAsthenis(ByVal intCaller As modEnums.Source) As cAsthenis Implements IEpilogiAstheni.EpilegmenosAsthenis
+    Public Property EpilegmenosAsthenis(Optional ByVal intCaller As modEnums.Source = modEnums.Source.NotSpecified) As cAsthenis Implements IEpilogiAstheni.EpilegmenosAsthenis
         Get
             Return m_EpilegmenosAsthenis
         End Get
