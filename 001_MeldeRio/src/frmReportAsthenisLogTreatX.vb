@@ -55,7 +55,7 @@ Public Class frmReportAsthenisLogTreatΧ
   End Sub
 
   Public Sub LoadReport()
-    If ValidateFields() = Validation.Failed Then Exit Sub
+    If ValidateFields() = GenLib.modEnums.Validation.Failed Then Exit Sub
 
     Dim ListsDs As ReportAstheneisXrewseisPlirwmesDataset
     Dim cRep As New cReportAsthenisLogTreat(PubObjDB)
@@ -177,16 +177,16 @@ Public Class frmReportAsthenisLogTreatΧ
 
   End Sub
 
-  Private Function ValidateFields() As Validation
+  Private Function ValidateFields() As GenLib.modEnums.Validation
     If EpilegmenosAsthenis(MainWrk.modEnums.Source.Report) Is Nothing Then
       MsgBox(rm.GetString("PLEASE_SELECT_PATIENT"), MsgBoxStyle.Exclamation, PubAppName)
       txtProepilegmenosAsthenis.Focus()
-      Return Validation.Failed
+      Return GenLib.modEnums.Validation.Failed
     ElseIf CDate(dateEws.Text) < CDate(dateApo.Text) Then
       MsgBox(rm.GetString("END_BIG_EQUAL_THAN_START_DATE"), MsgBoxStyle.Exclamation, PubAppName)
-      Return Validation.Failed
+      Return GenLib.modEnums.Validation.Failed
     End If
-    Return Validation.Succeeded
+    Return GenLib.modEnums.Validation.Succeeded
   End Function
 
   Private Sub txtProepilegmenosAsthenis_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtProepilegmenosAsthenis.Click
@@ -226,7 +226,7 @@ Public Class frmReportAsthenisLogTreatΧ
     Try
       Cursor.Current = Cursors.WaitCursor
 
-      If ValidateFields() = Validation.Failed Then Exit Sub
+      If ValidateFields() = GenLib.modEnums.Validation.Failed Then Exit Sub
 
       ' If the patient's data cannot be reloaded, the selection is cleared, so ValidateFields in
       ' LoadReport then stops with the select-patient message.
