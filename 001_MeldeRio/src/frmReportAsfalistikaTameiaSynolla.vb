@@ -214,8 +214,8 @@ Public Class frmReportAsfalistikaTameiaSynolla
     ''' </summary>
     Private Sub opt_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optPliri.CheckedChanged, optPeriod.CheckedChanged
         Call Me.VisibleControls()
-        My.Settings.frmReportListAsthenwnRandevouGroupXPliri = Me.optPliri.Checked
-        My.Settings.frmReportListAsthenwnRandevouGroupXPeriod = Me.optPeriod.Checked
+        My.Settings.frmReportListAsthenwnLogariasmoiXPliri = Me.optPliri.Checked
+        My.Settings.frmReportListAsthenwnLogariasmoiXPeriod = Me.optPeriod.Checked
         PubObjFrm.SaveSettings()
     End Sub
 
