@@ -43,7 +43,9 @@ Module modServices
         Dim sAction As String = oContext.Request.Headers("SOAPAction")
         If sAction Is Nothing Then
             ' Services that are not SOAP (the e-invoice service) are answered here, by path.
-            Reply(oContext, 404, "text/plain", "")
+            Dim iStatus As Integer = 404, sBody As String = ""
+            If oContext.Request.Url.AbsolutePath.StartsWith("/myDATA/") Then sBody = cMyDataService.Answer(oContext.Request, iStatus)
+            Reply(oContext, iStatus, If(iStatus = 200, "application/xml; charset=utf-8", "text/plain"), sBody)
             Exit Sub
         End If
         Dim sOperation As String = sAction.Trim(""""c).Split("/"c).Last()
