@@ -59,6 +59,7 @@ Module modPublicVariables
     Public PubObjEortes As Eortologio.cEortesControler
     Public PubFormsCollection As cformsCollection
     Public PubToothCollection As MainWrk.cToothCollection
+    Public MainSource As MainWrk.modEnums.Source 'The caller ctlAppointments names when it reads its own patient
 
     Public PubTimerErrorCounter As Integer = 0
     Public PubRestoringDatabase As Boolean 'Set to true when restoring the database so that connection errors are silent

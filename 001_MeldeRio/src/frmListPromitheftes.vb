@@ -1,0 +1,79 @@
+Imports FirebirdSql.Data.FirebirdClient
+''' <summary>
+''' The suppliers (PubFrmLstPromitheftes). Rows are added, changed and deleted in the grid and
+''' written to PROMITHEFTES with Save.
+''' </summary>
+Public Class frmListPromitheftes
+
+    Private m_Adapter As FbDataAdapter
+    Private m_Table As DataTable
+
+    ''' <summary>Reads the list again from the database.</summary>
+    Public Sub LoadGridData()
+        m_Adapter = New FbDataAdapter("SELECT ID, PROMITHEFTIS FROM PROMITHEFTES ORDER BY PROMITHEFTIS", PubObjDB.Connection)
+        Dim oBuilder As New FbCommandBuilder(m_Adapter)
+        m_Table = New DataTable("PROMITHEFTES")
+        m_Adapter.Fill(m_Table)
+        GridList.DataSource = m_Table
+        GridList.Columns("ID").Visible = False
+    End Sub
+
+    ''' <summary>The record whose ID is given is made the current row (no change when absent).</summary>
+    Public Sub SelectRowByID(ByVal ID As String)
+        For Each oRow As DataGridViewRow In GridList.Rows
+            If Not oRow.IsNewRow AndAlso CStr(oRow.Cells("ID").Value) = ID Then
+                GridList.CurrentCell = oRow.Cells(1)
+                Exit For
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Writes the added, changed and deleted rows and reads the list again (new rows get their IDs).</summary>
+    Private Function SaveChanges() As Boolean
+        Try
+            GridList.EndEdit()
+            If m_Table.GetChanges() IsNot Nothing Then
+                m_Adapter.Update(m_Table)
+                LoadGridData()
+            End If
+            Return True
+        Catch ex As Exception
+            PubObjErr.ShowBadError(ex, rm.GetString("CANNOT_SAVE"))
+            Return False
+        End Try
+    End Function
+
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        SaveChanges()
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub frmListPromitheftes_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Unsaved rows: Yes saves them (a failed save keeps the window open), No drops them.
+        GridList.EndEdit()
+        If m_Table Is Nothing OrElse m_Table.GetChanges() Is Nothing Then Exit Sub
+        Select Case MessageBox.Show(rm.GetString("Q_SAVE_CLOSE_WINDOW"), PubAppName, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+            Case Windows.Forms.DialogResult.Yes
+                e.Cancel = Not SaveChanges()
+            Case Windows.Forms.DialogResult.Cancel
+                e.Cancel = True
+        End Select
+    End Sub
+
+    Private Sub frmListPromitheftes_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If Not PubObjNINI.Configs("Settings").GetInt("UIStyle", 0) = 0 Or Not Me.IsMdiChild Then PubObjFrm.SaveFormPosition(Me)
+        If PubFrmLstPromitheftes Is Me Then PubFrmLstPromitheftes = Nothing
+    End Sub
+
+    Private Sub frmListPromitheftes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PubObjFrm.LoadFormPosition(Me)
+        Try
+            LoadGridData()
+        Catch ex As Exception
+            PubObjErr.ShowBadError(ex, "")
+        End Try
+    End Sub
+End Class

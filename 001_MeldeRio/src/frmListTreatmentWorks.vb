@@ -1,0 +1,111 @@
+Imports FirebirdSql.Data.FirebirdClient
+Imports MainWrk
+''' <summary>
+''' The dental services and their prices (PubFrmLstTreatmentWorks). Rows are added, changed and
+''' deleted in the grid and written to TREATMENTWORKS with Save. Opened with a Caller it is a
+''' picker that hands the chosen service to it.
+''' </summary>
+Public Class frmListTreatmentWorks
+
+    ''' <summary>Set by LoadListTreatmentWorksSelector: the chosen service goes to it and the list closes.</summary>
+    Public Property Caller As IEpilogiApoLista(Of cTreatmentWork)
+
+    Private m_Adapter As FbDataAdapter
+    Private m_Table As DataTable
+
+    ''' <summary>Reads the list again from the database.</summary>
+    Public Sub LoadGridData()
+        m_Adapter = New FbDataAdapter("SELECT ID, DESCRIPTION, PRICE, WORKCATEGORY FROM TREATMENTWORKS ORDER BY DESCRIPTION", PubObjDB.Connection)
+        Dim oBuilder As New FbCommandBuilder(m_Adapter)
+        m_Table = New DataTable("TREATMENTWORKS")
+        m_Adapter.Fill(m_Table)
+        GridList.DataSource = m_Table
+        GridList.Columns("ID").Visible = False
+        GridList.Columns("WORKCATEGORY").Visible = False
+    End Sub
+
+    ''' <summary>The record whose ID is given is made the current row (no change when absent).</summary>
+    Public Sub SelectRowByID(ByVal ID As String)
+        For Each oRow As DataGridViewRow In GridList.Rows
+            If Not oRow.IsNewRow AndAlso CStr(oRow.Cells("ID").Value) = ID Then
+                GridList.CurrentCell = oRow.Cells(1)
+                Exit For
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Writes the added, changed and deleted rows and reads the list again (new rows get their IDs).</summary>
+    Private Function SaveChanges() As Boolean
+        Try
+            GridList.EndEdit()
+            If m_Table.GetChanges() IsNot Nothing Then
+                m_Adapter.Update(m_Table)
+                LoadGridData()
+            End If
+            Return True
+        Catch ex As Exception
+            PubObjErr.ShowBadError(ex, rm.GetString("CANNOT_SAVE"))
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>Hands the current row's service to the Caller and closes (unsaved rows are saved first).</summary>
+    Private Sub SelectTreatmentWork()
+        If Caller Is Nothing OrElse GridList.CurrentRow Is Nothing OrElse GridList.CurrentRow.IsNewRow Then Exit Sub
+        Dim oCurrent As DataRow = CType(GridList.CurrentRow.DataBoundItem, DataRowView).Row
+        Dim vID As Object = oCurrent("ID"), vDescription As Object = oCurrent("DESCRIPTION")
+        If Not SaveChanges() Then Exit Sub
+        ' A row added just now has its ID only after the save: it is the newest of that description.
+        Dim oRow As DataRow = m_Table.AsEnumerable().Where(Function(r) If(IsDBNull(vID), Object.Equals(r("DESCRIPTION"), vDescription), Object.Equals(r("ID"), vID))).OrderByDescending(Function(r) CInt(r("ID"))).FirstOrDefault()
+        If oRow Is Nothing Then Exit Sub
+        Dim oWork As New cTreatmentWork(PubObjDB)
+        oWork.ID = oRow("ID")
+        oWork.Description = If(IsDBNull(oRow("DESCRIPTION")), "", oRow("DESCRIPTION"))
+        oWork.Price = If(IsDBNull(oRow("PRICE")), 0, oRow("PRICE"))
+        Caller.EpilegmeniEgrafi = oWork
+        Me.Close()
+    End Sub
+
+    Private Sub btnSelect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSelect.Click
+        SelectTreatmentWork()
+    End Sub
+
+    Private Sub GridList_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles GridList.CellDoubleClick
+        If e.RowIndex >= 0 Then SelectTreatmentWork()
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        SaveChanges()
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub frmListTreatmentWorks_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Unsaved rows: Yes saves them (a failed save keeps the window open), No drops them.
+        GridList.EndEdit()
+        If m_Table Is Nothing OrElse m_Table.GetChanges() Is Nothing Then Exit Sub
+        Select Case MessageBox.Show(rm.GetString("Q_SAVE_CLOSE_WINDOW"), PubAppName, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+            Case Windows.Forms.DialogResult.Yes
+                e.Cancel = Not SaveChanges()
+            Case Windows.Forms.DialogResult.Cancel
+                e.Cancel = True
+        End Select
+    End Sub
+
+    Private Sub frmListTreatmentWorks_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If Not PubObjNINI.Configs("Settings").GetInt("UIStyle", 0) = 0 Or Not Me.IsMdiChild Then PubObjFrm.SaveFormPosition(Me)
+        If PubFrmLstTreatmentWorks Is Me Then PubFrmLstTreatmentWorks = Nothing
+    End Sub
+
+    Private Sub frmListTreatmentWorks_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PubObjFrm.LoadFormPosition(Me)
+        btnSelect.Visible = Caller IsNot Nothing
+        Try
+            LoadGridData()
+        Catch ex As Exception
+            PubObjErr.ShowBadError(ex, "")
+        End Try
+    End Sub
+End Class
