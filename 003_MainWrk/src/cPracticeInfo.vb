@@ -16,6 +16,8 @@ Public Class cPracticeInfo
     Public Property Onoma As String = ""
     Public Property Eponimo As String = ""
     Public Property Eidikotita As String = ""
+    ''' <summary>The practice's VAT number, printed on and sent with its invoices.</summary>
+    Public Property AFM As String = ""
     Public Property Dieftinsi As String = ""
     Public Property NomosPerioxi As String = ""
     Public Property Poli As String = ""
@@ -55,6 +57,7 @@ Public Class cPracticeInfo
         Onoma = Text(r("ONOMA"))
         Eponimo = Text(r("EPONIMO"))
         Eidikotita = Text(r("EIDIKOTITA"))
+        AFM = Text(r("AFM"))
         Dieftinsi = Text(r("DIEFTINSI"))
         NomosPerioxi = Text(r("NOMOSPERIOXI"))
         Poli = Text(r("POLI"))
@@ -80,7 +83,7 @@ Public Class cPracticeInfo
     ''' <summary>Saves every field of the record.</summary>
     Public Sub ApothikefsiStoixeiwn()
         Dim Values As New List(Of IDbDataParameter) From {
-            New FbParameter("@ONOMA", Onoma), New FbParameter("@EPONIMO", Eponimo), New FbParameter("@EIDIKOTITA", Eidikotita),
+            New FbParameter("@ONOMA", Onoma), New FbParameter("@EPONIMO", Eponimo), New FbParameter("@EIDIKOTITA", Eidikotita), New FbParameter("@AFM", AFM),
             New FbParameter("@DIEFTINSI", Dieftinsi), New FbParameter("@NOMOSPERIOXI", NomosPerioxi), New FbParameter("@POLI", Poli),
             New FbParameter("@TK", TK), New FbParameter("@ALLA", Alla), New FbParameter("@EMAIL", EMail), New FbParameter("@ISTOSELIDA", Istoselida),
             New FbParameter("@ROLES_ENABLED", If(RolesEnabled, 1, 0)), New FbParameter("@GOOGLE_CALENDAR_SYNC_FLAG", If(GoogleCalendarSyncFlag, 1, 0)),
