@@ -25,6 +25,12 @@ Public Class ctlAppointments
         AddHandler BarButtonEortologio.ItemClick, AddressOf BarButtonEortologio_ItemClick
     End Sub
 
+    ''' <summary>The day's name days in the bar open the name-day calendar on that day.</summary>
+    Private Sub BarButtonEortologio_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+        PubFrmMain.menuClick(PubFrmMain.BarEortologio.Name)
+        If PubfrmEortologio IsNot Nothing AndAlso IsDate(BarButtonEortologio.Tag) Then PubfrmEortologio.SetActiveDate(CDate(BarButtonEortologio.Tag))
+    End Sub
+
 #Region "Epilegmenos Asthenis"
     ''' <summary>
     ''' The caller argument is not used. The value is also stored in PubEpilegmenosAsthenis, and it

@@ -1,3 +1,4 @@
+Imports GenLib
 Imports System.IO
 Imports System.Drawing.Imaging
 Imports MainWrk

@@ -17,7 +17,7 @@ Partial Class frmLogin
         Me.lblUser = New DevExpress.XtraEditors.LabelControl()
         Me.cboUsers = New DevExpress.XtraEditors.ComboBoxEdit()
         Me.lblPassword = New DevExpress.XtraEditors.LabelControl()
-        Me.txtPassword = New DevExpress.XtraEditors.TextEdit()
+        Me.txtPassword = New System.Windows.Forms.TextBox()
         Me.btnOK = New DevExpress.XtraEditors.SimpleButton()
         Me.btnCancel = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
@@ -48,7 +48,7 @@ Partial Class frmLogin
         '
         Me.txtPassword.Location = New System.Drawing.Point(100, 42)
         Me.txtPassword.Name = "txtPassword"
-        Me.txtPassword.Properties.PasswordChar = "*"c
+        Me.txtPassword.PasswordChar = "*"c
         Me.txtPassword.Size = New System.Drawing.Size(220, 20)
         Me.txtPassword.TabIndex = 1
         '
@@ -92,7 +92,7 @@ Partial Class frmLogin
     Friend WithEvents lblUser As DevExpress.XtraEditors.LabelControl
     Friend WithEvents cboUsers As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents lblPassword As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents txtPassword As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPassword As System.Windows.Forms.TextBox
     Friend WithEvents btnOK As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnCancel As DevExpress.XtraEditors.SimpleButton
 End Class

@@ -1,4 +1,5 @@
 Imports MainWrk
+Imports DevExpress.XtraEditors
 Imports FirebirdSql.Data.FirebirdClient
 
 ''' <summary>

@@ -21,7 +21,7 @@ Public Class frmSubscriptionActivate
     End Sub
 
     Private Sub btnActivate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnActivate.Click
-        Activate_eDOC_License()
+        Activate_MeldeRio_License()
     End Sub
 
     Private Sub Activate_MeldeRio_License()

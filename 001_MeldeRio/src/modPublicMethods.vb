@@ -513,6 +513,13 @@ Module modPublicMethods
         MeldeRioGoogleCalendarSynchronizer.ConnectionString = PubStrConnectionstring
     End Sub
 
+    ''' <summary>Asks, then deletes a work done with its session images.</summary>
+    Public Function DeletePatientTreatment(ByVal oTreatment As cPatientTreatment, ByVal CallerFrmAsthenis As frmAsthenis) As DialogResult
+        Dim res As DialogResult = MessageBox.Show(rm.GetString("Q_DELETE"), rm.GetString("DELETE"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If res = DialogResult.Yes Then oTreatment.Delete()
+        Return res
+    End Function
+
     ''' <summary>Opens and closes a connection to the database given; throws when it cannot.</summary>
     Public Sub CheckDatabaseConnection(ByVal Host As String, ByVal DatabasePath As String, ByVal IsLocal As Boolean)
         Using cn As New FbConnection(GetConnectionString(Host, DatabasePath, IsLocal))

@@ -35,7 +35,7 @@ Public Class cDocument
     Public Property ImageStoreSmallThumb As Image
     Public Property RelatedPatient As cAsthenis = New cAsthenis With {.ID = "-1"}
     ''' <summary>The treatment a session image belongs to (DocumentType Synedria).</summary>
-    Public Property RelatedPatientTreatment As Object
+    Public Property RelatedPatientTreatment As cPatientTreatment
 
     ''' <summary>Images are stored as JPEG.</summary>
     Public Shared Function GetDefaultFileExtension() As String

@@ -106,6 +106,9 @@ Namespace DevExpress.XtraEditors
         Inherits UserControl
         Implements ISupportInitialize
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
+        ''' <summary>The control's own appearance; DefaultAppearance gives the colours it starts with.</summary>
+        Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property DefaultAppearance As New DevExpress.Utils.AppearanceObject With {.BackColor = SystemColors.Control, .ForeColor = SystemColors.ControlText}
         Private Sub BeginInitDx() Implements ISupportInitialize.BeginInit
         End Sub
         Private Sub EndInitDx() Implements ISupportInitialize.EndInit
