@@ -11,7 +11,6 @@ Imports Bridges
 Partial Public Class frmEpiloges
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Property LoadingSettingsForFirstTime As Boolean
 
     Private Property PracticeInfo As MainWrk.cPracticeInfo
 
@@ -21,7 +20,6 @@ Partial Public Class frmEpiloges
         PubFrmEpiloges = Nothing
     End Sub
 
-    Property LoadDatabaseObjects() As Boolean
 
     Public Sub LoadSettings()
 

@@ -10,7 +10,11 @@ Module modStart
     Public Sub Main()
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
+        If StartUp() Then Application.Run(PubFrmMain)
+    End Sub
 
+    ''' <summary>Everything the start does up to the main window; False when the login is cancelled.</summary>
+    Public Function StartUp() As Boolean
         PubAppName = My.Application.Info.Title
         PubCompanyName = My.Application.Info.CompanyName
         PubAppPath = AppDomain.CurrentDomain.BaseDirectory
@@ -63,7 +67,7 @@ Module modStart
         PubPracticeInfo.LoadPracticeInfoData()
         PubFrmSplash.Close()
         If PubPracticeInfo.RolesEnabled Then
-            If New frmLogin().ShowDialog() <> DialogResult.OK Then Exit Sub
+            If New frmLogin().ShowDialog() <> DialogResult.OK Then Return False
         Else
             PubActiveUserRole = New cUserRole
         End If
@@ -74,8 +78,8 @@ Module modStart
 
         PubFrmMain = New frmMain
         AddHandler PubFrmMain.Shown, AddressOf frmMain_Shown
-        Application.Run(PubFrmMain)
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>The bridges, the appointment timer and the windows the settings open at start.</summary>
     Private Sub frmMain_Shown(ByVal sender As Object, ByVal e As EventArgs)
