@@ -20,10 +20,12 @@ Partial Class frmListPromitheftes
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.GridList = New System.Windows.Forms.DataGridView()
+        Me.GridPayments = New System.Windows.Forms.DataGridView()
         Me.PanelBottom = New System.Windows.Forms.Panel()
         Me.btnClose = New DevExpress.XtraEditors.SimpleButton()
         Me.btnSave = New DevExpress.XtraEditors.SimpleButton()
         CType(Me.GridList, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridPayments, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelBottom.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -35,8 +37,17 @@ Partial Class frmListPromitheftes
         Me.GridList.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GridList.Location = New System.Drawing.Point(0, 0)
         Me.GridList.Name = "GridList"
-        Me.GridList.Size = New System.Drawing.Size(600, 410)
+        Me.GridList.Size = New System.Drawing.Size(600, 250)
         Me.GridList.TabIndex = 0
+        '
+        'GridPayments
+        '
+        Me.GridPayments.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.GridPayments.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.GridPayments.Location = New System.Drawing.Point(0, 250)
+        Me.GridPayments.Name = "GridPayments"
+        Me.GridPayments.Size = New System.Drawing.Size(600, 160)
+        Me.GridPayments.TabIndex = 2
         '
         'PanelBottom
         '
@@ -71,16 +82,19 @@ Partial Class frmListPromitheftes
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(600, 450)
         Me.Controls.Add(Me.GridList)
+        Me.Controls.Add(Me.GridPayments)
         Me.Controls.Add(Me.PanelBottom)
         Me.Name = "frmListPromitheftes"
         Me.ShowIcon = False
         Me.Text = "Suppliers"
         CType(Me.GridList, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridPayments, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelBottom.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents GridList As System.Windows.Forms.DataGridView
+    Friend WithEvents GridPayments As System.Windows.Forms.DataGridView
     Friend WithEvents PanelBottom As System.Windows.Forms.Panel
     Friend WithEvents btnClose As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton
