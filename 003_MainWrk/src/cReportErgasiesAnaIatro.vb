@@ -19,16 +19,16 @@ Public Class cReportErgasiesAnaIatro
     End Function
 
     ''' <summary>
-    ''' Fills Ds with the works dated Apo to Ews that a provider did (works of another doctor left
+    ''' Fills Ds with the works dated on the days Apo to Ews that a provider did (works of another doctor left
     ''' out), of the provider ProviderID and confirmed by ConfirmationProviderID ("-1" for any).
     ''' </summary>
     Public Sub FillErgasiesAnaIatroDataset(ByVal Ds As ReportErgasiesAnaIatroDataset, ByVal Apo As Date, ByVal Ews As Date, ByVal ProviderID As String, ByVal ConfirmationProviderID As String)
-        Dim p As New List(Of IDbDataParameter) From {New FbParameter("@APO", Apo), New FbParameter("@EWS", Ews), New FbParameter("@OTHER", CInt(modEnums.TreatmentCategory.AllouIatrou))}
+        Dim p As New List(Of IDbDataParameter) From {New FbParameter("@APO", Apo.Date), New FbParameter("@EWS", Ews.Date), New FbParameter("@OTHER", CInt(modEnums.TreatmentCategory.AllouIatrou))}
         Dim sSQL As String = "SELECT T.ID, T.DATEADDED, TRIM(COALESCE(A.EPONIMO, '') || ' ' || COALESCE(A.ONOMA, '')) AS PATIENT_FULL_NAME, T.TOOTHNUMBER, W.DESCRIPTION, T.PRICE, T.NOTES, " &
             "TRIM(COALESCE(P.LAST_NAME, '') || ' ' || COALESCE(P.NAME, '')) AS PROVIDER_FULL_NAME, TRIM(COALESCE(C.LAST_NAME, '') || ' ' || COALESCE(C.NAME, '')) AS CONF_PROVIDER_FULL_NAME " &
             "FROM PATIENTTREATMENT T JOIN PROVIDERS P ON P.ID = T.PROVIDERID LEFT JOIN PROVIDERS C ON C.ID = T.CONFIRMATION_PROVIDERID " &
             "LEFT JOIN ASTHENEIS A ON A.ID = T.PATIENTID LEFT JOIN TREATMENTWORKS W ON W.ID = T.TREATMENTWORK " &
-            "WHERE T.DATEADDED BETWEEN @APO AND @EWS AND COALESCE(T.TREATMENTCATEGORY, 0) <> @OTHER"
+            "WHERE CAST(T.DATEADDED AS DATE) BETWEEN @APO AND @EWS AND COALESCE(T.TREATMENTCATEGORY, 0) <> @OTHER"
         If CInt(Val(ProviderID)) <> -1 Then
             sSQL &= " AND T.PROVIDERID = @PROVIDERID"
             p.Add(New FbParameter("@PROVIDERID", CInt(Val(ProviderID))))

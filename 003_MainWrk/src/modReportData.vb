@@ -11,13 +11,13 @@ Friend Module modReportData
     End Sub
 
     ''' <summary>
-    ''' A patient's works (PATIENTTREATMENT) dated Apo to Ews, oldest first, with the service's
+    ''' A patient's works (PATIENTTREATMENT) dated on the days Apo to Ews, oldest first, with the service's
     ''' description; all categories when Category is Nothing.
     ''' </summary>
     Friend Function PatientTreatments(ByVal oDB As cData, ByVal PatientID As String, ByVal Category As modEnums.TreatmentCategory?, ByVal Apo As Date, ByVal Ews As Date) As DataTable
-        Dim p As New List(Of IDbDataParameter) From {New FbParameter("@PATIENTID", CInt(Val(PatientID))), New FbParameter("@APO", Apo), New FbParameter("@EWS", Ews)}
+        Dim p As New List(Of IDbDataParameter) From {New FbParameter("@PATIENTID", CInt(Val(PatientID))), New FbParameter("@APO", Apo.Date), New FbParameter("@EWS", Ews.Date)}
         Dim sSQL As String = "SELECT T.ID, T.DATEADDED, T.TOOTHNUMBER, W.DESCRIPTION, T.PRICE, T.NOTES, T.TREATMENTCATEGORY FROM PATIENTTREATMENT T " &
-            "LEFT JOIN TREATMENTWORKS W ON W.ID = T.TREATMENTWORK WHERE T.PATIENTID = @PATIENTID AND T.DATEADDED BETWEEN @APO AND @EWS"
+            "LEFT JOIN TREATMENTWORKS W ON W.ID = T.TREATMENTWORK WHERE T.PATIENTID = @PATIENTID AND CAST(T.DATEADDED AS DATE) BETWEEN @APO AND @EWS"
         If Category.HasValue Then
             sSQL &= " AND T.TREATMENTCATEGORY = @TREATMENTCATEGORY"
             p.Add(New FbParameter("@TREATMENTCATEGORY", CInt(Category.Value)))
