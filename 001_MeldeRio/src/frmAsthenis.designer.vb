@@ -1469,6 +1469,31 @@ Partial Class frmAsthenis
         AddHandler Me.btnNewRecall.Click, AddressOf Me.btnNewRecall_Click
         AddHandler Me.btnDeleteRecall.Click, AddressOf Me.btnDeleteRecall_Click
         AddHandler Me.CtlIstorikoAstheni1.DataChanged, AddressOf Me.CtlIstorikoAstheni1_DataChanged
+        'Any edit of the card marks it as not saved
+        AddHandler Me.LookUpEponimo.EditValueChanged, AddressOf Me._DataChanged_
+        AddHandler Me.LookUpOnoma.EditValueChanged, AddressOf Me._DataChanged_
+        AddHandler Me.LookUpPatronimo.EditValueChanged, AddressOf Me._DataChanged_
+        AddHandler Me.LookUpMitronimo.EditValueChanged, AddressOf Me._DataChanged_
+        AddHandler Me.LookUpDieftinsi.EditValueChanged, AddressOf Me._DataChanged_
+        AddHandler Me.LookUpNomosPerioxi.EditValueChanged, AddressOf Me._DataChanged_
+        AddHandler Me.LookUpPoli.EditValueChanged, AddressOf Me._DataChanged_
+        AddHandler Me.LookUpTK.EditValueChanged, AddressOf Me._DataChanged_
+        AddHandler Me.LookUpEpagelma.EditValueChanged, AddressOf Me._DataChanged_
+        AddHandler Me.LookUpSistisas.EditValueChanged, AddressOf Me._DataChanged_
+        AddHandler Me.txtTil1.TextChanged, AddressOf Me._DataChanged_
+        AddHandler Me.txtTil2.TextChanged, AddressOf Me._DataChanged_
+        AddHandler Me.txtTil3.TextChanged, AddressOf Me._DataChanged_
+        AddHandler Me.txtTil4.TextChanged, AddressOf Me._DataChanged_
+        AddHandler Me.txtGenisi.TextChanged, AddressOf Me._DataChanged_
+        AddHandler Me.txtTaftotita.TextChanged, AddressOf Me._DataChanged_
+        AddHandler Me.txtEmail.TextChanged, AddressOf Me._DataChanged_
+        AddHandler Me.txtIstoselida.TextChanged, AddressOf Me._DataChanged_
+        AddHandler Me.cboFylo.SelectedIndexChanged, AddressOf Me._DataChanged_
+        AddHandler Me.cboTheraponIatros.EditValueChanged, AddressOf Me._DataChanged_
+        AddHandler Me.ChRecall.CheckedChanged, AddressOf Me._DataChanged_
+        AddHandler Me.NumRecallDays.ValueChanged, AddressOf Me._DataChanged_
+        AddHandler Me.chPaymentRecall.CheckedChanged, AddressOf Me._DataChanged_
+        AddHandler Me.NumPaymentRecallDays.ValueChanged, AddressOf Me._DataChanged_
 
     End Sub
 
