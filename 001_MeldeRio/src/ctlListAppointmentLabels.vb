@@ -59,6 +59,8 @@ Public Class ctlListAppointmentLabels
             Cursor.Current = Cursors.WaitCursor
             Adapter.Connection = DirectCast(PubObjDB.Connection, FbConnection)
             Adapter.Update(DsAppointmentLabels1.APPOINTMENT_LABELS)
+            ' The open book takes the labels again, for its label menu and its appointments' colours.
+            If PubFrmAsthenisRandevou IsNot Nothing Then PubFrmAsthenisRandevou.CtlAppointments1.LoadSchedulerData(ctlAppointments.enumSchedulerData.AppointmentsAndLabels, False)
         Catch ex As Exception
             DsAppointmentLabels1.APPOINTMENT_LABELS.RejectChanges()
             PubObjErr.ShowBadError(ex, "")
