@@ -186,6 +186,7 @@ Module modPublicMethods
         Dim frm As New frmSubscriptionActivate
         frm.StartPosition = FormStartPosition.CenterScreen
         frm.ShowDialog(frmParent)
+        frm.Dispose()
     End Sub
 
     ''' <summary>Opens the subscription renewal page of the program's site in the browser.</summary>

@@ -100,6 +100,8 @@ Partial Public Class frmUpdater
         Try
             Cursor.Current = Cursors.WaitCursor
 
+            ' The answer comes back through Invoke, which needs the handle even when the form never shows (DisplayAlertOnly).
+            If Not IsHandleCreated Then CreateHandle()
             Dim TempDelegate As New CheckNewVersionDelegate(AddressOf CheckNewVersionDlg)
 
             TempDelegate.BeginInvoke(ProductName, ProductVersion, mblnBetaOnly, Nothing, Nothing)
