@@ -24,6 +24,10 @@ Public Class frmInvoice
         ' The Close button lives inside the child control, so Esc is wired to it here in code.
         Me.CancelButton = CtlInvoice.btnClose
     End Sub
+    ''' <summary>Showing the form binds the lines grid, which counts its lines as a change: the invoice is unchanged until the user changes it.</summary>
+    Private Sub frmInvoice_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        Me.CtlInvoice.IsDirty = False
+    End Sub
     Private Sub frmInvoice_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
         'Kleinei to formn
         PubObjFrm.SaveFormPosition(Me)

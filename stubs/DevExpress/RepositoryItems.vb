@@ -458,6 +458,10 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemPopupContainerEdit
         Inherits RepositoryItemPopupBase
         Private m_popupControl As PopupContainerControl
+        ''' <summary>The item has its drop-down button from the start, so a grid column's editor made from it has one too.</summary>
+        Public Sub New()
+            Buttons.Add(New EditorButton(ButtonPredefines.Combo))
+        End Sub
         Public Property PopupControl As PopupContainerControl
             Get
                 Return m_popupControl

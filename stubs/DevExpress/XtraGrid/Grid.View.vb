@@ -1232,7 +1232,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             m_footer.SetBounds(0, 0, m_grid.ClientSize.Width, If(OptionsView.ShowFooter, m_grid.Font.Height + 10, 0))
             For Each l As Label In m_footer.Controls
                 Dim col = CType(l.Tag, GridColumn)
-                If col.DgvColumn Is Nothing Then Continue For
+                ' A column the grid no longer holds (while the grid is disposed) has no place.
+                If col.DgvColumn Is Nothing OrElse col.DgvColumn.Index < 0 OrElse col.DgvColumn.Index >= m_grid.Columns.Count Then Continue For
                 Dim r = m_grid.GetColumnDisplayRectangle(col.DgvColumn.Index, False)
                 l.SetBounds(r.X, 0, r.Width, m_footer.Height)
                 l.Visible = r.Width > 0

@@ -1,0 +1,142 @@
+Imports System.IO
+Imports Xunit
+Imports MeldeRio
+Imports MainWrk
+
+''' <summary>Income and expenses, the receipts list and the receipt (Finance menu), as the program joins them.</summary>
+Public Class MoneyTests
+
+    ''' <summary>Lets the window's background loads come in until Done holds (at most 20 s).</summary>
+    Private Shared Sub WaitFor(ByVal Done As Func(Of Boolean))
+        Dim dGiveUp As Date = Now.AddSeconds(20)
+        Do Until Done() OrElse Now > dGiveUp
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Assert.True(Done())
+    End Sub
+
+    ''' <summary>
+    ''' While Work runs, answers each dialog it opens (the questions with Yes, the print preview by
+    ''' closing it).
+    ''' </summary>
+    Private Shared Sub AnsweringDialogs(ByVal Work As Action)
+        Using tmr As New Timer With {.Interval = 200}
+            AddHandler tmr.Tick, Sub()
+                                     For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
+                                         If frm.Modal AndAlso Not TypeOf frm Is frmInvoice Then frm.DialogResult = DialogResult.Yes
+                                     Next
+                                 End Sub
+            tmr.Start()
+            Work()
+        End Using
+    End Sub
+
+    ''' <summary>Starts the program with a default series (last number 41), a payment method and a patient; opens the receipts list.</summary>
+    Private Shared Function StartWithSeries(ByVal Name As String) As Integer
+        StartProgram(Name)
+        PubObjDB.ExecuteSQL("INSERT INTO SERIES (NAME, ABBREVIATION, SERIAL_NUMBER, E_INVOICE_TYPE, ""DEFAULT"") VALUES ('Receipts', 'A', 41, 0, 1)")
+        PubObjDB.ExecuteSQL("INSERT INTO PAYMENT_METHODS (NAME, E_INVOICE_TYPE, ""DEFAULT"") VALUES ('Cash', 3, 1)")
+        PubObjDB.ExecuteSQL("INSERT INTO ASTHENEIS (EPONIMO, ONOMA) VALUES ('Papas', 'Nikos')")
+        PubFrmMain.Show()
+        LoadInvoiceList(PubFrmMain)
+        WaitFor(Function() Not PubFrmListInvoices.CtlListInvoices.LoadingData)
+        Return CInt(PubObjDB.ExecuteScalar("SELECT MAX(ID) FROM ASTHENEIS"))
+    End Function
+
+    ''' <summary>A new receipt for the patient with one 50.00 line from the services selector, as CreateInvoice opens it.</summary>
+    Private Shared Function NewInvoice(ByVal PatientID As Integer) As frmInvoice
+        Dim frm As New frmInvoice
+        frm.CtlInvoice.InitAsNewRecord(PatientID)
+        frm.CtlInvoice.EpilegmeniEgrafi = New cTreatmentWork(PubObjDB) With {.ID = 1, .Description = "Filling", .Price = 50D}
+        frm.Show()
+        Return frm
+    End Function
+
+    ''' <summary>The stored invoice, as LoadInvoice opens it.</summary>
+    Private Shared Function OpenInvoice(ByVal InvoiceID As Integer) As frmInvoice
+        Dim frm As New frmInvoice
+        frm.CtlInvoice.InitAsExistingRecord(InvoiceID)
+        frm.Show()
+        Return frm
+    End Function
+
+    Private Shared Function LastInvoice() As DataRow
+        Return PubObjDB.GetDataSet("SELECT * FROM INVOICES ORDER BY ID DESC").Tables(0).Rows(0)
+    End Function
+
+    <Fact>
+    Public Sub AnExpenseAddedInlineIsSavedAndCountedInItsMonthsTotal()
+        StartProgram("money_expense")
+        PubObjDB.ExecuteSQL("INSERT INTO ESODA_EKSODA_CATEGORIES (CATEGORY, TYPE) VALUES ('Rent', 1)")
+        PubFrmMain.Show()
+        LoadEsodaEksoda(PubFrmMain)
+        Dim ctlList As ctlListEsodaEksoda = PubfrmEsodaEksoda.CtlEsodaEksodaListAndPivotAndChart1.CtlListEsodaEksoda1
+        Dim ctlPivot As ctlEsodaEksodaPivot = PubfrmEsodaEksoda.CtlEsodaEksodaListAndPivotAndChart1.CtlEsodaEksodaPivotAndChart1.CtlEsodaEksodaPivot1
+        WaitFor(Function() Not ctlList.LoadingData AndAlso Not ctlPivot.LoadingData)
+
+        With ctlList.GridViewList
+            .AddNewRow()
+            .SetRowCellValue(.FocusedRowHandle, ctlList.colCATEGORY, CInt(PubObjDB.ExecuteScalar("SELECT MAX(ID) FROM ESODA_EKSODA_CATEGORIES")))
+            .SetRowCellValue(.FocusedRowHandle, ctlList.colEKSODA_AMOUNT, 120.5)
+            .UpdateCurrentRow()
+        End With
+        WaitFor(Function() Not ctlPivot.LoadingData)
+
+        Assert.Equal(120.5, CDbl(PubObjDB.ExecuteScalar("SELECT SUM(EKSODA_AMOUNT) FROM ESODA_EKSODA")))
+        Dim MonthTotal As Double = ctlPivot.ListDataset.ESODA_EKSODA_TOTALS.Rows.Cast(Of DataRow).Where(Function(r) CDate(r("TRANSACTION_DATE")) = New Date(Today.Year, Today.Month, 1) AndAlso Not IsDBNull(r("EKSODA_AMOUNT"))).Sum(Function(r) CDbl(r("EKSODA_AMOUNT")))
+        Assert.Equal(120.5, MonthTotal)
+        PubFrmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub AnIssuedInvoiceGetsTheNextNumberOfItsSeriesAndIsListedWithItsTotal()
+        Dim PatientID As Integer = StartWithSeries("money_issue")
+        AnsweringDialogs(Sub() NewInvoice(PatientID).CtlInvoice.btnIssueInvoice.PerformClick())
+        Dim ctlList As ctlListInvoices = PubFrmListInvoices.CtlListInvoices
+        WaitFor(Function() Not ctlList.LoadingData)
+
+        Dim row As DataRow = ctlList.DsInvoices.INVOICES.Rows.Cast(Of DataRow).Single()
+        Assert.Equal(42, CInt(row("SERIAL_NUMBER")))
+        Assert.Equal(CInt(modEnums.InvoiceStatus.IssuedInvoice), CInt(row("STATUS")))
+        Assert.Equal(50D, CDec(row("GROSS_TOTAL_SUM")))
+        PubFrmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub AnEInvoiceIssuedAtTheServiceStoresItsMarkAndItsVoidTheCancellationMark()
+        File.Copy(Path.Combine(TestDb.RepoRoot, "stubs", "Services", "bin", "Debug", "Services.exe"), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Services.exe"), True)
+        Using oHost As New cServicesHost(Path.GetTempPath)
+            Global.Invoice.My.MySettings.Default("MyDataUrl") = oHost.BaseUrl & "myDATA/"
+            Dim PatientID As Integer = StartWithSeries("money_einvoice")
+            PubObjDB.ExecuteSQL("UPDATE PRACTICE_INFO SET AFM = '123456789', EINVOICE_USER_NAME = 'practice', EINVOICE_API_TOKEN = '0123456789abcdef0123456789abcdef'")
+            PubPracticeInfo.LoadPracticeInfoData()
+
+            AnsweringDialogs(Sub() NewInvoice(PatientID).CtlInvoice.btnIssueInvoice.PerformClick())
+            Dim row As DataRow = LastInvoice()
+            Assert.Equal(CInt(modEnums.InvoiceStatus.IssuedEInvoice), CInt(row("STATUS")))
+            Assert.False(IsDBNull(row("EINVOICE_MARK")))
+
+            AnsweringDialogs(Sub() OpenInvoice(CInt(row("ID"))).CtlInvoice.btnVoidInvoice.PerformClick())
+            row = LastInvoice()
+            Assert.Equal(CInt(modEnums.InvoiceStatus.VoidedInvoice), CInt(row("STATUS")))
+            Assert.False(IsDBNull(row("EINVOICE_CANCELATION_MARK")))
+        End Using
+        PubFrmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ADraftCanBeDeletedAnIssuedInvoiceCannot()
+        Dim PatientID As Integer = StartWithSeries("money_delete")
+        NewInvoice(PatientID).CtlInvoice.btnSave.PerformClick()
+        AnsweringDialogs(Sub() NewInvoice(PatientID).CtlInvoice.btnIssueInvoice.PerformClick())
+        Dim IssuedID As Integer = CInt(LastInvoice()("ID"))
+
+        AnsweringDialogs(Sub() OpenInvoice(IssuedID - 1).CtlInvoice.btnDelete.PerformClick())
+        AnsweringDialogs(Sub() OpenInvoice(IssuedID).CtlInvoice.btnDelete.PerformClick())
+
+        Assert.Equal({IssuedID}, PubObjDB.GetDataSet("SELECT ID FROM INVOICES").Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("ID"))).ToArray)
+        PubFrmMain.Dispose()
+    End Sub
+
+End Class
