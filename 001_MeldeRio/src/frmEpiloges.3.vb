@@ -604,6 +604,19 @@ Partial Class frmEpiloges
         End Try
     End Sub
 
+    ''' <summary>Signs in to Google for a new refresh token and then opens the list of its calendars.</summary>
+    Private Sub btnGetRefreshToken_Click(sender As Object, e As System.EventArgs) Handles btnGetRefreshToken.Click
+        Try
+            Cursor.Current = Cursors.WaitCursor
+            txtGoogleRefreshToken.Text = Google.Apis.Auth.OAuth2.GoogleSignIn.GetRefreshToken()
+            cboGoogleCalendar.ShowPopup()
+        Catch ex As Exception
+            HangleGoogleCalendarSyncExceptions(ex, True)
+        Finally
+            Cursor.Current = Cursors.Default
+        End Try
+    End Sub
+
     Public Sub chSyncGoogleCalendar_CheckedChanged(sender As Object, e As System.EventArgs) Handles chSyncGoogleCalendar.CheckedChanged
         SetGoogleCalendarSyncUI()
     End Sub
