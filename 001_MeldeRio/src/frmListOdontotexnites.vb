@@ -1,112 +1,14 @@
-Imports FirebirdSql.Data.FirebirdClient
-''' <summary>
-''' The dental technicians (PubFrmLstOdontotexnites). Rows are added, changed and deleted in the
-''' grid and written to ODONTOTEXNITES with Save. Below, the payments to the current one, added,
-''' changed and deleted the same way (ODONTOTEXNITIPLIRWMES).
-''' </summary>
+''' <summary>The dental technicians (PubFrmLstOdontotexnites) and their payments (ODONTOTEXNITES, ODONTOTEXNITIPLIRWMES).</summary>
 Public Class frmListOdontotexnites
+    Inherits frmListPayees
 
-    Private m_Adapter As FbDataAdapter
-    Private m_Table As DataTable
-    Private m_PaymentsAdapter As FbDataAdapter
-    Private m_Payments As DataTable
-
-    ''' <summary>Reads the list again from the database.</summary>
-    Public Sub LoadGridData()
-        m_Adapter = New FbDataAdapter("SELECT ID, ODONTOTEXNITIS FROM ODONTOTEXNITES ORDER BY ODONTOTEXNITIS", PubObjDB.Connection)
-        Dim oBuilder As New FbCommandBuilder(m_Adapter)
-        m_Table = New DataTable("ODONTOTEXNITES")
-        m_Adapter.Fill(m_Table)
-        GridList.DataSource = m_Table
-        GridList.Columns("ID").Visible = False
-    End Sub
-
-    ''' <summary>Reads the payments of the current row (none, and none to add, for a row not saved yet); unsaved payments are written first.</summary>
-    Private Sub LoadPayments()
-        GridPayments.EndEdit()
-        If m_Payments IsNot Nothing AndAlso m_Payments.GetChanges() IsNot Nothing Then m_PaymentsAdapter.Update(m_Payments)
-        Dim iHostID As Integer = -1
-        Dim oRow As DataRowView = If(GridList.CurrentRow Is Nothing, Nothing, TryCast(GridList.CurrentRow.DataBoundItem, DataRowView))
-        If oRow IsNot Nothing AndAlso Not IsDBNull(oRow("ID")) Then iHostID = CInt(oRow("ID"))
-        m_PaymentsAdapter = New FbDataAdapter("SELECT ID, HOSTID, IMEROMINIAKATAXWRISIS, POSO, NOTES FROM ODONTOTEXNITIPLIRWMES WHERE HOSTID = @HOSTID ORDER BY IMEROMINIAKATAXWRISIS", PubObjDB.Connection)
-        m_PaymentsAdapter.SelectCommand.Parameters.Add(New FbParameter("@HOSTID", iHostID))
-        Dim oBuilder As New FbCommandBuilder(m_PaymentsAdapter)
-        m_Payments = New DataTable("ODONTOTEXNITIPLIRWMES")
-        m_PaymentsAdapter.Fill(m_Payments)
-        m_Payments.Columns("HOSTID").DefaultValue = iHostID
-        m_Payments.Columns("IMEROMINIAKATAXWRISIS").DefaultValue = Date.Today
-        GridPayments.DataSource = m_Payments
-        GridPayments.Columns("ID").Visible = False
-        GridPayments.Columns("HOSTID").Visible = False
-        GridPayments.AllowUserToAddRows = iHostID > 0
-    End Sub
-
-    Private Sub GridList_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridList.SelectionChanged
-        Try
-            LoadPayments()
-        Catch ex As Exception
-            PubObjErr.ShowBadError(ex, rm.GetString("CANNOT_SAVE"))
-        End Try
-    End Sub
-
-    ''' <summary>The record whose ID is given is made the current row (no change when absent).</summary>
-    Public Sub SelectRowByID(ByVal ID As String)
-        For Each oRow As DataGridViewRow In GridList.Rows
-            If Not oRow.IsNewRow AndAlso CStr(oRow.Cells("ID").Value) = ID Then
-                GridList.CurrentCell = oRow.Cells(1)
-                Exit For
-            End If
-        Next
-    End Sub
-
-    ''' <summary>Writes the added, changed and deleted rows and reads the list again (new rows get their IDs).</summary>
-    Private Function SaveChanges() As Boolean
-        Try
-            GridList.EndEdit()
-            LoadPayments()
-            If m_Table.GetChanges() IsNot Nothing Then
-                m_Adapter.Update(m_Table)
-                LoadGridData()
-            End If
-            Return True
-        Catch ex As Exception
-            PubObjErr.ShowBadError(ex, rm.GetString("CANNOT_SAVE"))
-            Return False
-        End Try
-    End Function
-
-    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        SaveChanges()
-    End Sub
-
-    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        Me.Close()
-    End Sub
-
-    Private Sub frmListOdontotexnites_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Unsaved rows: Yes saves them (a failed save keeps the window open), No drops them.
-        GridList.EndEdit()
-        GridPayments.EndEdit()
-        If m_Table Is Nothing OrElse (m_Table.GetChanges() Is Nothing AndAlso (m_Payments Is Nothing OrElse m_Payments.GetChanges() Is Nothing)) Then Exit Sub
-        Select Case MessageBox.Show(rm.GetString("Q_SAVE_CLOSE_WINDOW"), PubAppName, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
-            Case Windows.Forms.DialogResult.Yes
-                e.Cancel = Not SaveChanges()
-            Case Windows.Forms.DialogResult.Cancel
-                e.Cancel = True
-        End Select
+    Public Sub New()
+        MyBase.New("ODONTOTEXNITES", "ODONTOTEXNITIS", "ODONTOTEXNITIPLIRWMES")
+        Name = "frmListOdontotexnites"
+        Text = "Dental technicians"
     End Sub
 
     Private Sub frmListOdontotexnites_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        If Not PubObjNINI.Configs("Settings").GetInt("UIStyle", 0) = 0 Or Not Me.IsMdiChild Then PubObjFrm.SaveFormPosition(Me)
         If PubFrmLstOdontotexnites Is Me Then PubFrmLstOdontotexnites = Nothing
-    End Sub
-
-    Private Sub frmListOdontotexnites_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        PubObjFrm.LoadFormPosition(Me)
-        Try
-            LoadGridData()
-        Catch ex As Exception
-            PubObjErr.ShowBadError(ex, "")
-        End Try
     End Sub
 End Class

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class frmListPromitheftes
+Partial Class frmListPayees
     Inherits DevExpress.XtraEditors.XtraForm
 
     'Form overrides dispose to clean up the component list.
@@ -76,7 +76,7 @@ Partial Class frmListPromitheftes
         Me.btnSave.TabIndex = 2
         Me.btnSave.Text = "Save"
         '
-        'frmListPromitheftes
+        'frmListPayees
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
