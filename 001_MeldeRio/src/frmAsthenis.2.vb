@@ -262,7 +262,7 @@ Partial Public Class frmAsthenis
     End Function
 
 
-    Private Sub CtlIstorikoAstheni1_DataChanged(sender As Object, e As System.EventArgs)
+    Private Sub CtlIstorikoAstheni1_DataChanged(sender As Object, e As System.EventArgs) Handles CtlIstorikoAstheni1.DataChanged
         _DataChanged_(sender, e)
     End Sub
 End Class

@@ -102,6 +102,7 @@ Partial Public Class frmAsthenis
             End If
             FillObjectWithData()
             objAsthenis.ApothikefsiStoixeiwn()
+            CtlIstorikoAstheni1.Save()
             NewRecord = False
             DataSaved = True
             PubEpilegmenosAsthenis = objAsthenis

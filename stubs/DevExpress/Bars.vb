@@ -448,6 +448,7 @@ Namespace DevExpress.XtraBars
             CObj(ed).EditValue = m_value
             Dim w = If(link.Width > 0, link.Width, Width)
             ed.Width = w
+            ed.MinimumSize = New Size(w, 0) ' Mono's ToolStripControlHost would shrink the editor to a few pixels
             Dim changed As EventHandler = Sub(s, e)
                                               If Manager IsNot Nothing Then Manager.ActiveEditItemLink = el
                                               EditValue = CObj(ed).EditValue

@@ -387,7 +387,7 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A text box with buttons at its right edge; a click on one raises ButtonPressed.</summary>
     Public Class ButtonEdit
         Inherits TextEdit
-        Private ReadOnly buttonPanel As New FlowLayoutPanel With {.Dock = DockStyle.Right, .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink, .WrapContents = False, .Margin = Padding.Empty, .Padding = Padding.Empty}
+        Private ReadOnly buttonPanel As New FlowLayoutPanel With {.Dock = DockStyle.Right, .WrapContents = False, .Margin = Padding.Empty, .Padding = Padding.Empty}
         Private ReadOnly tips As New System.Windows.Forms.ToolTip
         Public Event ButtonPressed As ButtonPressedEventHandler
         Public Event ButtonClick As ButtonPressedEventHandler
@@ -431,6 +431,8 @@ Namespace DevExpress.XtraEditors
                 If Not String.IsNullOrEmpty(eb.ToolTip) Then tips.SetToolTip(b, eb.ToolTip)
                 buttonPanel.Controls.Add(b)
             Next
+            ' Sized here: Mono's auto-sizing showed only the last button.
+            buttonPanel.Width = buttonPanel.Controls.Cast(Of Control).Sum(Function(c) c.Width)
             buttonPanel.ResumeLayout()
         End Sub
 

@@ -252,6 +252,7 @@ Namespace DevExpress.XtraLayout
                     it.Caption = New Label With {.AutoSize = False, .AutoEllipsis = True}
                     AddHandler it.Caption.Click, Sub() it.RaiseClick()
                     Controls.Add(it.Caption)
+                    it.Caption.BringToFront() ' added last, it would lie behind the group frames
                 End If
                 it.Caption.Text = it.Text
                 If it.AppearanceItemCaption.Font IsNot Nothing Then it.Caption.Font = it.AppearanceItemCaption.Font

@@ -157,7 +157,7 @@ Namespace DevExpress.XtraTabbedMdi
             If strip IsNot Nothing AndAlso Not Appearance.BackColor.IsEmpty Then strip.BackColor = Appearance.BackColor
         End Sub
 
-        ''' <summary>One tab per child, the active one checked; each child maximized.</summary>
+        ''' <summary>One tab per child, the active one checked and maximized (maximizing the others would bring them forward).</summary>
         Private Sub SyncTabs(sender As Object, e As EventArgs)
             If strip Is Nothing OrElse m_parent Is Nothing Then Return
             Dim children = m_parent.MdiChildren.Where(Function(c) Not c.IsDisposed AndAlso Not c.Disposing).ToList()
@@ -178,7 +178,7 @@ Namespace DevExpress.XtraTabbedMdi
                     strip.Items.Add(tab)
                 End If
                 tab.Checked = child Is m_parent.ActiveMdiChild
-                If child.WindowState <> FormWindowState.Maximized Then child.WindowState = FormWindowState.Maximized
+                If tab.Checked AndAlso child.WindowState <> FormWindowState.Maximized Then child.WindowState = FormWindowState.Maximized
             Next
             strip.Visible = children.Count > 0
         End Sub

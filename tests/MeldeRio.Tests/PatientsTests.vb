@@ -124,4 +124,18 @@ Public Class PatientsTests
         Assert.Equal(Format(30.0, "C"), frm.txtPaymentsSum.Text)
         Assert.Equal(Format(70.0, "C"), frm.txtChargesPaymentsSum.Text)
     End Sub
+
+    <Fact>
+    Public Sub TheMedicalHistoryIsSavedWithTheRecord()
+        OpenList("pathist")
+        LoadPatient("2", True, False, Nothing)
+        Dim frm As frmAsthenis = GetfrmAsthenisIfLoaded("2")
+        frm.TabControl1.SelectedTab = frm.TabPageIstorikoAdv
+        WaitFor(Function() frm.CtlIstorikoAstheni1.XtraTabPageIatrikoIstoriko.Controls.Count > 0)
+        Dim Section As ctlIstorikoIatriko = CType(frm.CtlIstorikoAstheni1.XtraTabPageIatrikoIstoriko.Controls(0), ctlIstorikoIatriko)
+        Section.KAPNISMA.chYes.Checked = True
+        Assert.False(frm.DataSaved)
+        frm.btnSave.PerformClick()
+        Assert.True(CBool(PubObjDB.ExecuteScalar("SELECT KAPNISMA_BOOL1 FROM ISTORIKO_IATRIKO WHERE ID_ASTHENI = 2")))
+    End Sub
 End Class
