@@ -31,7 +31,7 @@ Partial Public Class frmAsthenis
     End Sub
 
     ''' <summary>Any edit of the card marks it as not saved.</summary>
-    Private Sub _DataChanged_(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub _DataChanged_(ByVal sender As Object, ByVal e As EventArgs) Handles CtlPicPatient.BitmapChanged
         If Not Filling Then DataSaved = False
     End Sub
 
@@ -56,6 +56,7 @@ Partial Public Class frmAsthenis
                 txtTaftotita.Text = .Taftotita
                 txtEmail.Text = .EMail
                 txtIstoselida.Text = .Istoselida
+                CtlPicPatient.picDocument.Image = If(.Photo Is Nothing, Nothing, Image.FromStream(New IO.MemoryStream(.Photo)))
                 GetFyloText()
                 SelectItemInCombo(.TheraponIatros, cboTheraponIatros)
                 ChRecall.Checked = .Remind
@@ -83,6 +84,13 @@ Partial Public Class frmAsthenis
             .Taftotita = txtTaftotita.Text
             .EMail = txtEmail.Text
             .Istoselida = txtIstoselida.Text
+            .Photo = Nothing
+            If CtlPicPatient.picDocument.Image IsNot Nothing Then
+                Using ms As New IO.MemoryStream
+                    CtlPicPatient.picDocument.Image.Save(ms, Imaging.ImageFormat.Png)
+                    .Photo = ms.ToArray
+                End Using
+            End If
             If cboFylo.SelectedItem IsNot Nothing Then .Fylo = CType(cboFylo.SelectedItem, cFylo).Fylo
             Dim oIatros As cGeneralObject = TryCast(cboTheraponIatros.SelectedItem, cGeneralObject)
             .TheraponIatros = If(oIatros Is Nothing, 0, oIatros.GetIDAsInteger)

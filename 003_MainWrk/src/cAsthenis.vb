@@ -8,7 +8,7 @@ Public Class cAsthenis
 
     Private Const Columns As String = "ONOMA, EPONIMO, PATRONIMO, MITRONIMO, DIEFTINSI, NOMOSPERIOXI, POLI, TK, FYLO, EPAGELMA, TAFTOTITA, GENISI, " &
         "PERTIL1, PERTIL2, PERTIL3, PERTIL4, TIL1, TIL2, TIL3, TIL4, EMAIL, ISTOSELIDA, SISTISAS, IMEROMINIAKATAXORISIS, SIMIOSEIS, " &
-        "REMIND, REMINDDAYS, PAYMENT_REMIND, PAYMENT_REMINDDAYS, AFM, AMKA, ASFALISTIKOTAMEIOID, PROVIDERID, SHOWPERIO"
+        "REMIND, REMINDDAYS, PAYMENT_REMIND, PAYMENT_REMINDDAYS, AFM, AMKA, ASFALISTIKOTAMEIOID, PROVIDERID, SHOWPERIO, PHOTO"
     Private m_AccountBalance As Decimal
 
     Public Sub New()
@@ -41,6 +41,8 @@ Public Class cAsthenis
     Public Property TheraponIatros As Integer Implements IKlironomos2.TheraponIatros
     ''' <summary>The patient's chart has a perio page.</summary>
     Public Property ShowPerio As Boolean
+    ''' <summary>The photo on the card (image file bytes); Nothing when there is none.</summary>
+    Public Property Photo As Byte()
     ''' <summary>The dentition his chart shows.</summary>
     Public Property EpilegmenosFragmos As cTreatmentDesigner.Fragmos
 
@@ -66,6 +68,7 @@ Public Class cAsthenis
         AsfalistikoTameioID = Number(r("ASFALISTIKOTAMEIOID"))
         TheraponIatros = If(IsDBNull(r("PROVIDERID")), -1, CInt(r("PROVIDERID")))
         ShowPerio = Number(r("SHOWPERIO")) <> 0
+        Photo = If(IsDBNull(r("PHOTO")), Nothing, CType(r("PHOTO"), Byte()))
         Return True
     End Function
 
@@ -105,7 +108,7 @@ Public Class cAsthenis
             New FbParameter("@AFM", AFM), New FbParameter("@AMKA", AMKA),
             New FbParameter("@ASFALISTIKOTAMEIOID", If(AsfalistikoTameioID > 0, CObj(AsfalistikoTameioID), DBNull.Value)),
             New FbParameter("@PROVIDERID", If(TheraponIatros > 0, CObj(TheraponIatros), DBNull.Value)),
-            New FbParameter("@SHOWPERIO", If(ShowPerio, 1, 0))}
+            New FbParameter("@SHOWPERIO", If(ShowPerio, 1, 0)), New FbParameter("@PHOTO", If(Photo Is Nothing, CObj(DBNull.Value), Photo))}
         If ID <> "" Then
             Values.Add(IDParameter(ID))
             objDB.ExecuteSQL("UPDATE ASTHENEIS SET " & String.Join(", ", Columns.Split(","c).Select(Function(c) c.Trim & " = @" & c.Trim)) & " WHERE ID = @ID", Values)

@@ -138,4 +138,17 @@ Public Class PatientsTests
         frm.btnSave.PerformClick()
         Assert.True(CBool(PubObjDB.ExecuteScalar("SELECT KAPNISMA_BOOL1 FROM ISTORIKO_IATRIKO WHERE ID_ASTHENI = 2")))
     End Sub
+
+    <Fact>
+    Public Sub ThePhotoOnTheCardIsKeptWithTheRecord()
+        OpenList("patphoto")
+        LoadPatient("1", True, False, Nothing)
+        Dim frm As frmAsthenis = GetfrmAsthenisIfLoaded("1")
+        frm.CtlPicPatient.picDocument.Image = New Bitmap(40, 30)
+        Assert.False(frm.DataSaved)
+        frm.btnSave.PerformClick()
+        Dim Saved As New cAsthenis(PubObjDB)
+        Saved.LipsiStixeiwn("1")
+        Assert.Equal(40, Image.FromStream(New IO.MemoryStream(Saved.Photo)).Width)
+    End Sub
 End Class
