@@ -368,7 +368,8 @@ Module modPublicMethods
         Combo.Properties.Items.Clear()
         Combo.Properties.Items.Add(New GenLib.cGeneralObject("-1", rm.GetString("WITHOUT_SELECTION")))
         For Each r As DataRow In PubObjDB.GetDataSet(sSQL).Tables(0).Rows
-            Combo.Properties.Items.Add(New GenLib.cGeneralObject(CStr(r("ID")), CStr(If(IsDBNull(r("NAME")), "", r("NAME")))))
+            Dim oProvider As New cProvider With {.ID = CInt(r("ID")), .Name = CStr(If(IsDBNull(r("NAME")), "", r("NAME")))}
+            Combo.Properties.Items.Add(New GenLib.cGeneralObject(CStr(oProvider.ID), oProvider.Name) With {.Obj = oProvider})
         Next
         Combo.SelectedIndex = 0
         Return Combo.Properties.Items.Count

@@ -51,6 +51,22 @@ End Class
 Public Class cPerioMetriseisCollection
     Public Property oDB As cData
 
+    ''' <summary>The kinds of measurement, the value columns of PERIO_METRISEIS.</summary>
+    Public Shared ReadOnly Eidi As String() = {"PD", "RECESSION", "FURCATION", "DIAGNOSIS", "MOBILITY", "PROGNOSIS", "BLEEDING", "CALCULUS", "PLAQUE", "SUPPURATION", "SKIPPED"}
+
+    ''' <summary>The measurements of an exam: TOOTH, SITE and every kind, one row per tooth and site stored.</summary>
+    Public Function LoadMetriseis(ByVal Exam As cPerioExam) As DataTable
+        Return oDB.GetDataSet("SELECT TOOTH, SITE, " & String.Join(", ", Eidi) & " FROM PERIO_METRISEIS WHERE PERIO_EXAM_ID = @ID",
+                              {New FbParameter("@ID", Exam.ID)}).Tables(0)
+    End Function
+
+    ''' <summary>Stores one kind of measurement (Eidos, one of Eidi) of a tooth and site of the exam; Nothing clears it.</summary>
+    Public Sub SaveMetrisi(ByVal Exam As cPerioExam, ByVal Tooth As Integer, ByVal Site As Integer, ByVal Eidos As String, ByVal Value As Object)
+        If Not Eidi.Contains(Eidos) Then Throw New ArgumentException(Eidos)
+        oDB.ExecuteSQL("UPDATE OR INSERT INTO PERIO_METRISEIS (PERIO_EXAM_ID, TOOTH, SITE, " & Eidos & ") VALUES (@EXAM, @TOOTH, @SITE, @VALUE) MATCHING (PERIO_EXAM_ID, TOOTH, SITE)",
+                       {New FbParameter("@EXAM", Exam.ID), New FbParameter("@TOOTH", Tooth), New FbParameter("@SITE", Site), New FbParameter("@VALUE", If(Value, DBNull.Value))})
+    End Sub
+
     ''' <summary>
     ''' Copies the chosen kinds of measurement of every tooth and site of the exam Apo to the exam
     ''' Eis, replacing what Eis has there.
@@ -58,9 +74,8 @@ Public Class cPerioMetriseisCollection
     Public Sub CopyMetriseis(ByVal Apo As cPerioExam, ByVal Eis As cPerioExam, ByVal PD As Boolean, ByVal Recession As Boolean, ByVal Furcation As Boolean,
                              ByVal Diagnosis As Boolean, ByVal Mobility As Boolean, ByVal Prognosis As Boolean, ByVal Bleeding As Boolean,
                              ByVal Calculus As Boolean, ByVal Plaque As Boolean, ByVal Suppuration As Boolean, ByVal Skipped As Boolean)
-        Dim Chosen As String() = {"PD", "RECESSION", "FURCATION", "DIAGNOSIS", "MOBILITY", "PROGNOSIS", "BLEEDING", "CALCULUS", "PLAQUE", "SUPPURATION", "SKIPPED"}
         Dim Flags As Boolean() = {PD, Recession, Furcation, Diagnosis, Mobility, Prognosis, Bleeding, Calculus, Plaque, Suppuration, Skipped}
-        Dim Columns As String() = Chosen.Where(Function(c, i) Flags(i)).ToArray
+        Dim Columns As String() = Eidi.Where(Function(c, i) Flags(i)).ToArray
         If Columns.Length = 0 Then Exit Sub
         oDB.ExecuteSQL("MERGE INTO PERIO_METRISEIS T USING (SELECT * FROM PERIO_METRISEIS WHERE PERIO_EXAM_ID = @APO) S " &
                        "ON T.PERIO_EXAM_ID = @EIS AND T.TOOTH = S.TOOTH AND T.SITE = S.SITE " &

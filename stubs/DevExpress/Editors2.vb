@@ -89,6 +89,11 @@ Namespace DevExpress.XtraEditors
             MyBase.OnKeyPress(e)
         End Sub
 
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            m_props.RaiseKeyDown(Me, e)
+        End Sub
+
         ''' <summary>Asks QueryPopUp first; a cancelled or read-only editor stays closed.</summary>
         Protected Overrides Sub OnDropDown(e As EventArgs)
             Dim ce As New CancelEventArgs

@@ -26,7 +26,7 @@ Namespace DevExpress.XtraEditors.Mask
         Optimistic
     End Enum
 
-    ''' <summary>Input mask settings: kept, not enforced.</summary>
+    ''' <summary>Input mask settings: kept, not enforced (the vertical grid checks a RegEx mask when a value is posted).</summary>
     Public Class MaskProperties
         Public Property MaskType As MaskType
         Public Property EditMask As String = ""

@@ -273,6 +273,14 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property SmallImages As Object
         Public Property LargeImages As Object
         Public Property GlyphAlignment As HorzAlignment
+        Public Overrides Sub Assign(item As RepositoryItem)
+            MyBase.Assign(item)
+            Dim c = TryCast(item, RepositoryItemImageComboBox)
+            If c IsNot Nothing AndAlso c IsNot Me Then
+                Items.Clear()
+                Items.AddRange(c.Items.ToList())
+            End If
+        End Sub
         ''' <summary>The description of the item holding the value.</summary>
         Public Overrides Function GetDisplayText(editValue As Object) As String
             Dim it = Items.FirstOrDefault(Function(i) Object.Equals(i.Value, editValue))
