@@ -34,6 +34,7 @@ Namespace DevExpress.XtraScheduler
 
         Public Sub New()
             MaxSelectionCount = 42
+            Font = New Font(FontFamily.GenericSansSerif, 8.0F) ' Mono's calendar drew no days at its 8.25 pt default
         End Sub
 
         Public Property HotDate As Date?
