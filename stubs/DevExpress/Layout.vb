@@ -259,6 +259,7 @@ Namespace DevExpress.XtraLayout
                 Dim ts = it.TextSize
                 If ts.Width <= 0 OrElse ts.Height <= 0 Then ts = TextRenderer.MeasureText(it.Text, it.Caption.Font)
                 If it.TextLocation = Locations.Top Then
+                    ts.Height = Math.Max(ts.Height, it.Caption.PreferredHeight) ' Mono draws no line taller than its label
                     it.Caption.Bounds = New Rectangle(r.X, r.Y, r.Width, ts.Height)
                     it.Caption.TextAlign = ContentAlignment.BottomLeft
                     Dim d = ts.Height + it.TextToControlDistance
