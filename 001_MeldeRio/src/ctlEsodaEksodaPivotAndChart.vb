@@ -28,9 +28,9 @@ Public Class ctlEsodaEksodaPivotAndChart
     Private Sub CtlEsodaEksodaPivot1_DataLoaded(ByVal dtEsodaEksodaTotals As dsEsodaEksoda.ESODA_EKSODA_TOTALSDataTable, ByVal selectedDate As Date?) Handles CtlEsodaEksodaPivot1.DataLoaded
         Totals = dtEsodaEksodaTotals
         Me.SelectedDate = selectedDate
-        ' The column headers, the grand total and the year rows.
+        ' What the control holds beside the pivot grid, the grid's column headers, the grand total and the year rows.
         Dim iYears As Integer = Totals.Rows.Cast(Of DataRow).Where(Function(r) Not IsDBNull(r("TRANSACTION_DATE"))).Select(Function(r) CDate(r("TRANSACTION_DATE")).Year).Distinct.Count
-        CtlEsodaEksodaPivot1.Height = Math.Max(100, Math.Min(Height \ 2, PivotRowHeight * (iYears + 3) + PivotHScrollBarHeight))
+        CtlEsodaEksodaPivot1.Height = Math.Max(100, Math.Min(Height \ 2, CtlEsodaEksodaPivot1.Height - CtlEsodaEksodaPivot1.Grid.Height + PivotRowHeight * (iYears + 3) + PivotHScrollBarHeight))
         picChart.Invalidate()
     End Sub
 
