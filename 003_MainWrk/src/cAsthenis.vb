@@ -102,7 +102,7 @@ Public Class cAsthenis
             New FbParameter("@PERTIL1", PerTil1), New FbParameter("@PERTIL2", PerTil2), New FbParameter("@PERTIL3", PerTil3), New FbParameter("@PERTIL4", PerTil4),
             New FbParameter("@TIL1", Til1), New FbParameter("@TIL2", Til2), New FbParameter("@TIL3", Til3), New FbParameter("@TIL4", Til4),
             New FbParameter("@EMAIL", EMail), New FbParameter("@ISTOSELIDA", Istoselida), New FbParameter("@SISTISAS", Sistisas),
-            New FbParameter("@IMEROMINIAKATAXORISIS", ImerominiaKataxorisis), New FbParameter("@SIMIOSEIS", Simioseis),
+            New FbParameter("@IMEROMINIAKATAXORISIS", If(ImerominiaKataxorisis = Date.MinValue, CObj(DBNull.Value), ImerominiaKataxorisis)), New FbParameter("@SIMIOSEIS", Simioseis),
             New FbParameter("@REMIND", If(Remind, 1, 0)), New FbParameter("@REMINDDAYS", RemindDays),
             New FbParameter("@PAYMENT_REMIND", If(PaymentRemind, 1, 0)), New FbParameter("@PAYMENT_REMINDDAYS", PaymentRemindDays),
             New FbParameter("@AFM", AFM), New FbParameter("@AMKA", AMKA),
