@@ -541,6 +541,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     If Not LeaveNewRow() Then Return
                     m_focusFilter = True
                     FocusBandEditor(m_filters.ToDictionary(Function(k) k.Key, Function(k) CType(k.Value, Control)))
+                    m_grid.ClearSelection() ' no data row is focused, so none is shown selected
                 ElseIf IsDataRow(value) Then
                     If Not LeaveNewRow() Then Return
                     m_focusFilter = False
