@@ -57,13 +57,9 @@ Partial Class frmMain
     ''' there is no recall to show.
     ''' </summary>
     Public Sub EidopoiiseisClick(ByVal bStartup As Boolean)
-        If PubFrmRecalls Is Nothing Then
-            PubFrmRecalls = New frmRecalls
-            PubFrmRecalls.MdiParent = Me
-            PubFrmRecalls.Show()
+        If ShowMdiChild(PubFrmRecalls, Me) Then
             PubFrmRecalls.CtlRecalls1.InitControl(bStartup)
         Else
-            PubFrmRecalls.Activate()
             PubFrmRecalls.UpdateGridData(False)
         End If
     End Sub

@@ -16,17 +16,25 @@ Imports Btech.Synchronization
 Module modPublicMethods
 
 #Region "Main menu windows"
+    ''' <summary>
+    ''' Brings frm to the front, or, when it is Nothing, makes a new T of it and shows it as an MDI
+    ''' child of frmParent. True when it was made (the caller then initialises it).
+    ''' </summary>
+    Public Function ShowMdiChild(Of T As {Form, New})(ByRef frm As T, ByVal frmParent As Form) As Boolean
+        If frm IsNot Nothing Then
+            frm.Activate()
+            Return False
+        End If
+        frm = New T
+        frm.MdiParent = frmParent
+        frm.Show()
+        Return True
+    End Function
+
     ''' <summary>Opens the practice's patient list, or brings it to the front.</summary>
     Public Sub LoadListAstheneis(ByVal frmParent As frmMain)
         Cursor.Current = Cursors.WaitCursor
-        If PubFrmLstAstheneis Is Nothing Then
-            PubFrmLstAstheneis = New frmListAstheneis
-            PubFrmLstAstheneis.MdiParent = frmParent
-            PubFrmLstAstheneis.Show()
-            PubFrmLstAstheneis.CtlListAstheneis1.InitControl(modEnums.ListType.Add_Delete)
-        Else
-            PubFrmLstAstheneis.Activate()
-        End If
+        If ShowMdiChild(PubFrmLstAstheneis, frmParent) Then PubFrmLstAstheneis.CtlListAstheneis1.InitControl(modEnums.ListType.Add_Delete)
     End Sub
 
     ''' <summary>
@@ -58,72 +66,32 @@ Module modPublicMethods
             Exit Sub
         End If
         Cursor.Current = Cursors.WaitCursor
-        If PubfrmEsodaEksoda Is Nothing Then
-            PubfrmEsodaEksoda = New frmEsodaEksoda
-            PubfrmEsodaEksoda.MdiParent = frmParent
-            PubfrmEsodaEksoda.Show()
-        Else
-            PubfrmEsodaEksoda.Activate()
-        End If
+        ShowMdiChild(PubfrmEsodaEksoda, frmParent)
     End Sub
 
     Public Sub LoadListContacts(ByVal frmParent As frmMain)
         Cursor.Current = Cursors.WaitCursor
-        If PubfrmListContacts Is Nothing Then
-            PubfrmListContacts = New frmListContacts
-            PubfrmListContacts.MdiParent = frmParent
-            PubfrmListContacts.Show()
-            PubfrmListContacts.CtlListContacts.InitControl()
-        Else
-            PubfrmListContacts.Activate()
-        End If
+        If ShowMdiChild(PubfrmListContacts, frmParent) Then PubfrmListContacts.CtlListContacts.InitControl()
     End Sub
 
     Public Sub LoadInvoiceList(ByVal frmParent As frmMain)
         Cursor.Current = Cursors.WaitCursor
-        If PubFrmListInvoices Is Nothing Then
-            PubFrmListInvoices = New frmListInvoices
-            PubFrmListInvoices.MdiParent = frmParent
-            PubFrmListInvoices.Show()
-            PubFrmListInvoices.CtlListInvoices.InitControl()
-        Else
-            PubFrmListInvoices.Activate()
-        End If
+        If ShowMdiChild(PubFrmListInvoices, frmParent) Then PubFrmListInvoices.CtlListInvoices.InitControl()
     End Sub
 
     Public Sub LoadListAppointmentLabels(ByVal frmParent As frmMain)
         Cursor.Current = Cursors.WaitCursor
-        If PubFrmLstAppointmentLabels Is Nothing Then
-            PubFrmLstAppointmentLabels = New frmListAppointmentLabels
-            PubFrmLstAppointmentLabels.MdiParent = frmParent
-            PubFrmLstAppointmentLabels.Show()
-            PubFrmLstAppointmentLabels.CtlListAppointmentLabels.InitControl()
-        Else
-            PubFrmLstAppointmentLabels.Activate()
-        End If
+        If ShowMdiChild(PubFrmLstAppointmentLabels, frmParent) Then PubFrmLstAppointmentLabels.CtlListAppointmentLabels.InitControl()
     End Sub
 
     Public Sub LoadListTreatmentCategories(ByVal frmParent As frmMain)
         Cursor.Current = Cursors.WaitCursor
-        If PubFrmLstTreatmentCategories Is Nothing Then
-            PubFrmLstTreatmentCategories = New frmListTreatmentCategories
-            PubFrmLstTreatmentCategories.MdiParent = frmParent
-            PubFrmLstTreatmentCategories.Show()
-            PubFrmLstTreatmentCategories.CtlTreatmentCategories1.InitControl()
-        Else
-            PubFrmLstTreatmentCategories.Activate()
-        End If
+        If ShowMdiChild(PubFrmLstTreatmentCategories, frmParent) Then PubFrmLstTreatmentCategories.CtlTreatmentCategories1.InitControl()
     End Sub
 
     Public Sub LoadListTreatmentWorks(ByVal frmParent As frmMain)
         Cursor.Current = Cursors.WaitCursor
-        If PubFrmLstTreatmentWorks Is Nothing Then
-            PubFrmLstTreatmentWorks = New frmListTreatmentWorks
-            PubFrmLstTreatmentWorks.MdiParent = frmParent
-            PubFrmLstTreatmentWorks.Show()
-        Else
-            PubFrmLstTreatmentWorks.Activate()
-        End If
+        ShowMdiChild(PubFrmLstTreatmentWorks, frmParent)
     End Sub
 
     ''' <summary>The dental services as a dialog; the service chosen goes to Caller.EpilegmeniEgrafi.</summary>
@@ -136,25 +104,13 @@ Module modPublicMethods
 
     ''' <summary>Shows the dental technician of ID in the technicians' list.</summary>
     Public Sub LoadOdontotexniti(ByVal ID As String)
-        If PubFrmLstOdontotexnites Is Nothing Then
-            PubFrmLstOdontotexnites = New frmListOdontotexnites
-            PubFrmLstOdontotexnites.MdiParent = PubFrmMain
-            PubFrmLstOdontotexnites.Show()
-        Else
-            PubFrmLstOdontotexnites.Activate()
-        End If
+        ShowMdiChild(PubFrmLstOdontotexnites, PubFrmMain)
         PubFrmLstOdontotexnites.SelectRowByID(ID)
     End Sub
 
     ''' <summary>Shows the supplier of ID in the suppliers' list.</summary>
     Public Sub LoadPromithefti(ByVal ID As String)
-        If PubFrmLstPromitheftes Is Nothing Then
-            PubFrmLstPromitheftes = New frmListPromitheftes
-            PubFrmLstPromitheftes.MdiParent = PubFrmMain
-            PubFrmLstPromitheftes.Show()
-        Else
-            PubFrmLstPromitheftes.Activate()
-        End If
+        ShowMdiChild(PubFrmLstPromitheftes, PubFrmMain)
         PubFrmLstPromitheftes.SelectRowByID(ID)
     End Sub
 
