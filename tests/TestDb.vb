@@ -40,6 +40,16 @@ Public Module TestDb
         Return ConnectionString(file)
     End Function
 
+    ''' <summary>Cuts on the server every other attachment to the database of ConnectionString, as a lost network would.</summary>
+    Public Sub CutAttachments(ByVal ConnectionString As String)
+        Using cn As New FbConnection(ConnectionString.Replace("Pooling=true", "Pooling=false"))
+            cn.Open()
+            Using cmd As New FbCommand("DELETE FROM MON$ATTACHMENTS WHERE MON$ATTACHMENT_ID <> CURRENT_CONNECTION", cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     Public Function ConnectionString(ByVal File As String, Optional ByVal Host As String = "127.0.0.1", Optional ByVal Port As Integer = 3050) As String
         Return String.Format("User=SYSDBA;Password=masterkey;Database={0};DataSource={1};Port={2};Dialect=3;Charset=UTF8;Pooling=false;Connection timeout=5", File, Host, Port)
     End Function

@@ -6,7 +6,7 @@ Imports FirebirdSql.Data.FirebirdClient
 ''' Runs a list's query in the background, on a connection of its own, and hands the filled DataSet
 ''' back through onDatasetReturn on the thread of Ctl (the list control or form), so the list's
 ''' handler may touch its grid. A query that fails comes back as onDatabaseException; a connection
-''' that cannot be opened asks onConnectionRetry whether to try again.
+''' that cannot be opened or is lost during the query asks onConnectionRetry whether to try again.
 ''' </summary>
 Public Class cAsyncDataReceiver
     Public Event onDatasetReturn(ByVal oDataset As DataSet)
@@ -23,7 +23,7 @@ Public Class cAsyncDataReceiver
     ''' Fills oDataset's table TableName with the rows of sSQL (columns the table lacks are added)
     ''' and raises onDatasetReturn with oDataset.
     ''' </summary>
-    ''' <param name="RaiseConnectionError">With False a connection that cannot be opened is reported as onDatabaseException without asking.</param>
+    ''' <param name="RaiseConnectionError">With False a connection that cannot be opened or is lost is reported as onDatabaseException without asking.</param>
     ''' <param name="MaxRecords">The most rows to read, 0 for all.</param>
     ''' <param name="LoadInSameThread">Runs the query at once on the calling thread.</param>
     Public Sub GetDatasetInNewThread(ByVal sSQL As String, ByVal oDataset As DataSet, ByVal TableName As String, Optional ByVal RaiseConnectionError As Boolean = True, Optional ByVal MaxRecords As Integer = 0, Optional ByVal LoadInSameThread As Boolean = False)
@@ -46,18 +46,21 @@ Public Class cAsyncDataReceiver
             Do
                 Try
                     db.CreateConnection(ConnectionString, False)
+                    Using cmd As New FbCommand(sSQL, db.Connection)
+                        Using da As New FbDataAdapter(cmd)
+                            da.Fill(oDataset, 0, MaxRecords, TableName)
+                        End Using
+                    End Using
                     Exit Do
-                Catch ex As Exception
+                Catch ex As Exception When db.Connection.State <> ConnectionState.Open OrElse cData.IsConnectionError(ex)
                     Dim Retry As Boolean = False
                     If RaiseConnectionError Then OnCallerThread(Target, Context, True, Sub() RaiseEvent onConnectionRetry(ex, sSQL, Retry))
                     If Not Retry Then Throw
+                    ' The pool may hold more connections that the server has cut: the retry opens a new one.
+                    db.CloseConnection()
+                    FbConnection.ClearPool(db.Connection)
                 End Try
             Loop
-            Using cmd As New FbCommand(sSQL, db.Connection)
-                Using da As New FbDataAdapter(cmd)
-                    da.Fill(oDataset, 0, MaxRecords, TableName)
-                End Using
-            End Using
             OnCallerThread(Target, Context, False, Sub() RaiseEvent onDatasetReturn(oDataset))
         Catch ex As Exception
             OnCallerThread(Target, Context, False, Sub() RaiseEvent onDatabaseException(ex))

@@ -135,12 +135,13 @@ Public Class cData
         Loop
     End Function
 
-    Private Shared Function IsConnectionError(ByVal ex As Exception) As Boolean
+    ''' <summary>Whether ex tells of a connection that is lost or cannot be reached.</summary>
+    Public Shared Function IsConnectionError(ByVal ex As Exception) As Boolean
         If TypeOf ex Is System.Net.Sockets.SocketException OrElse TypeOf ex Is System.IO.IOException Then Return True
         Dim fbEx As FbException = TryCast(ex, FbException)
         ' 335544721 network error, 335544726 error reading from the connection,
-        ' 335544727 error writing to the connection, 335544741 connection lost.
-        If fbEx IsNot Nothing Then Return fbEx.ErrorCode = 335544721 OrElse fbEx.ErrorCode = 335544726 OrElse fbEx.ErrorCode = 335544727 OrElse fbEx.ErrorCode = 335544741 OrElse TypeOf fbEx.InnerException Is System.Net.Sockets.SocketException OrElse TypeOf fbEx.InnerException Is System.IO.IOException
+        ' 335544727 error writing to the connection, 335544741 connection lost, 335544856 connection shutdown.
+        If fbEx IsNot Nothing Then Return fbEx.ErrorCode = 335544856 OrElse fbEx.ErrorCode = 335544721 OrElse fbEx.ErrorCode = 335544726 OrElse fbEx.ErrorCode = 335544727 OrElse fbEx.ErrorCode = 335544741 OrElse TypeOf fbEx.InnerException Is System.Net.Sockets.SocketException OrElse TypeOf fbEx.InnerException Is System.IO.IOException
         Return False
     End Function
 End Class

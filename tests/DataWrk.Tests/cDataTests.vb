@@ -42,4 +42,19 @@ Public Class cDataTests
         Assert.ThrowsAny(Of Exception)(Function() lost.GetDataSet("SELECT ID FROM FARMAKA"))
         Assert.Equal(2, raised)
     End Sub
+
+    <Fact>
+    Public Sub QueryOnACutConnectionAsksAndRetryReconnects()
+        Dim cs As String = TestDb.Create("datawrk").Replace("Pooling=false", "Pooling=true")
+        Dim cut As New cData(cs)
+        cut.ExecuteSQL("INSERT INTO FARMAKA (ID) VALUES (1)")
+        TestDb.CutAttachments(cs)
+        Dim raised As Integer = 0
+        AddHandler cut.onConnectionError, Sub(ex As Exception, sSQL As String, ByRef Retry As Boolean)
+                                              raised += 1
+                                              Retry = raised < 3
+                                          End Sub
+        Assert.Equal(1, cut.GetDataSet("SELECT ID FROM FARMAKA").Tables(0).Rows.Count)
+        Assert.Equal(1, raised)
+    End Sub
 End Class

@@ -57,4 +57,30 @@ Public Class cAsyncDataReceiverTests
             Assert.False(returned)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub QueryOnACutConnectionAsksAndRetryReturnsTheRows()
+        Dim cs As String = TestDb.Create("async").Replace("Pooling=false", "Pooling=true")
+        Dim db As New cData(cs)
+        db.ExecuteSQL("INSERT INTO APPOINTMENT_LABELS (ID, NAME, COLOR) VALUES (1, 'Urgent', 255)")
+        Using frm As New Form
+            Dim h As IntPtr = frm.Handle
+            Dim receiver As New cAsyncDataReceiver With {.objDB = db, .Ctl = frm}
+            Dim asked As Integer = 0
+            Dim returned As DataSet = Nothing
+            AddHandler receiver.onConnectionRetry, Sub(ex As Exception, sSQL As String, ByRef Retry As Boolean)
+                                                       asked += 1
+                                                       Retry = asked < 3
+                                                   End Sub
+            AddHandler receiver.onDatasetReturn, Sub(ds As DataSet) returned = ds
+            receiver.GetDatasetInNewThread("SELECT ID FROM APPOINTMENT_LABELS", New DataSet, "LABELS", True, 0, True)
+            TestDb.CutAttachments(cs)
+            returned = Nothing
+            receiver.GetDatasetInNewThread("SELECT ID FROM APPOINTMENT_LABELS", New DataSet, "LABELS")
+            WaitFor(Function() returned IsNot Nothing)
+
+            Assert.Equal(1, asked)
+            Assert.Equal(1, returned.Tables("LABELS").Rows.Count)
+        End Using
+    End Sub
 End Class
