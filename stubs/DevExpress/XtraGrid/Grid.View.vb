@@ -1278,7 +1278,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Private Sub Grid_CellClick(sender As Object, e As DataGridViewCellEventArgs)
-            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then ShowEditor()
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            ' A click on the row that was current under the filter row changes no cell: focus it here.
+            If m_focusFilter Then
+                m_focusFilter = False
+                CheckFocus()
+            End If
+            ShowEditor()
         End Sub
 
         Private Sub Grid_Click(sender As Object, e As EventArgs)
