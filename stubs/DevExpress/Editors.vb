@@ -565,6 +565,11 @@ Namespace DevExpress.XtraEditors
                 If DataSource Is Nothing Then SelectedItem = value Else MyBase.SelectedValue = value
             End Set
         End Property
+        ''' <summary>A filled list has an item selected: the first, when it is shown with none.</summary>
+        Protected Overrides Sub OnVisibleChanged(e As EventArgs)
+            MyBase.OnVisibleChanged(e)
+            If Visible AndAlso SelectedIndex < 0 AndAlso Items.Count > 0 Then SelectedIndex = 0
+        End Sub
     End Class
 
     Public Class ListBoxDrawItemEventArgs
