@@ -615,9 +615,11 @@ Namespace DevExpress.XtraEditors
             End If
         End Sub
 
-        ''' <summary>A radio item stays checked when clicked again.</summary>
+        ''' <summary>A click asks EditValueChanging with the new value while Checked still holds the old one;
+        ''' a radio item stays checked when clicked again.</summary>
         Protected Overrides Sub OnClick(e As EventArgs)
-            AutoCheck = Not (Properties.RadioGroupIndex >= 0 AndAlso Checked) AndAlso Not Properties.ReadOnly
+            If Not (Properties.RadioGroupIndex >= 0 AndAlso Checked) AndAlso Not Properties.ReadOnly Then core.SetValue(If(Checked, Properties.ValueUnchecked, Properties.ValueChecked), False)
+            AutoCheck = False
             MyBase.OnClick(e)
             AutoCheck = True
         End Sub
