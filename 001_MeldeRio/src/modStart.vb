@@ -10,6 +10,8 @@ Module modStart
     Public Sub Main()
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
+        ' An error a window leaves unhandled is shown; Mono's default would end the program.
+        AddHandler Application.ThreadException, Sub(s, e) PubObjErr.ShowBadError(e.Exception, "")
         If StartUp() Then Application.Run(PubFrmMain)
     End Sub
 

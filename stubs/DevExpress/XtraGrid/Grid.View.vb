@@ -1253,7 +1253,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If col Is Nothing Then Return
             Dim h = e.RowIndex
             Dim value = GetRowCellValue(h, col)
-            Dim app As New AppearanceObject()
+            Dim app As New AppearanceObject() With {.Font = e.CellStyle.Font}
             If OptionsView.EnableAppearanceEvenRow AndAlso h Mod 2 = 1 Then app.BackColor = PaintAppearance.EvenRow.BackColor
             RaiseEvent RowStyle(Me, New RowStyleEventArgs(h, app))
             app.Combine(col.AppearanceCell)
