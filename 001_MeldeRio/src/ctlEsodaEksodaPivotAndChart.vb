@@ -1,4 +1,3 @@
-Imports System.Drawing.Printing
 Imports MainWrk
 
 ''' <summary>
@@ -87,14 +86,19 @@ Public Class ctlEsodaEksodaPivotAndChart
         End Using
     End Sub
 
-    ''' <summary>The pivot's print button prints the chart, in landscape, through a preview.</summary>
+    ''' <summary>The pivot's print button prints the chart, across an A4 page, through the print preview the reports use.</summary>
     Private Sub CtlEsodaEksodaPivot1_PrintChartClicked() Handles CtlEsodaEksodaPivot1.PrintChartClicked
         Try
-            Using doc As New PrintDocument, dlg As New PrintPreviewDialog
-                doc.DefaultPageSettings.Landscape = True
-                AddHandler doc.PrintPage, Sub(s, e) DrawChart(e.Graphics, e.MarginBounds)
-                dlg.Document = doc
-                dlg.ShowDialog(Me)
+            Using bmp As New Bitmap(1100, 700), rpt As New DevExpress.XtraReports.UI.XtraReport, frm As New DevExpress.XtraPrinting.Preview.PrintPreviewFormEx With {.Size = New Size(1000, 760)}
+                Using g As Graphics = Graphics.FromImage(bmp)
+                    DrawChart(g, New Rectangle(0, 0, bmp.Width, bmp.Height))
+                End Using
+                Dim band As New DevExpress.XtraReports.UI.DetailBand With {.HeightF = 430}
+                band.Controls.Add(New DevExpress.XtraReports.UI.XRPictureBox With {.Image = bmp, .Sizing = DevExpress.XtraPrinting.ImageSizeMode.ZoomImage, .SizeF = New SizeF(627, 430)})
+                rpt.Bands.Add(band)
+                rpt.CreateDocument()
+                frm.PrintingSystem = rpt.PrintingSystem
+                frm.ShowDialog(Me)
             End Using
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, "")

@@ -963,6 +963,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If m_focusNew Then
                 Dim c As Control = Nothing
                 If column IsNot Nothing AndAlso m_newEditors.TryGetValue(column, c) Then m_errorProvider.SetError(c, errorText)
+                LayoutBands()
             ElseIf IsDataRow(h) Then
                 If column Is Nothing Then
                     m_grid.Rows(h).ErrorText = errorText
@@ -982,6 +983,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             m_errors.Clear()
             m_errorProvider.Clear()
             If m_grid Is Nothing Then Return
+            LayoutBands()
             For Each r As DataGridViewRow In m_grid.Rows
                 r.ErrorText = ""
                 For Each c As DataGridViewCell In r.Cells
@@ -1076,7 +1078,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             For Each kv In editors
                 Dim r = If(kv.Key.DgvColumn Is Nothing, Rectangle.Empty, m_grid.GetColumnDisplayRectangle(kv.Key.DgvColumn.Index, False))
                 kv.Value.Visible = r.Width > 0
-                If r.Width > 0 Then kv.Value.SetBounds(r.X, y, r.Width, h)
+                ' An editor with an error leaves room in its column for the icon on its right.
+                If r.Width > 0 Then kv.Value.SetBounds(r.X, y, r.Width - If(m_errorProvider.GetError(kv.Value) = "", 0, m_errorProvider.Icon.Width + 4), h)
             Next
         End Sub
 
