@@ -382,6 +382,7 @@ Namespace DevExpress.XtraEditors
                                                                                                                                RaiseEvent DateTimeChanged(Me, EventArgs.Empty)
                                                                                                                            End Sub)
             Format = DateTimePickerFormat.Short
+            DatePickerMend.Attach(Me)
             ShowValue()
         End Sub
 
@@ -442,6 +443,82 @@ Namespace DevExpress.XtraEditors
             End If
             MyBase.OnKeyDown(e)
         End Sub
+    End Class
+
+    ''' <summary>
+    ''' Mends what Mono's date picker does differently: its drop-down calendar draws no days at the
+    ''' 8.25 pt default font; a typed separator does not move on to the next part of the date; while
+    ''' the calendar is down it takes every key and click, so Esc reaches the window instead of closing
+    ''' it, and the click that closes it is lost.
+    ''' </summary>
+    Friend Class DatePickerMend
+        Implements IMessageFilter
+        Private Const WM_KEYDOWN As Integer = &H100, WM_LBUTTONDOWN As Integer = &H201, WM_LBUTTONUP As Integer = &H202
+        Private ReadOnly picker As DateTimePicker
+        Private dropped As Boolean
+        ''' <summary>What the click that closed the calendar went on to, until its button comes up.</summary>
+        Private target As Control
+
+        Private Sub New(picker As DateTimePicker)
+            Me.picker = picker
+        End Sub
+
+        Public Shared Sub Attach(picker As DateTimePicker)
+            Dim m As New DatePickerMend(picker)
+            picker.CalendarFont = New Font(FontFamily.GenericSansSerif, 8.0F)
+            AddHandler picker.KeyPress, Sub(s, e) If Char.IsPunctuation(e.KeyChar) Then picker.WindowTarget.OnMessage(Message.Create(picker.Handle, WM_KEYDOWN, New IntPtr(Keys.Right), IntPtr.Zero))
+            AddHandler picker.DropDown, Sub()
+                                            m.dropped = True
+                                            Application.RemoveMessageFilter(m)
+                                            Application.AddMessageFilter(m)
+                                        End Sub
+            AddHandler picker.CloseUp, Sub() m.dropped = False
+        End Sub
+
+        Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+            Dim cal = TryCast(Control.FromHandle(m.HWnd), MonthCalendar)
+            If m.Msg = WM_KEYDOWN AndAlso dropped AndAlso CInt(m.WParam) = Keys.Escape Then
+                ' A click outside the calendar closes it (down and up, so that it lets the mouse go).
+                Dim outside = Message.Create(m.HWnd, WM_LBUTTONDOWN, New IntPtr(1), New IntPtr(&HFFFFFFFF))
+                cal?.WindowTarget.OnMessage(outside)
+                outside = Message.Create(m.HWnd, WM_LBUTTONUP, IntPtr.Zero, New IntPtr(&HFFFFFFFF))
+                cal?.WindowTarget.OnMessage(outside)
+                dropped = False
+                Return True
+            ElseIf m.Msg = WM_LBUTTONDOWN AndAlso dropped AndAlso cal IsNot Nothing AndAlso Not cal.RectangleToScreen(cal.ClientRectangle).Contains(Control.MousePosition) Then
+                cal.WindowTarget.OnMessage(m)
+                dropped = False
+                ' A click on the picker itself only closes the calendar.
+                target = ControlAt(Control.MousePosition)
+                If target Is picker Then target = Nothing
+                Return Forward(m)
+            ElseIf m.Msg = WM_LBUTTONUP AndAlso target IsNot Nothing Then
+                ' The button comes up where the calendar held the mouse: its place is taken afresh.
+                Forward(m)
+                target = Nothing
+                Return True
+            End If
+            If Not dropped AndAlso target Is Nothing Then Application.RemoveMessageFilter(Me)
+            Return False
+        End Function
+
+        ''' <summary>The innermost shown control of the picker's window under a point of the screen.</summary>
+        Private Function ControlAt(pt As Point) As Control
+            Dim c = picker.TopLevelControl
+            Do
+                Dim child = c?.GetChildAtPoint(c.PointToClient(pt), GetChildAtPointSkip.Invisible Or GetChildAtPointSkip.Disabled)
+                If child Is Nothing Then Return c
+                c = child
+            Loop
+        End Function
+
+        ''' <summary>Hands a mouse message to the target, at the same place of the screen.</summary>
+        Private Function Forward(m As Message) As Boolean
+            If target Is Nothing Then Return True
+            Dim p = target.PointToClient(Control.MousePosition)
+            target.WindowTarget.OnMessage(Message.Create(target.Handle, m.Msg, m.WParam, New IntPtr((p.Y << 16) Or (p.X And &HFFFF))))
+            Return True
+        End Function
     End Class
 
     ''' <summary>A time editor: Time and EditValue hold the Date whose TimeOfDay is shown.</summary>

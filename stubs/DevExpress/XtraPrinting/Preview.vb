@@ -134,6 +134,18 @@ Namespace DevExpress.XtraPrinting.Preview
             ShowCommands(Me, EventArgs.Empty)
         End Sub
 
+        ''' <summary>The period pickers of the report windows get the date editor's mends of Mono's picker.</summary>
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            MyBase.OnLoad(e)
+            MendPickers(Me)
+        End Sub
+
+        Private Shared Sub MendPickers(parent As Control)
+            For Each c As Control In parent.Controls
+                If TypeOf c Is DateTimePicker AndAlso Not TypeOf c Is DateEdit Then DatePickerMend.Attach(CType(c, DateTimePicker)) Else MendPickers(c)
+            Next
+        End Sub
+
         Private Function AddCommand(caption As String, command As Func(Of PrintingSystemCommand), action As Action) As BarButtonItem
             Dim item As New BarButtonItem(fPrintBarManager, caption)
             AddHandler item.ItemClick, Sub()
