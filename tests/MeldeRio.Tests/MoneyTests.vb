@@ -100,6 +100,14 @@ Public Class MoneyTests
         Assert.Equal(42, CInt(row("SERIAL_NUMBER")))
         Assert.Equal(CInt(modEnums.InvoiceStatus.IssuedInvoice), CInt(row("STATUS")))
         Assert.Equal(50D, CDec(row("GROSS_TOTAL_SUM")))
+
+        ' Voided, it is listed and painted with its status in bold.
+        AnsweringDialogs(Sub() OpenInvoice(CInt(row("ID"))).CtlInvoice.btnVoidInvoice.PerformClick())
+        WaitFor(Function() Not ctlList.LoadingData)
+        Assert.Equal(CInt(modEnums.InvoiceStatus.VoidedInvoice), CInt(ctlList.DsInvoices.INVOICES.Rows(0)("STATUS")))
+        Using bmp As New Bitmap(ctlList.GridCtlList.Width, ctlList.GridCtlList.Height)
+            ctlList.GridCtlList.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
+        End Using
         PubFrmMain.Dispose()
     End Sub
 
