@@ -478,7 +478,7 @@ Namespace DevExpress.XtraEditors
         Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
             Dim cal = TryCast(Control.FromHandle(m.HWnd), MonthCalendar)
             If m.Msg = WM_KEYDOWN AndAlso dropped AndAlso CInt(m.WParam) = Keys.Escape Then
-                ' A click outside the calendar closes it (down and up, so that it lets the mouse go).
+                ' Esc: a click outside the calendar closes it (down and up, so that it lets the mouse go).
                 Dim outside = Message.Create(m.HWnd, WM_LBUTTONDOWN, New IntPtr(1), New IntPtr(&HFFFFFFFF))
                 cal?.WindowTarget.OnMessage(outside)
                 outside = Message.Create(m.HWnd, WM_LBUTTONUP, IntPtr.Zero, New IntPtr(&HFFFFFFFF))
