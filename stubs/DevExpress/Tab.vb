@@ -172,7 +172,10 @@ Namespace DevExpress.XtraTabbedMdi
                 Dim tab = strip.Items.OfType(Of ToolStripButton)().FirstOrDefault(Function(x) x.Tag Is child)
                 If tab Is Nothing Then
                     tab = New ToolStripButton(child.Text) With {.Tag = child, .DisplayStyle = ToolStripItemDisplayStyle.Text}
-                    AddHandler tab.Click, Sub() child.Activate()
+                    AddHandler tab.Click, Sub()
+                                              child.Activate()
+                                              child.Focus()
+                                          End Sub
                     AddHandler child.TextChanged, Sub() tab.Text = child.Text
                     AddHandler child.FormClosed, Sub() m_parent.BeginInvoke(New MethodInvoker(Sub() SyncTabs(Nothing, EventArgs.Empty)))
                     strip.Items.Add(tab)
