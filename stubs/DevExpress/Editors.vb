@@ -423,11 +423,16 @@ Namespace DevExpress.XtraEditors
             Next
             For Each eb In Properties.Buttons
                 If Not eb.Visible Then Continue For
-                Dim b As New Button With {.Tag = eb, .Enabled = eb.Enabled, .Margin = Padding.Empty, .Image = eb.Image,
-                    .Text = If(eb.Image IsNot Nothing, "", ButtonText(eb)), .Width = If(eb.Width > 0, eb.Width, 22), .Height = Math.Max(ClientSize.Height, 16),
+                ' A blank placeholder image (1x1) shows the kind's sign; the negative padding lets Mono draw
+                ' the sign in a button lower than 22 px (it draws text 4 px inside, and none that doesn't fit).
+                Dim b As New Button With {.Tag = eb, .Enabled = eb.Enabled, .Margin = Padding.Empty, .Image = eb.Image, .Padding = New Padding(-4),
+                    .Text = If(eb.Image IsNot Nothing AndAlso eb.Image.Width > 1, "", ButtonText(eb)), .Width = If(eb.Width > 0, eb.Width, 22), .Height = Math.Max(ClientSize.Height, 16),
                     .FlatStyle = FlatStyle.Flat, .TabStop = False, .Cursor = Cursors.Default}
                 b.FlatAppearance.BorderSize = 0
-                AddHandler b.Click, Sub(s, e) PerformButtonPress(CType(CType(s, Control).Tag, EditorButton))
+                ' Pressed on the mouse down; the click then reaches the editor's MouseClick at the button's place
+                ' (a window the press opens takes the mouse up, and with it the click).
+                AddHandler b.MouseDown, Sub(s, e) If e.Button = MouseButtons.Left Then PerformButtonPress(CType(CType(s, Control).Tag, EditorButton))
+                AddHandler b.MouseClick, Sub(s, e) OnMouseClick(New MouseEventArgs(e.Button, e.Clicks, e.X + CType(s, Control).Left + buttonPanel.Left, e.Y + CType(s, Control).Top + buttonPanel.Top, e.Delta))
                 If Not String.IsNullOrEmpty(eb.ToolTip) Then tips.SetToolTip(b, eb.ToolTip)
                 buttonPanel.Controls.Add(b)
             Next
@@ -438,7 +443,7 @@ Namespace DevExpress.XtraEditors
 
         Private Shared Function ButtonText(eb As EditorButton) As String
             Select Case eb.Kind
-                Case ButtonPredefines.Glyph : Return eb.Caption
+                Case ButtonPredefines.Glyph : Return If(eb.Caption = "", "...", eb.Caption)
                 Case ButtonPredefines.Delete, ButtonPredefines.Close, ButtonPredefines.Clear : Return "X"
                 Case ButtonPredefines.Plus : Return "+"
                 Case ButtonPredefines.Minus : Return "-"
