@@ -527,20 +527,25 @@ Namespace DevExpress.XtraScheduler
             Return AppointmentResourceIdCollection.SameId(a.Id, b.Id)
         End Function
 
-        ''' <summary>The appointments that touch the day and belong to the column's resource.</summary>
+        ''' <summary>Whether the appointment has no resource: it then shows in every resource's column.</summary>
+        Private Shared Function HasNoResource(a As Appointment) As Boolean
+            Return Not a.ResourceIds.Any(Function(i) i IsNot Nothing AndAlso Not TypeOf i Is Native.EmptyResource)
+        End Function
+
+        ''' <summary>The appointments that touch the day and belong to the column's resource (or to none).</summary>
         Private Function AppointmentsOf(day As Date, r As Resource, shown As List(Of Appointment)) As List(Of Appointment)
             Dim d1 = day.AddDays(1)
             Return shown.Where(Function(a) a.Start < d1 AndAlso (a.End > day OrElse (a.End <= a.Start AndAlso a.Start >= day)) AndAlso
-                                   (r Is Nothing OrElse a.ResourceIds.HasId(r.Id))).OrderBy(Function(a) a.Start).ThenByDescending(Function(a) a.End).ToList()
+                                   (r Is Nothing OrElse a.ResourceIds.HasId(r.Id) OrElse HasNoResource(a))).OrderBy(Function(a) a.Start).ThenByDescending(Function(a) a.End).ToList()
         End Function
 
-        ''' <summary>The appointments of the storage in the visible interval (and of a shown resource, when grouped).</summary>
+        ''' <summary>The appointments of the storage in the visible interval (and of a shown resource or none, when grouped).</summary>
         Private Function ShownAppointments() As List(Of Appointment)
             If m_Storage Is Nothing Then Return New List(Of Appointment)
             Dim vis = VisibleInterval()
             Dim list = m_Storage.Appointments.Where(Function(a) a.Start < vis.End AndAlso (a.End > vis.Start OrElse a.Start >= vis.Start)).ToList()
             Dim res = GroupResources()
-            If res(0) IsNot Nothing Then list = list.Where(Function(a) res.Any(Function(r) a.ResourceIds.HasId(r.Id))).ToList()
+            If res(0) IsNot Nothing Then list = list.Where(Function(a) HasNoResource(a) OrElse res.Any(Function(r) a.ResourceIds.HasId(r.Id))).ToList()
             Return list
         End Function
 
