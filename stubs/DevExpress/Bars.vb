@@ -151,6 +151,16 @@ Namespace DevExpress.XtraBars
             MyBase.Add(link)
             Return link
         End Function
+        ''' <summary>Called after a link is added or removed.</summary>
+        Friend Changed As Action
+        Protected Overrides Sub InsertItem(index As Integer, item As BarItemLink)
+            MyBase.InsertItem(index, item)
+            If Changed IsNot Nothing Then Changed()
+        End Sub
+        Protected Overrides Sub RemoveItem(index As Integer)
+            MyBase.RemoveItem(index)
+            If Changed IsNot Nothing Then Changed()
+        End Sub
     End Class
 
     ''' <summary>A link as the Designer describes it.</summary>
@@ -565,10 +575,19 @@ Namespace DevExpress.XtraBars
 
         Public Sub New()
             LinksPersistInfo = New LinksInfo(ItemLinks)
+            ItemLinks.Changed = AddressOf ShowLinks
         End Sub
         Public Sub New(manager As BarManager)
             Me.New()
             Me.Manager = manager
+        End Sub
+        ''' <summary>Once the bar is built, shows its links again (links added or removed while the program runs).</summary>
+        Private Sub ShowLinks()
+            If Strip Is Nothing Then Return
+            Dim old = Strip.Items.Cast(Of ToolStripItem)().ToList()
+            Strip.Items.Clear()
+            old.ForEach(Sub(v) v.Dispose())
+            BarManager.AddViews(Strip.Items, ItemLinks, False)
         End Sub
         Public Sub New(manager As BarManager, name As String)
             Me.New(manager)
