@@ -36,6 +36,7 @@ Public Class AppointmentsTests
         Start("apptbook")
         Try
             PubObjDB.ExecuteSQL("INSERT INTO APPOINTMENT_LABELS (NAME, COLOR) VALUES ('Surgery', 255)")
+            PubObjDB.ExecuteSQL("INSERT INTO PROVIDERS (ID, NAME, APPOINTMENTCOLOR, CHHIDE) VALUES (1, 'Dr Alpha', 16777215, 0)")
             Dim LabelID As Integer = CInt(PubObjDB.ExecuteScalar("SELECT ID FROM APPOINTMENT_LABELS"))
             Dim ctl As ctlAppointments = OpenBook()
             ctl.ReloadShedulerData(False)
@@ -52,6 +53,9 @@ Public Class AppointmentsTests
             Dim Row As DataRow = PubObjDB.GetDataSet("SELECT IDASTHENI, LABELID FROM ASTHENWNRANDEVOU").Tables(0).Rows(0)
             Assert.Equal(1, CInt(Row("IDASTHENI")))
             Assert.Equal(LabelID, CInt(Row("LABELID")))
+            ' The book groups by the provider; the appointment with none is shown (and printed) all the same.
+            Assert.Equal(1, ctl.SchedulerStorage1.Resources.Count)
+            Assert.Equal(1, CType(ctl.SchedulerControl1, DevExpress.XtraPrinting.IPrintable).GetPrintTable().Rows.Count)
 
             ' The deletion asks first; the answer is Yes.
             Dim Answer As New Timer With {.Interval = 300}

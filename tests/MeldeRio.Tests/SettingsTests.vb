@@ -131,6 +131,8 @@ Public Class SettingsTests
         PubFrmMain.Show()
         LoadBridgeButtons()
         Dim oButton As DevExpress.XtraBars.BarItem = PubFrmMain.BarManager1.Items.Cast(Of DevExpress.XtraBars.BarItem).Single(Function(i) i.Name = "Bridge")
+        ' The button is drawn on the main window's bar, where the user clicks it.
+        Assert.True(WaitFor(Function() oButton.Links(0).ScreenBounds.Width > 0, 5))
         oButton.PerformClick()
         Assert.True(WaitFor(Function() IO.File.Exists(sOut) AndAlso IO.File.ReadAllText(sOut).Trim = "Gefyras " & oAsthenis.ID, 10))
     End Sub
