@@ -138,11 +138,20 @@ Namespace DevExpress.XtraTabbedMdi
             strip.Items.Add(closer)
             m_parent.Controls.Add(strip)
             AddHandler m_parent.MdiChildActivate, AddressOf SyncTabs
+            AddHandler m_parent.EnabledChanged, AddressOf FocusActiveChild
             SyncTabs(Nothing, EventArgs.Empty)
+        End Sub
+
+        ''' <summary>Gives the active window the keyboard again when a modal dialog closes (Mono left it on
+        ''' the closed dialog, so Esc reached no window).</summary>
+        Private Sub FocusActiveChild(sender As Object, e As EventArgs)
+            Dim frm = CType(sender, Form)
+            If frm.Enabled Then frm.BeginInvoke(New MethodInvoker(Sub() If frm.ActiveMdiChild IsNot Nothing Then frm.ActiveMdiChild.Focus()))
         End Sub
 
         Private Sub Detach()
             RemoveHandler m_parent.MdiChildActivate, AddressOf SyncTabs
+            RemoveHandler m_parent.EnabledChanged, AddressOf FocusActiveChild
             If strip IsNot Nothing Then
                 m_parent.Controls.Remove(strip)
                 strip.Dispose()
@@ -172,10 +181,7 @@ Namespace DevExpress.XtraTabbedMdi
                 Dim tab = strip.Items.OfType(Of ToolStripButton)().FirstOrDefault(Function(x) x.Tag Is child)
                 If tab Is Nothing Then
                     tab = New ToolStripButton(child.Text) With {.Tag = child, .DisplayStyle = ToolStripItemDisplayStyle.Text}
-                    AddHandler tab.Click, Sub()
-                                              child.Activate()
-                                              child.Focus()
-                                          End Sub
+                    AddHandler tab.Click, Sub() child.Activate()
                     AddHandler child.TextChanged, Sub() tab.Text = child.Text
                     AddHandler child.FormClosed, Sub() m_parent.BeginInvoke(New MethodInvoker(Sub() SyncTabs(Nothing, EventArgs.Empty)))
                     strip.Items.Add(tab)
