@@ -40,6 +40,15 @@ Partial Public Class frmAsthenis
         LookUp.EditValue = Value
     End Sub
 
+    ''' <summary>The insurance funds (Lists > Insurance funds) after a "without selection" entry (ID 0).</summary>
+    Private Sub LoadcboAsfalistikoTameio()
+        cboAsfalistikoTameio.Properties.Items.Add(New cGeneralObject("0", rm.GetString("WITHOUT_SELECTION")))
+        For Each r As DataRow In PubObjDB.GetDataSet("SELECT ID, DESCRIPTION FROM ASFALISTIKATAMEIA ORDER BY DESCRIPTION").Tables(0).Rows
+            cboAsfalistikoTameio.Properties.Items.Add(New cGeneralObject(CStr(r("ID")), CStr(If(IsDBNull(r("DESCRIPTION")), "", r("DESCRIPTION")))))
+        Next
+        cboAsfalistikoTameio.SelectedIndex = 0
+    End Sub
+
     ''' <summary>Shows objAsthenis in the card's controls.</summary>
     Public Sub FillFormWithObjectData()
         Filling = True
@@ -54,6 +63,8 @@ Partial Public Class frmAsthenis
                 lblPerTil1.Text = .PerTil1 : lblPerTil2.Text = .PerTil2 : lblPerTil3.Text = .PerTil3 : lblPerTil4.Text = .PerTil4
                 txtGenisi.Text = .Genisi
                 txtTaftotita.Text = .Taftotita
+                txtAFM.Text = .AFM : txtAMKA.Text = .AMKA
+                SelectItemInCombo(.AsfalistikoTameioID, cboAsfalistikoTameio)
                 txtEmail.Text = .EMail
                 txtIstoselida.Text = .Istoselida
                 CtlPicPatient.picDocument.Image = If(.Photo Is Nothing, Nothing, Image.FromStream(New IO.MemoryStream(.Photo)))
@@ -82,6 +93,9 @@ Partial Public Class frmAsthenis
             .PerTil1 = lblPerTil1.Text : .PerTil2 = lblPerTil2.Text : .PerTil3 = lblPerTil3.Text : .PerTil4 = lblPerTil4.Text
             .Genisi = If(IsDate(txtGenisi.Text), CDate(txtGenisi.Text).ToShortDateString, "")
             .Taftotita = txtTaftotita.Text
+            .AFM = txtAFM.Text : .AMKA = txtAMKA.Text
+            Dim oTameio As cGeneralObject = TryCast(cboAsfalistikoTameio.SelectedItem, cGeneralObject)
+            .AsfalistikoTameioID = If(oTameio Is Nothing, 0, oTameio.GetIDAsInteger)
             .EMail = txtEmail.Text
             .Istoselida = txtIstoselida.Text
             .Photo = Nothing

@@ -33,6 +33,7 @@ Partial Class frmAsthenis
 
         LoadcboFylo()
         Call LoadProvidersInCombo(Me.cboTheraponIatros, False, False)
+        LoadcboAsfalistikoTameio()
 
         ofrmTitle = New MainWrk.cfrmWorks
 
@@ -126,6 +127,13 @@ Partial Class frmAsthenis
     Friend WithEvents lblTheraponIatros As System.Windows.Forms.Label
     Friend WithEvents cboTheraponIatros As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents CtlPicPatient As ctlPicEdit
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblAFM As System.Windows.Forms.Label
+    Friend WithEvents txtAFM As System.Windows.Forms.TextBox
+    Friend WithEvents lblAMKA As System.Windows.Forms.Label
+    Friend WithEvents txtAMKA As System.Windows.Forms.TextBox
+    Friend WithEvents lblAsfalistikoTameio As System.Windows.Forms.Label
+    Friend WithEvents cboAsfalistikoTameio As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents ChRecall As System.Windows.Forms.CheckBox
     Friend WithEvents lblRecall1 As System.Windows.Forms.Label
     Friend WithEvents NumRecallDays As System.Windows.Forms.NumericUpDown
@@ -210,6 +218,13 @@ Partial Class frmAsthenis
         Me.lblTheraponIatros = New System.Windows.Forms.Label()
         Me.cboTheraponIatros = New DevExpress.XtraEditors.ComboBoxEdit()
         Me.CtlPicPatient = New ctlPicEdit()
+        Me.GroupBox5 = New System.Windows.Forms.GroupBox()
+        Me.lblAFM = New System.Windows.Forms.Label()
+        Me.txtAFM = New System.Windows.Forms.TextBox()
+        Me.lblAMKA = New System.Windows.Forms.Label()
+        Me.txtAMKA = New System.Windows.Forms.TextBox()
+        Me.lblAsfalistikoTameio = New System.Windows.Forms.Label()
+        Me.cboAsfalistikoTameio = New DevExpress.XtraEditors.ComboBoxEdit()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.LookUpDieftinsi = New DevExpress.XtraEditors.LookUpEdit()
@@ -311,6 +326,7 @@ Partial Class frmAsthenis
         CType(Me.LookUpEpagelma.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LookUpSistisas.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.cboTheraponIatros.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboAsfalistikoTameio.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LookUpDieftinsi.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LookUpNomosPerioxi.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LookUpPoli.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -342,6 +358,7 @@ Partial Class frmAsthenis
         Me.GroupBox2.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
         Me.GroupBox4.SuspendLayout()
+        Me.GroupBox5.SuspendLayout()
         Me.SuspendLayout()
         '
         'TabControl1
@@ -363,6 +380,7 @@ Partial Class frmAsthenis
         '
         Me.TabPage1.Controls.Add(Me.GroupBox1)
         Me.TabPage1.Controls.Add(Me.CtlPicPatient)
+        Me.TabPage1.Controls.Add(Me.GroupBox5)
         Me.TabPage1.Controls.Add(Me.GroupBox2)
         Me.TabPage1.Controls.Add(Me.GroupBox3)
         Me.TabPage1.Controls.Add(Me.GroupBox4)
@@ -649,8 +667,67 @@ Partial Class frmAsthenis
         '
         Me.CtlPicPatient.Location = New System.Drawing.Point(516, 14)
         Me.CtlPicPatient.Name = "CtlPicPatient"
-        Me.CtlPicPatient.Size = New System.Drawing.Size(260, 284)
+        Me.CtlPicPatient.Size = New System.Drawing.Size(260, 180)
         Me.CtlPicPatient.TabIndex = 30
+        '
+        'GroupBox5
+        '
+        Me.GroupBox5.Controls.Add(Me.lblAFM)
+        Me.GroupBox5.Controls.Add(Me.txtAFM)
+        Me.GroupBox5.Controls.Add(Me.lblAMKA)
+        Me.GroupBox5.Controls.Add(Me.txtAMKA)
+        Me.GroupBox5.Controls.Add(Me.lblAsfalistikoTameio)
+        Me.GroupBox5.Controls.Add(Me.cboAsfalistikoTameio)
+        Me.GroupBox5.Location = New System.Drawing.Point(516, 194)
+        Me.GroupBox5.Name = "GroupBox5"
+        Me.GroupBox5.Size = New System.Drawing.Size(260, 104)
+        Me.GroupBox5.TabIndex = 30
+        '
+        'lblAFM
+        '
+        Me.lblAFM.Location = New System.Drawing.Point(10, 27)
+        Me.lblAFM.Name = "lblAFM"
+        Me.lblAFM.Size = New System.Drawing.Size(105, 13)
+        Me.lblAFM.TabIndex = 94
+        Me.lblAFM.Text = rm.GetString("AFM")
+        '
+        'txtAFM
+        '
+        Me.txtAFM.Location = New System.Drawing.Point(120, 24)
+        Me.txtAFM.Name = "txtAFM"
+        Me.txtAFM.Size = New System.Drawing.Size(130, 20)
+        Me.txtAFM.TabIndex = 95
+        '
+        'lblAMKA
+        '
+        Me.lblAMKA.Location = New System.Drawing.Point(10, 53)
+        Me.lblAMKA.Name = "lblAMKA"
+        Me.lblAMKA.Size = New System.Drawing.Size(105, 13)
+        Me.lblAMKA.TabIndex = 96
+        Me.lblAMKA.Text = rm.GetString("AMKA")
+        '
+        'txtAMKA
+        '
+        Me.txtAMKA.Location = New System.Drawing.Point(120, 50)
+        Me.txtAMKA.Name = "txtAMKA"
+        Me.txtAMKA.Size = New System.Drawing.Size(130, 20)
+        Me.txtAMKA.TabIndex = 97
+        '
+        'lblAsfalistikoTameio
+        '
+        Me.lblAsfalistikoTameio.Location = New System.Drawing.Point(10, 79)
+        Me.lblAsfalistikoTameio.Name = "lblAsfalistikoTameio"
+        Me.lblAsfalistikoTameio.Size = New System.Drawing.Size(105, 13)
+        Me.lblAsfalistikoTameio.TabIndex = 98
+        Me.lblAsfalistikoTameio.Text = rm.GetString("ASFALISTIKO_TAMEIO")
+        '
+        'cboAsfalistikoTameio
+        '
+        Me.cboAsfalistikoTameio.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cboAsfalistikoTameio.Location = New System.Drawing.Point(120, 76)
+        Me.cboAsfalistikoTameio.Name = "cboAsfalistikoTameio"
+        Me.cboAsfalistikoTameio.Size = New System.Drawing.Size(130, 20)
+        Me.cboAsfalistikoTameio.TabIndex = 99
         '
         'GroupBox2
         '
@@ -1412,6 +1489,7 @@ Partial Class frmAsthenis
         CType(Me.LookUpPoli.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LookUpNomosPerioxi.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LookUpDieftinsi.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboAsfalistikoTameio.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.cboTheraponIatros.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LookUpSistisas.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LookUpEpagelma.Properties, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1431,10 +1509,12 @@ Partial Class frmAsthenis
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox3.ResumeLayout(False)
         Me.GroupBox4.ResumeLayout(False)
+        Me.GroupBox5.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.GroupBox2.PerformLayout()
         Me.GroupBox3.PerformLayout()
         Me.GroupBox4.PerformLayout()
+        Me.GroupBox5.PerformLayout()
         Me.ResumeLayout(False)
 
         'Handlers that the form's code names without a Handles clause
@@ -1490,6 +1570,9 @@ Partial Class frmAsthenis
         AddHandler Me.txtIstoselida.TextChanged, AddressOf Me._DataChanged_
         AddHandler Me.cboFylo.SelectedIndexChanged, AddressOf Me._DataChanged_
         AddHandler Me.cboTheraponIatros.EditValueChanged, AddressOf Me._DataChanged_
+        AddHandler Me.txtAFM.TextChanged, AddressOf Me._DataChanged_
+        AddHandler Me.txtAMKA.TextChanged, AddressOf Me._DataChanged_
+        AddHandler Me.cboAsfalistikoTameio.EditValueChanged, AddressOf Me._DataChanged_
         AddHandler Me.ChRecall.CheckedChanged, AddressOf Me._DataChanged_
         AddHandler Me.NumRecallDays.ValueChanged, AddressOf Me._DataChanged_
         AddHandler Me.chPaymentRecall.CheckedChanged, AddressOf Me._DataChanged_

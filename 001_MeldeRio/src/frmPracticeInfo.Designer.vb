@@ -37,6 +37,8 @@ Partial Class frmPracticeInfo
         Me.txtEMail = New DevExpress.XtraEditors.TextEdit()
         Me.lblIstoselida = New DevExpress.XtraEditors.LabelControl()
         Me.txtIstoselida = New DevExpress.XtraEditors.TextEdit()
+        Me.lblAFM = New DevExpress.XtraEditors.LabelControl()
+        Me.txtAFM = New DevExpress.XtraEditors.TextEdit()
         Me.lblAlla = New DevExpress.XtraEditors.LabelControl()
         Me.txtAlla = New DevExpress.XtraEditors.MemoEdit()
         Me.btnSave = New DevExpress.XtraEditors.SimpleButton()
@@ -178,42 +180,57 @@ Partial Class frmPracticeInfo
         Me.txtIstoselida.Size = New System.Drawing.Size(300, 20)
         Me.txtIstoselida.TabIndex = 17
         '
+        'lblAFM
+        '
+        Me.lblAFM.Location = New System.Drawing.Point(12, 267)
+        Me.lblAFM.Name = "lblAFM"
+        Me.lblAFM.Size = New System.Drawing.Size(110, 13)
+        Me.lblAFM.TabIndex = 18
+        Me.lblAFM.Text = rm.GetString("AFM")
+        '
+        'txtAFM
+        '
+        Me.txtAFM.Location = New System.Drawing.Point(130, 264)
+        Me.txtAFM.Name = "txtAFM"
+        Me.txtAFM.Size = New System.Drawing.Size(300, 20)
+        Me.txtAFM.TabIndex = 19
+        '
         'lblAlla
         '
-        Me.lblAlla.Location = New System.Drawing.Point(12, 267)
+        Me.lblAlla.Location = New System.Drawing.Point(12, 295)
         Me.lblAlla.Name = "lblAlla"
         Me.lblAlla.Size = New System.Drawing.Size(110, 13)
-        Me.lblAlla.TabIndex = 18
+        Me.lblAlla.TabIndex = 20
         Me.lblAlla.Text = "Other"
         '
         'txtAlla
         '
-        Me.txtAlla.Location = New System.Drawing.Point(130, 264)
+        Me.txtAlla.Location = New System.Drawing.Point(130, 292)
         Me.txtAlla.Name = "txtAlla"
         Me.txtAlla.Size = New System.Drawing.Size(300, 60)
-        Me.txtAlla.TabIndex = 19
+        Me.txtAlla.TabIndex = 21
         '
         'btnSave
         '
-        Me.btnSave.Location = New System.Drawing.Point(259, 337)
+        Me.btnSave.Location = New System.Drawing.Point(259, 365)
         Me.btnSave.Name = "btnSave"
         Me.btnSave.Size = New System.Drawing.Size(80, 25)
-        Me.btnSave.TabIndex = 20
+        Me.btnSave.TabIndex = 22
         Me.btnSave.Text = "Save"
         '
         'btnClose
         '
-        Me.btnClose.Location = New System.Drawing.Point(350, 337)
+        Me.btnClose.Location = New System.Drawing.Point(350, 365)
         Me.btnClose.Name = "btnClose"
         Me.btnClose.Size = New System.Drawing.Size(80, 25)
-        Me.btnClose.TabIndex = 21
+        Me.btnClose.TabIndex = 23
         Me.btnClose.Text = "Close"
         '
         'frmPracticeInfo
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(445, 372)
+        Me.ClientSize = New System.Drawing.Size(445, 400)
         Me.Controls.Add(Me.lblOnoma)
         Me.Controls.Add(Me.txtOnoma)
         Me.Controls.Add(Me.lblEponimo)
@@ -232,6 +249,8 @@ Partial Class frmPracticeInfo
         Me.Controls.Add(Me.txtEMail)
         Me.Controls.Add(Me.lblIstoselida)
         Me.Controls.Add(Me.txtIstoselida)
+        Me.Controls.Add(Me.lblAFM)
+        Me.Controls.Add(Me.txtAFM)
         Me.Controls.Add(Me.lblAlla)
         Me.Controls.Add(Me.txtAlla)
         Me.Controls.Add(Me.btnSave)
@@ -262,6 +281,8 @@ Partial Class frmPracticeInfo
     Friend WithEvents txtEMail As DevExpress.XtraEditors.TextEdit
     Friend WithEvents lblIstoselida As DevExpress.XtraEditors.LabelControl
     Friend WithEvents txtIstoselida As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblAFM As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtAFM As DevExpress.XtraEditors.TextEdit
     Friend WithEvents lblAlla As DevExpress.XtraEditors.LabelControl
     Friend WithEvents txtAlla As DevExpress.XtraEditors.MemoEdit
     Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton

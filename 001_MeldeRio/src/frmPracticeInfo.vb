@@ -20,13 +20,14 @@ Public Class frmPracticeInfo
             txtTK.Text = .TK
             txtEMail.Text = .EMail
             txtIstoselida.Text = .Istoselida
+            txtAFM.Text = .AFM
             txtAlla.Text = .Alla
         End With
         mblnLoading = False
         btnSave.Enabled = False
     End Sub
 
-    Private Sub DataChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOnoma.TextChanged, txtEponimo.TextChanged, txtEidikotita.TextChanged, txtDieftinsi.TextChanged, txtNomosPerioxi.TextChanged, txtPoli.TextChanged, txtTK.TextChanged, txtEMail.TextChanged, txtIstoselida.TextChanged, txtAlla.TextChanged
+    Private Sub DataChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOnoma.TextChanged, txtEponimo.TextChanged, txtEidikotita.TextChanged, txtDieftinsi.TextChanged, txtNomosPerioxi.TextChanged, txtPoli.TextChanged, txtTK.TextChanged, txtEMail.TextChanged, txtIstoselida.TextChanged, txtAFM.TextChanged, txtAlla.TextChanged
         If Not mblnLoading Then btnSave.Enabled = True
     End Sub
 
@@ -44,6 +45,7 @@ Public Class frmPracticeInfo
                 .TK = txtTK.Text
                 .EMail = txtEMail.Text
                 .Istoselida = txtIstoselida.Text
+                .AFM = txtAFM.Text
                 .Alla = txtAlla.Text
                 .ApothikefsiStoixeiwn()
             End With

@@ -151,4 +151,20 @@ Public Class PatientsTests
         Saved.LipsiStixeiwn("1")
         Assert.Equal(40, Image.FromStream(New IO.MemoryStream(Saved.Photo)).Width)
     End Sub
+
+    <Fact>
+    Public Sub TheVATNumberAMKAAndInsuranceFundOnTheCardAreKeptWithTheRecord()
+        OpenList("patafm")
+        PubObjDB.ExecuteSQL("INSERT INTO ASFALISTIKATAMEIA (DESCRIPTION) VALUES ('EFKA')")
+        LoadPatient("1", True, False, Nothing)
+        Dim frm As frmAsthenis = GetfrmAsthenisIfLoaded("1")
+        frm.txtAFM.Text = "123456789"
+        frm.txtAMKA.Text = "01017012345"
+        frm.cboAsfalistikoTameio.SelectedIndex = 1
+        frm.btnSave.PerformClick()
+        frm.Close()
+        LoadPatient("1", True, False, Nothing)
+        frm = GetfrmAsthenisIfLoaded("1")
+        Assert.Equal({"123456789", "01017012345", "EFKA"}, {frm.txtAFM.Text, frm.txtAMKA.Text, frm.cboAsfalistikoTameio.Text})
+    End Sub
 End Class

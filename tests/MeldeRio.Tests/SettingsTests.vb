@@ -102,6 +102,19 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub ThePracticesVATNumberIsReadBackByTheNextLoad()
+        StartProgram("practice")
+        PubFrmMain.Show()
+        PubFrmMain.menuClick(PubFrmMain.BarPlirofories_Iatriou.Name)
+        PubFrmPractice.txtAFM.Text = "123456789"
+        PubFrmPractice.btnSave.PerformClick()
+        PubFrmPractice.Close()
+        WaitFor(Function() PubFrmPractice Is Nothing, 5)
+        PubFrmMain.menuClick(PubFrmMain.BarPlirofories_Iatriou.Name)
+        Assert.Equal("123456789", PubFrmPractice.txtAFM.Text)
+    End Sub
+
+    <Fact>
     Public Sub SavedOptionsAreReadBackByTheNextLoad()
         StartProgram("options")
         PubFrmMain.Show()
