@@ -624,3 +624,10 @@ SET TERM ; ^
 
 /* The program reads this row and never inserts it */
 INSERT INTO PRACTICE_INFO (ID) VALUES (1);
+
+/* No screen makes series or payment methods: the plainest the receipt window needs (series
+   E_INVOICE_TYPE 0 receipt, 1 sales invoice; payment methods' myDATA types 3 cash, 7 card) */
+INSERT INTO SERIES (NAME, ABBREVIATION, E_INVOICE_TYPE, "DEFAULT") VALUES ('Receipts', 'R', 0, 1);
+INSERT INTO SERIES (NAME, ABBREVIATION, E_INVOICE_TYPE, "DEFAULT") VALUES ('Sales invoices', 'INV', 1, 0);
+INSERT INTO PAYMENT_METHODS (NAME, E_INVOICE_TYPE, "DEFAULT") VALUES ('Cash', 3, 1);
+INSERT INTO PAYMENT_METHODS (NAME, E_INVOICE_TYPE, "DEFAULT") VALUES ('Card', 7, 0);

@@ -8,7 +8,7 @@ Public Class cInvoiceTests
 
     ''' <summary>A draft of patient 1 in series 1 (last number 4) with two lines, 60 + 40.</summary>
     Private Function NewDraft() As cInvoice
-        db.ExecuteSQLArray({"INSERT INTO SERIES (ID, NAME, ABBREVIATION, SERIAL_NUMBER) VALUES (1, 'Receipts', 'R', 4)",
+        db.ExecuteSQLArray({"UPDATE OR INSERT INTO SERIES (ID, NAME, ABBREVIATION, SERIAL_NUMBER) VALUES (1, 'Receipts', 'R', 4)",
                             "INSERT INTO ASTHENEIS (ID, ONOMA) VALUES (1, 'P1')"})
         Dim objInvoice As New cInvoice With {.objDB = db, .SeriesID = 1, .SeriesAbbreviation = "R", .IssueDate = New Date(2026, 3, 1), .PatientID = 1}
         objInvoice.InvoiceLines.Add(New InvoiceLine With {.ItemDescription = "Filling", .Quantity = 1, .ItemNetPrice = 60})

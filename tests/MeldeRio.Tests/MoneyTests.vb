@@ -32,11 +32,10 @@ Public Class MoneyTests
         End Using
     End Sub
 
-    ''' <summary>Starts the program with a default series (last number 41), a payment method and a patient; opens the receipts list.</summary>
+    ''' <summary>Starts the program with a patient (schema.sql's default series at last number 41); opens the receipts list.</summary>
     Private Shared Function StartWithSeries(ByVal Name As String) As Integer
         StartProgram(Name)
-        PubObjDB.ExecuteSQL("INSERT INTO SERIES (NAME, ABBREVIATION, SERIAL_NUMBER, E_INVOICE_TYPE, ""DEFAULT"") VALUES ('Receipts', 'A', 41, 0, 1)")
-        PubObjDB.ExecuteSQL("INSERT INTO PAYMENT_METHODS (NAME, E_INVOICE_TYPE, ""DEFAULT"") VALUES ('Cash', 3, 1)")
+        PubObjDB.ExecuteSQL("UPDATE SERIES SET SERIAL_NUMBER = 41 WHERE ""DEFAULT"" = 1")
         PubObjDB.ExecuteSQL("INSERT INTO ASTHENEIS (EPONIMO, ONOMA) VALUES ('Papas', 'Nikos')")
         PubFrmMain.Show()
         LoadInvoiceList(PubFrmMain)
