@@ -249,9 +249,10 @@ Public Class ctlInvoice
             Return m_EpilegmenosAsthenis
         End Get
         Set(ByVal Value As cAsthenis)
-            ' Only Source.Other reloads the account balance. Callers using FromInvoiceObject pass
-            ' a patient that was already loaded with its balance.
-            If Value IsNot Nothing AndAlso intCaller = modEnums.Source.Other Then
+            ' Every source but FromInvoiceObject (a patient already loaded with his balance) reloads
+            ' the patient and his account balance: the picker and the patient record hand him back
+            ' without it.
+            If Value IsNot Nothing AndAlso intCaller <> modEnums.Source.FromInvoiceObject Then
                 Value.LoadPatientInfoWithAccountBalance(Value.ID)
             End If
 

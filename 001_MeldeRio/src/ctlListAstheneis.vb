@@ -503,6 +503,7 @@ Public Class ctlListAstheneis
             .Epagelma = GridViewListAstheneis.GetFocusedRowCellValue(colEPAGELMA)
             .Dieftinsi = GridViewListAstheneis.GetFocusedRowCellValue(colDIEFTINSI)
             .Poli = GridViewListAstheneis.GetFocusedRowCellValue(colPOLI)
+            .TK = ConvertDBNull(Of String)(GridViewListAstheneis.GetFocusedRowCellValue(colTK), "")
             .NomosPerioxi = GridViewListAstheneis.GetFocusedRowCellValue(colNOMOSPERIOXI)
             .AFM = GridViewListAstheneis.GetFocusedRowCellValue(colAFM)
             ' PAYMENT_REMIND is not a grid column, so it is read by field name. A null gives

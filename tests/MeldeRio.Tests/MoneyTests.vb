@@ -125,6 +125,24 @@ Public Class MoneyTests
     End Sub
 
     <Fact>
+    Public Sub APatientPickedForAReceiptShowsHisBalance()
+        Dim PatientID As Integer = StartWithSeries("money_pick")
+        PubObjDB.ExecuteSQL("UPDATE ASTHENEIS SET PATRONIMO = '', EPAGELMA = '', DIEFTINSI = '', POLI = '', NOMOSPERIOXI = '', AFM = ''")
+        PubObjDB.ExecuteSQL("INSERT INTO CHARGES (""HOST"", HOSTID, THEVALUE) VALUES (" & CInt(modEnums.Hosts.Asthenis) & ", " & PatientID & ", 80)")
+        Dim frm As New frmInvoice
+        frm.CtlInvoice.InitAsNewRecord(Nothing)
+        frm.Show()
+        Dim frmPicker As New frmListAstheneis With {.ICaller = frm.CtlInvoice}
+        frmPicker.CtlListAstheneis1.InitControl(modEnums.ListType.ListAstheneisForSelection)
+        frmPicker.Show()
+        WaitFor(Function() Not frmPicker.CtlListAstheneis1.LoadingData)
+        frmPicker.CtlListAstheneis1.SelectRowByPatientID(PatientID)
+        frmPicker.CtlListAstheneis1.btnEpilogi.PerformClick()
+        Assert.Equal(String.Format("{0:C}", 80D), frm.CtlInvoice.TextEditPatientBalance.Text)
+        PubFrmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub ADraftCanBeDeletedAnIssuedInvoiceCannot()
         Dim PatientID As Integer = StartWithSeries("money_delete")
         NewInvoice(PatientID).CtlInvoice.btnSave.PerformClick()
