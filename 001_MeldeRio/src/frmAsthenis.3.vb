@@ -129,6 +129,8 @@ Partial Public Class frmAsthenis
             DataSaved = True
             PubEpilegmenosAsthenis = objAsthenis
             UpdateFormTitle()
+            ' The open patient list (and the picker that copies it) shows the saved patient.
+            If PubFrmLstAstheneis IsNot Nothing Then PubFrmLstAstheneis.CtlListAstheneis1.LoadGridData(False)
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, rm.GetString("CANNOT_SAVE"))
         End Try
