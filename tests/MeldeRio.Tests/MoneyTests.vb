@@ -32,11 +32,10 @@ Public Class MoneyTests
         End Using
     End Sub
 
-    ''' <summary>Starts the program with a default series (last number 41), a payment method and a patient; opens the receipts list.</summary>
+    ''' <summary>Starts the program with a patient (schema.sql's default series at last number 41); opens the receipts list.</summary>
     Private Shared Function StartWithSeries(ByVal Name As String) As Integer
         StartProgram(Name)
-        PubObjDB.ExecuteSQL("INSERT INTO SERIES (NAME, ABBREVIATION, SERIAL_NUMBER, E_INVOICE_TYPE, ""DEFAULT"") VALUES ('Receipts', 'A', 41, 0, 1)")
-        PubObjDB.ExecuteSQL("INSERT INTO PAYMENT_METHODS (NAME, E_INVOICE_TYPE, ""DEFAULT"") VALUES ('Cash', 3, 1)")
+        PubObjDB.ExecuteSQL("UPDATE SERIES SET SERIAL_NUMBER = 41 WHERE ""DEFAULT"" = 1")
         PubObjDB.ExecuteSQL("INSERT INTO ASTHENEIS (EPONIMO, ONOMA) VALUES ('Papas', 'Nikos')")
         PubFrmMain.Show()
         LoadInvoiceList(PubFrmMain)
@@ -130,6 +129,24 @@ Public Class MoneyTests
             Assert.Equal(CInt(modEnums.InvoiceStatus.VoidedInvoice), CInt(row("STATUS")))
             Assert.False(IsDBNull(row("EINVOICE_CANCELATION_MARK")))
         End Using
+        PubFrmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub APatientPickedForAReceiptShowsHisBalance()
+        Dim PatientID As Integer = StartWithSeries("money_pick")
+        PubObjDB.ExecuteSQL("UPDATE ASTHENEIS SET PATRONIMO = '', EPAGELMA = '', DIEFTINSI = '', POLI = '', NOMOSPERIOXI = '', AFM = ''")
+        PubObjDB.ExecuteSQL("INSERT INTO CHARGES (""HOST"", HOSTID, THEVALUE) VALUES (" & CInt(modEnums.Hosts.Asthenis) & ", " & PatientID & ", 80)")
+        Dim frm As New frmInvoice
+        frm.CtlInvoice.InitAsNewRecord(Nothing)
+        frm.Show()
+        Dim frmPicker As New frmListAstheneis With {.ICaller = frm.CtlInvoice}
+        frmPicker.CtlListAstheneis1.InitControl(modEnums.ListType.ListAstheneisForSelection)
+        frmPicker.Show()
+        WaitFor(Function() Not frmPicker.CtlListAstheneis1.LoadingData)
+        frmPicker.CtlListAstheneis1.SelectRowByPatientID(PatientID)
+        frmPicker.CtlListAstheneis1.btnEpilogi.PerformClick()
+        Assert.Equal(String.Format("{0:C}", 80D), frm.CtlInvoice.TextEditPatientBalance.Text)
         PubFrmMain.Dispose()
     End Sub
 
