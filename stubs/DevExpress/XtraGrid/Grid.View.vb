@@ -23,6 +23,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private m_initCount As Integer
         Private m_lastFocus As Integer = GridControl.InvalidRowHandle
         Private m_lastCount As Integer = -1
+        Private m_countList As IBindingList
         Private m_focusNew, m_focusFilter As Boolean
         Private m_focusedColumn As GridColumn
         ' The new-item row's values, and whether it has been started (InitNewRow raised).
@@ -258,6 +259,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ''' <summary>Called once the grid has (re)bound its rows.</summary>
         Friend Sub OnDataBound()
+            Dim list = TryCast(m_grid.BoundList, IBindingList)
+            If list IsNot m_countList Then
+                If m_countList IsNot Nothing Then RemoveHandler m_countList.ListChanged, AddressOf List_ListChanged
+                m_countList = list
+                If list IsNot Nothing Then AddHandler list.ListChanged, AddressOf List_ListChanged
+            End If
             ApplySort()
             BuildBands()
             AfterRowsChanged()
@@ -277,11 +284,20 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private Sub AfterRowsChanged()
             If m_grid Is Nothing OrElse m_grid.IsUpdateLocked OrElse m_building Then Return
             RefreshSummaries()
-            If RowCount <> m_lastCount Then
-                m_lastCount = RowCount
-                RaiseEvent RowCountChanged(Me, EventArgs.Empty)
-            End If
+            CheckRowCount()
             CheckFocus()
+        End Sub
+
+        ''' <summary>Mono's grid adds the row of an added item without RowsAdded: the count is checked at once, as the rows change.</summary>
+        Private Sub List_ListChanged(sender As Object, e As ListChangedEventArgs)
+            CheckRowCount()
+        End Sub
+
+        ''' <summary>Raises RowCountChanged when the number of rows is another one.</summary>
+        Private Sub CheckRowCount()
+            If m_grid Is Nothing OrElse m_grid.IsUpdateLocked OrElse m_building OrElse RowCount = m_lastCount Then Return
+            m_lastCount = RowCount
+            RaiseEvent RowCountChanged(Me, EventArgs.Empty)
         End Sub
 
         ''' <summary>Repaints the rows from the data and works out the totals again.</summary>
