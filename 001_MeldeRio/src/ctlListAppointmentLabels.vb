@@ -76,7 +76,7 @@ Public Class ctlListAppointmentLabels
     ''' <summary>A label needs a name.</summary>
     Private Sub GridViewListAptLabels_ValidateRow(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.ValidateRowEventArgs) Handles GridViewListAptLabels.ValidateRow
         If IsGridColumnNullOrEmpty(GridViewListAptLabels, e.RowHandle, colNAME) Then
-            GridViewListAptLabels.SetColumnError(colNAME, rm.GetString("PLEASE_FILL_IN_FIELD") & vbCrLf & rm.GetString("PRESS_ESC_TO_CANCEL_ENTRY"))
+            GridViewListAptLabels.SetColumnError(colNAME, String.Format(rm.GetString("PLEASE_FILL_IN_FIELD"), colNAME.Caption) & vbCrLf & rm.GetString("PRESS_ESC_TO_CANCEL_ENTRY"))
             e.Valid = False
             Beep()
         Else

@@ -132,7 +132,7 @@ Public Class ctlPicEdit
             If AcceptOnlyImages Then
                 dlg.Filter = "Images|*.jpg;*.jpeg;*.png;*.bmp;*.gif;*.tif;*.tiff"
             Else
-                dlg.Filter = rm.GetString("ALL_FILE_TYPES") & "|*.*"
+                dlg.Filter = rm.GetString("ALL_FILE_TYPES")
             End If
             If dlg.ShowDialog(Me) = DialogResult.OK Then InsertFilesFromStringArray(dlg.FileNames)
         End Using
@@ -223,7 +223,7 @@ Public Class ctlPicEdit
                 Else
                     arrBytes = GetFileBytes(sExtension)
                     If arrBytes Is Nothing Then Exit Sub
-                    dlg.Filter = rm.GetString("ALL_FILE_TYPES") & "|*" & sExtension
+                    dlg.Filter = "*" & sExtension & "|*" & sExtension
                     dlg.FileName &= sExtension
                 End If
                 If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub

@@ -73,7 +73,7 @@ Public Class ctlUserInfo
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
             If txtName.Text.Trim = "" Then
-                MessageBox.Show(rm.GetString("PLEASE_FILL_IN_FIELD"), rm.GetString("CANNOT_SAVE"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(String.Format(rm.GetString("PLEASE_FILL_IN_FIELD"), lblName.Text), rm.GetString("CANNOT_SAVE"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 txtName.Focus()
                 Exit Sub
             End If

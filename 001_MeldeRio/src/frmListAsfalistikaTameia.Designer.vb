@@ -29,7 +29,7 @@ Partial Class frmListAsfalistikaTameia
         '
         'GridList
         '
-        Me.GridList.AllowUserToAddRows = True
+        Me.GridList.AllowUserToAddRows = False
         Me.GridList.AllowUserToDeleteRows = True
         Me.GridList.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.GridList.Dock = System.Windows.Forms.DockStyle.Fill

@@ -14,14 +14,20 @@ Public Class frmListAsfalistikaTameia
         Dim oBuilder As New FbCommandBuilder(m_Adapter)
         m_Table = New DataTable("ASFALISTIKATAMEIA")
         m_Adapter.Fill(m_Table)
+        m_Table.Rows.Add()
         GridList.DataSource = m_Table
         GridList.Columns("ID").Visible = False
+        SetGridColumns(GridList)
+    End Sub
+
+    Private Sub GridList_CellBeginEdit(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs) Handles GridList.CellBeginEdit
+        AddBlankGridRow(GridList, e.RowIndex)
     End Sub
 
     ''' <summary>The record whose ID is given is made the current row (no change when absent).</summary>
     Public Sub SelectRowByID(ByVal ID As String)
         For Each oRow As DataGridViewRow In GridList.Rows
-            If Not oRow.IsNewRow AndAlso CStr(oRow.Cells("ID").Value) = ID Then
+            If Not IsDBNull(oRow.Cells("ID").Value) AndAlso CStr(oRow.Cells("ID").Value) = ID Then
                 GridList.CurrentCell = oRow.Cells(1)
                 Exit For
             End If
@@ -31,11 +37,11 @@ Public Class frmListAsfalistikaTameia
     ''' <summary>Writes the added, changed and deleted rows and reads the list again (new rows get their IDs).</summary>
     Private Function SaveChanges() As Boolean
         Try
-            GridList.EndEdit()
+            EndGridEdit(GridList)
             If m_Table.GetChanges() IsNot Nothing Then
                 m_Adapter.Update(m_Table)
-                LoadGridData()
             End If
+            LoadGridData()
             Return True
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, rm.GetString("CANNOT_SAVE"))
@@ -53,9 +59,10 @@ Public Class frmListAsfalistikaTameia
 
     Private Sub frmListAsfalistikaTameia_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Unsaved rows: Yes closes without them, No keeps the window open, as in the other windows.
-        GridList.EndEdit()
+        EndGridEdit(GridList)
         If m_Table Is Nothing OrElse m_Table.GetChanges() Is Nothing Then Exit Sub
         If MsgBox(rm.GetString("Q_SAVE_CLOSE_WINDOW"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, PubAppName) = MsgBoxResult.No Then e.Cancel = True
+        If e.Cancel Then m_Table.Rows.Add()
     End Sub
 
     Private Sub frmListAsfalistikaTameia_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

@@ -10,6 +10,7 @@ Public Class frmListFarmaka
         Dim sID As String = CurrentID()
         GridList.DataSource = PubObjDB.GetDataSet("SELECT ID, DESCRIPTION, DOSOLOGIA, SXOLIA FROM FARMAKA ORDER BY DESCRIPTION").Tables(0)
         GridList.Columns("ID").Visible = False
+        SetGridColumns(GridList)
         If sID Is Nothing Then Exit Sub
         For Each oRow As DataGridViewRow In GridList.Rows
             If CStr(oRow.Cells("ID").Value) = sID Then GridList.CurrentCell = oRow.Cells("DESCRIPTION")

@@ -31,7 +31,7 @@ Partial Class frmListPayees
         '
         'GridList
         '
-        Me.GridList.AllowUserToAddRows = True
+        Me.GridList.AllowUserToAddRows = False
         Me.GridList.AllowUserToDeleteRows = True
         Me.GridList.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.GridList.Dock = System.Windows.Forms.DockStyle.Fill
@@ -42,6 +42,7 @@ Partial Class frmListPayees
         '
         'GridPayments
         '
+        Me.GridPayments.AllowUserToAddRows = False
         Me.GridPayments.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.GridPayments.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.GridPayments.Location = New System.Drawing.Point(0, 250)

@@ -26,13 +26,19 @@ Public Class frmListPayees
         Dim oBuilder As New FbCommandBuilder(m_Adapter)
         m_Table = New DataTable(m_TableName)
         m_Adapter.Fill(m_Table)
+        m_Table.Rows.Add()
         GridList.DataSource = m_Table
         GridList.Columns("ID").Visible = False
+        SetGridColumns(GridList)
+    End Sub
+
+    Private Sub Grid_CellBeginEdit(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs) Handles GridList.CellBeginEdit, GridPayments.CellBeginEdit
+        AddBlankGridRow(CType(sender, DataGridView), e.RowIndex)
     End Sub
 
     ''' <summary>Reads the payments of the current row (none, and none to add, for a row not saved yet); unsaved payments are written first.</summary>
     Private Sub LoadPayments()
-        GridPayments.EndEdit()
+        EndGridEdit(GridPayments)
         If m_Payments IsNot Nothing AndAlso m_Payments.GetChanges() IsNot Nothing Then m_PaymentsAdapter.Update(m_Payments)
         Dim iHostID As Integer = -1
         Dim oRow As DataRowView = If(GridList.CurrentRow Is Nothing, Nothing, TryCast(GridList.CurrentRow.DataBoundItem, DataRowView))
@@ -44,10 +50,11 @@ Public Class frmListPayees
         m_PaymentsAdapter.Fill(m_Payments)
         m_Payments.Columns("HOSTID").DefaultValue = iHostID
         m_Payments.Columns("IMEROMINIAKATAXWRISIS").DefaultValue = Date.Today
+        If iHostID > 0 Then m_Payments.Rows.Add()
         GridPayments.DataSource = m_Payments
         GridPayments.Columns("ID").Visible = False
         GridPayments.Columns("HOSTID").Visible = False
-        GridPayments.AllowUserToAddRows = iHostID > 0
+        SetGridColumns(GridPayments)
     End Sub
 
     Private Sub GridList_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridList.SelectionChanged
@@ -61,7 +68,7 @@ Public Class frmListPayees
     ''' <summary>The record whose ID is given is made the current row (no change when absent).</summary>
     Public Sub SelectRowByID(ByVal ID As String)
         For Each oRow As DataGridViewRow In GridList.Rows
-            If Not oRow.IsNewRow AndAlso CStr(oRow.Cells("ID").Value) = ID Then
+            If Not IsDBNull(oRow.Cells("ID").Value) AndAlso CStr(oRow.Cells("ID").Value) = ID Then
                 GridList.CurrentCell = oRow.Cells(1)
                 Exit For
             End If
@@ -71,12 +78,12 @@ Public Class frmListPayees
     ''' <summary>Writes the added, changed and deleted rows and reads the list again (new rows get their IDs).</summary>
     Private Function SaveChanges() As Boolean
         Try
-            GridList.EndEdit()
+            EndGridEdit(GridList)
             LoadPayments()
             If m_Table.GetChanges() IsNot Nothing Then
                 m_Adapter.Update(m_Table)
-                LoadGridData()
             End If
+            LoadGridData()
             Return True
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, rm.GetString("CANNOT_SAVE"))
@@ -94,8 +101,8 @@ Public Class frmListPayees
 
     Private Sub frmListPayees_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Unsaved rows: Yes saves them (a failed save keeps the window open), No drops them.
-        GridList.EndEdit()
-        GridPayments.EndEdit()
+        EndGridEdit(GridList)
+        EndGridEdit(GridPayments)
         If m_Table Is Nothing OrElse (m_Table.GetChanges() Is Nothing AndAlso (m_Payments Is Nothing OrElse m_Payments.GetChanges() Is Nothing)) Then Exit Sub
         Select Case MessageBox.Show(rm.GetString("Q_SAVE_CLOSE_WINDOW"), PubAppName, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
             Case Windows.Forms.DialogResult.Yes
@@ -103,6 +110,7 @@ Public Class frmListPayees
             Case Windows.Forms.DialogResult.Cancel
                 e.Cancel = True
         End Select
+        If e.Cancel Then m_Table.Rows.Add() : LoadPayments()
     End Sub
 
     Private Sub frmListPayees_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

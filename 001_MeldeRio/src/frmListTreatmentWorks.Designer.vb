@@ -30,7 +30,7 @@ Partial Class frmListTreatmentWorks
         '
         'GridList
         '
-        Me.GridList.AllowUserToAddRows = True
+        Me.GridList.AllowUserToAddRows = False
         Me.GridList.AllowUserToDeleteRows = True
         Me.GridList.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.GridList.Dock = System.Windows.Forms.DockStyle.Fill

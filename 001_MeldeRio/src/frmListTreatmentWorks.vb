@@ -19,15 +19,23 @@ Public Class frmListTreatmentWorks
         Dim oBuilder As New FbCommandBuilder(m_Adapter)
         m_Table = New DataTable("TREATMENTWORKS")
         m_Adapter.Fill(m_Table)
+        m_Table.Rows.Add()
         GridList.DataSource = m_Table
         GridList.Columns("ID").Visible = False
         GridList.Columns("WORKCATEGORY").Visible = False
+        ' Mono's grid moves Tab onto the next column even when hidden: the last one loses the current cell.
+        GridList.Columns("WORKCATEGORY").DisplayIndex = 0
+        SetGridColumns(GridList)
+    End Sub
+
+    Private Sub GridList_CellBeginEdit(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs) Handles GridList.CellBeginEdit
+        AddBlankGridRow(GridList, e.RowIndex)
     End Sub
 
     ''' <summary>The record whose ID is given is made the current row (no change when absent).</summary>
     Public Sub SelectRowByID(ByVal ID As String)
         For Each oRow As DataGridViewRow In GridList.Rows
-            If Not oRow.IsNewRow AndAlso CStr(oRow.Cells("ID").Value) = ID Then
+            If Not IsDBNull(oRow.Cells("ID").Value) AndAlso CStr(oRow.Cells("ID").Value) = ID Then
                 GridList.CurrentCell = oRow.Cells(1)
                 Exit For
             End If
@@ -37,11 +45,11 @@ Public Class frmListTreatmentWorks
     ''' <summary>Writes the added, changed and deleted rows and reads the list again (new rows get their IDs).</summary>
     Private Function SaveChanges() As Boolean
         Try
-            GridList.EndEdit()
+            EndGridEdit(GridList)
             If m_Table.GetChanges() IsNot Nothing Then
                 m_Adapter.Update(m_Table)
-                LoadGridData()
             End If
+            LoadGridData()
             Return True
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, rm.GetString("CANNOT_SAVE"))
@@ -51,7 +59,7 @@ Public Class frmListTreatmentWorks
 
     ''' <summary>Hands the current row's service to the Caller and closes (unsaved rows are saved first).</summary>
     Private Sub SelectTreatmentWork()
-        If Caller Is Nothing OrElse GridList.CurrentRow Is Nothing OrElse GridList.CurrentRow.IsNewRow Then Exit Sub
+        If Caller Is Nothing OrElse GridList.CurrentRow Is Nothing OrElse GridList.CurrentRow.Index = GridList.Rows.Count - 1 Then Exit Sub
         Dim oCurrent As DataRow = CType(GridList.CurrentRow.DataBoundItem, DataRowView).Row
         Dim vID As Object = oCurrent("ID"), vDescription As Object = oCurrent("DESCRIPTION")
         If Not SaveChanges() Then Exit Sub
@@ -84,7 +92,7 @@ Public Class frmListTreatmentWorks
 
     Private Sub frmListTreatmentWorks_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Unsaved rows: Yes saves them (a failed save keeps the window open), No drops them.
-        GridList.EndEdit()
+        EndGridEdit(GridList)
         If m_Table Is Nothing OrElse m_Table.GetChanges() Is Nothing Then Exit Sub
         Select Case MessageBox.Show(rm.GetString("Q_SAVE_CLOSE_WINDOW"), PubAppName, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
             Case Windows.Forms.DialogResult.Yes
@@ -92,6 +100,7 @@ Public Class frmListTreatmentWorks
             Case Windows.Forms.DialogResult.Cancel
                 e.Cancel = True
         End Select
+        If e.Cancel Then m_Table.Rows.Add()
     End Sub
 
     Private Sub frmListTreatmentWorks_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

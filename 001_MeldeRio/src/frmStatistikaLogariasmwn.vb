@@ -23,6 +23,10 @@ Public Class frmStatistikaLogariasmwn
     ''' <summary>Shows the statistics of the year chosen.</summary>
     Public Sub LoadStatistics()
         GridStatistics.DataSource = oStatistika.GetStatistika(CInt(cboYear.SelectedItem))
+        SetGridColumns(GridStatistics)
+        For Each sColumn As String In {"XREWSEIS", "PLIRWMES", "YPOLOIPO"}
+            GridStatistics.Columns(sColumn).DefaultCellStyle.Format = "C"
+        Next
     End Sub
 
     Private Sub cboYear_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboYear.SelectedIndexChanged

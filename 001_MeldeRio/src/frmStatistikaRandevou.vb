@@ -23,6 +23,7 @@ Public Class frmStatistikaRandevou
     ''' <summary>Shows the statistics of the year chosen.</summary>
     Public Sub LoadStatistics()
         GridStatistics.DataSource = oStatistika.GetStatistika(CInt(cboYear.SelectedItem))
+        SetGridColumns(GridStatistics)
     End Sub
 
     Private Sub cboYear_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboYear.SelectedIndexChanged

@@ -386,6 +386,46 @@ Module modPublicMethods
         View.ShowEditor()
     End Sub
 
+    ''' <summary>
+    ''' The plain-grid lists type a new row into a blank row of their table kept at the end (their
+    ''' AllowUserToAddRows is off): Mono's DataGridView, bound to a table, ends the row typed into its
+    ''' own new row as an empty one, moves the typing to another row and ends the program on Tab there.
+    ''' Typing in the last row adds the next blank one.
+    ''' </summary>
+    Public Sub AddBlankGridRow(ByVal Grid As DataGridView, ByVal RowIndex As Integer)
+        If RowIndex = Grid.Rows.Count - 1 Then CType(Grid.DataSource, DataTable).Rows.Add()
+    End Sub
+
+    ''' <summary>
+    ''' Ends the edit of a plain-grid list (a value its column can't take is dropped), its current row's
+    ''' too, and takes the blank rows out of its table; no cell is left current, as Mono's grid would
+    ''' keep one on a row taken out.
+    ''' </summary>
+    Public Sub EndGridEdit(ByVal Grid As DataGridView)
+        Dim t As DataTable = TryCast(Grid.DataSource, DataTable)
+        If t Is Nothing Then Exit Sub
+        If Not Grid.EndEdit() Then Grid.CancelEdit()
+        Grid.CurrentCell = Nothing
+        Grid.BindingContext(t).EndCurrentEdit()
+        For Each oRow As DataRow In t.Select("", "", DataViewRowState.Added).Where(Function(r) t.Columns.Cast(Of DataColumn).All(Function(c) Object.Equals(r(c), c.DefaultValue))).ToArray()
+            t.Rows.Remove(oRow)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Heads the columns of a plain grid with rm's COL_ string of each one's field, and makes the
+    ''' hidden ones read-only: Mono's grid, bound again, leaves its current cell on a hidden column,
+    ''' where typing would change a row's ID. It fills the widths only at a layout, so one is made for
+    ''' the columns hidden since.
+    ''' </summary>
+    Public Sub SetGridColumns(ByVal Grid As DataGridView)
+        For Each oColumn As DataGridViewColumn In Grid.Columns
+            oColumn.HeaderText = If(rm.GetString("COL_" & oColumn.DataPropertyName), oColumn.HeaderText)
+            If Not oColumn.Visible Then oColumn.ReadOnly = True
+        Next
+        Grid.PerformLayout()
+    End Sub
+
     ''' <summary>The file the grid layouts are kept in, beside the form positions.</summary>
     Private Function GridLayoutFile() As String
         Return Path.Combine(Path.GetDirectoryName(PubObjFrm.SettingsFile), "GridLayouts.xml")
