@@ -1102,6 +1102,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private Sub NewEditorChanged(col As GridColumn, ed As Control)
             If m_syncing OrElse ed.IsDisposed Then Return
+            ' Typing in the new-item row focuses it, also where the focus never left its editor since the last row was added.
+            If Not m_focusNew AndAlso ed.Focused Then BandEnter(True, col)
             StartNewRow()
             Dim v = GetEditValue(ed)
             Try
