@@ -604,6 +604,11 @@ Partial Class frmEpiloges
         End Try
     End Sub
 
+    ''' <summary>"Token received" shows only with a token in its box.</summary>
+    Private Sub txtGoogleRefreshToken_EditValueChanged(sender As Object, e As System.EventArgs) Handles txtGoogleRefreshToken.EditValueChanged
+        lblTokenRecieved.Visible = txtGoogleRefreshToken.Text <> ""
+    End Sub
+
     ''' <summary>Signs in to Google for a new refresh token and then opens the list of its calendars.</summary>
     Private Sub btnGetRefreshToken_Click(sender As Object, e As System.EventArgs) Handles btnGetRefreshToken.Click
         Try

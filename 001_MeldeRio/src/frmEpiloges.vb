@@ -839,6 +839,7 @@ Partial Public Class frmEpiloges
         Me.lblTokenRecieved.Size = New System.Drawing.Size(260, 13)
         Me.lblTokenRecieved.TabIndex = 57
         Me.lblTokenRecieved.Text = "Token received"
+        Me.lblTokenRecieved.Visible = False
         '
         'lblHmerologio
         '
