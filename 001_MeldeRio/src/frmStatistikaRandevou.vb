@@ -23,6 +23,10 @@ Public Class frmStatistikaRandevou
     ''' <summary>Shows the statistics of the year chosen.</summary>
     Public Sub LoadStatistics()
         GridStatistics.DataSource = oStatistika.GetStatistika(CInt(cboYear.SelectedItem))
+    End Sub
+
+    ''' <summary>The columns, made once the grid is bound (on show when loaded before), are headed from rm.</summary>
+    Private Sub GridStatistics_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles GridStatistics.DataBindingComplete
         SetGridColumns(GridStatistics)
     End Sub
 
