@@ -67,10 +67,13 @@ Public Class ListsAndImagesTests
     Public Sub AServiceASupplierWithAPaymentAMedicineAndAFundAreAddedAndListed()
         StartProgram("lists")
         PubFrmMain.Show()
-        ' Service and fund: a row typed in the grid and saved.
+        ' Service: typed into the grid's row for a new one, cell by cell, and saved; fund: a row added and saved.
         PubFrmMain.menuClick(PubFrmMain.BarOdontiatrikesErgasies.Name)
-        Dim tWorks As DataTable = CType(PubFrmLstTreatmentWorks.GridList.DataSource, DataTable)
-        tWorks.Rows.Add(DBNull.Value, "Filling", 40, DBNull.Value)
+        Dim gWorks As DataGridView = PubFrmLstTreatmentWorks.GridList
+        gWorks.CurrentCell = gWorks.Rows(gWorks.Rows.Count - 1).Cells("DESCRIPTION")
+        gWorks.CurrentCell.Value = "Filling"
+        gWorks.CurrentCell = gWorks.CurrentRow.Cells("PRICE")
+        gWorks.CurrentCell.Value = 40
         PubFrmLstTreatmentWorks.btnSave.PerformClick()
         PubFrmMain.menuClick(PubFrmMain.BarAsfalistikoiForeis.Name)
         Dim tFunds As DataTable = CType(PubFrmLstAsfalistikaTameia.GridList.DataSource, DataTable)
@@ -104,7 +107,7 @@ Public Class ListsAndImagesTests
         PubFrmLstFarmaka.btnNew.PerformClick()
         tmr.Dispose()
 
-        Assert.Equal({"Filling"}, PubObjDB.GetDataSet("SELECT DESCRIPTION FROM TREATMENTWORKS").Tables(0).AsEnumerable.Select(Function(r) CStr(r(0))).ToArray)
+        Assert.Equal({"Filling 40"}, PubObjDB.GetDataSet("SELECT DESCRIPTION, PRICE FROM TREATMENTWORKS").Tables(0).AsEnumerable.Select(Function(r) CStr(r(0)) & " " & CDbl(r(1))).ToArray)
         Assert.Equal(1, PubFrmLstTreatmentWorks.GridList.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow AndAlso Not IsDBNull(r.Cells("ID").Value)))
         Assert.Equal({"IKA"}, PubObjDB.GetDataSet("SELECT DESCRIPTION FROM ASFALISTIKATAMEIA").Tables(0).AsEnumerable.Select(Function(r) CStr(r(0))).ToArray)
         Assert.Equal("Amoxicillin", CStr(PubFrmLstFarmaka.GridList.Rows(0).Cells("DESCRIPTION").Value))
