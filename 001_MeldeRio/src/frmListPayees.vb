@@ -84,6 +84,8 @@ Public Class frmListPayees
                 m_Adapter.Update(m_Table)
             End If
             LoadGridData()
+            ' Mono's grid, its edit ended by the click on Save, takes no typing until focused again.
+            GridList.Focus()
             Return True
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, rm.GetString("CANNOT_SAVE"))
@@ -110,7 +112,10 @@ Public Class frmListPayees
             Case Windows.Forms.DialogResult.Cancel
                 e.Cancel = True
         End Select
-        If e.Cancel Then m_Table.Rows.Add() : LoadPayments()
+        If e.Cancel Then
+            m_Table.Rows.Add()
+            If m_Payments IsNot Nothing AndAlso CInt(m_Payments.Columns("HOSTID").DefaultValue) > 0 Then m_Payments.Rows.Add()
+        End If
     End Sub
 
     Private Sub frmListPayees_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

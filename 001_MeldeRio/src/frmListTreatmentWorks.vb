@@ -50,6 +50,8 @@ Public Class frmListTreatmentWorks
                 m_Adapter.Update(m_Table)
             End If
             LoadGridData()
+            ' Mono's grid, its edit ended by the click on Save, takes no typing until focused again.
+            GridList.Focus()
             Return True
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, rm.GetString("CANNOT_SAVE"))

@@ -398,16 +398,16 @@ Module modPublicMethods
 
     ''' <summary>
     ''' Ends the edit of a plain-grid list (a value its column can't take is dropped), its current row's
-    ''' too, and takes the blank rows out of its table; no cell is left current, as Mono's grid would
-    ''' keep one on a row taken out.
+    ''' too, and takes the blank rows out of its table; no cell is left current on one, as Mono's grid
+    ''' would keep it on the row taken out.
     ''' </summary>
     Public Sub EndGridEdit(ByVal Grid As DataGridView)
         Dim t As DataTable = TryCast(Grid.DataSource, DataTable)
         If t Is Nothing Then Exit Sub
         If Not Grid.EndEdit() Then Grid.CancelEdit()
-        Grid.CurrentCell = Nothing
         Grid.BindingContext(t).EndCurrentEdit()
         For Each oRow As DataRow In t.Select("", "", DataViewRowState.Added).Where(Function(r) t.Columns.Cast(Of DataColumn).All(Function(c) Object.Equals(r(c), c.DefaultValue))).ToArray()
+            If TryCast(Grid.CurrentRow?.DataBoundItem, DataRowView)?.Row Is oRow Then Grid.CurrentCell = Nothing
             t.Rows.Remove(oRow)
         Next
     End Sub
