@@ -25,6 +25,14 @@ Public Class frmStatistikaLogariasmwn
         GridStatistics.DataSource = oStatistika.GetStatistika(CInt(cboYear.SelectedItem))
     End Sub
 
+    ''' <summary>The columns, made once the grid is bound (on show when loaded before), are headed from rm, the amounts as currency.</summary>
+    Private Sub GridStatistics_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles GridStatistics.DataBindingComplete
+        SetGridColumns(GridStatistics)
+        For Each sColumn As String In {"XREWSEIS", "PLIRWMES", "YPOLOIPO"}
+            GridStatistics.Columns(sColumn).DefaultCellStyle.Format = "C"
+        Next
+    End Sub
+
     Private Sub cboYear_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboYear.SelectedIndexChanged
         If mblnLoading OrElse cboYear.SelectedIndex < 0 Then Exit Sub
         Try
