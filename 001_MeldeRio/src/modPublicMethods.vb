@@ -422,6 +422,8 @@ Module modPublicMethods
         For Each oColumn As DataGridViewColumn In Grid.Columns
             oColumn.HeaderText = If(rm.GetString("COL_" & oColumn.DataPropertyName), oColumn.HeaderText)
             If Not oColumn.Visible Then oColumn.ReadOnly = True
+            ' A list typed into keeps its blank row last: a sort would put it first, where it is taken for a record.
+            If Not Grid.ReadOnly AndAlso Not Grid.AllowUserToAddRows Then oColumn.SortMode = DataGridViewColumnSortMode.NotSortable
         Next
         Grid.PerformLayout()
     End Sub
