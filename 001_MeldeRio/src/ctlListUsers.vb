@@ -171,7 +171,7 @@ Public Class ctlListUsers
 
     ''' <summary>The provider type by its name, as the user's window lists it.</summary>
     Private Sub GridViewListUsers_CustomColumnDisplayText(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CustomColumnDisplayTextEventArgs) Handles GridViewListUsers.CustomColumnDisplayText
-        If e.Column Is colPROVIDERTYPE AndAlso e.ListSourceRowIndex >= 0 AndAlso Not IsDBNull(e.Value) Then e.DisplayText = {"Person", "Doctor", "Dentist", "Laboratory"}(CInt(e.Value))
+        If e.Column Is colPROVIDERTYPE AndAlso e.ListSourceRowIndex >= 0 AndAlso Not IsDBNull(e.Value) Then e.DisplayText = ctlUserInfo.ProviderTypeNames(CInt(e.Value))
     End Sub
 
     Private Sub GridViewListUsers_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridViewListUsers.KeyDown

@@ -27,12 +27,14 @@ Public Class ctlUserInfo
         End Set
     End Property
 
+    ''' <summary>The names of the provider types, by modEnums.ProviderType (Atomo, Iatros, Odontiatros, Ergastirio).</summary>
+    Public Shared ReadOnly ProviderTypeNames As String() = {"Person", "Doctor", "Dentist", "Laboratory"}
+
     Public Sub New()
         InitializeComponent()
-        cboProviderType.Properties.Items.Add(New GenLib.cGeneralObject(CInt(modEnums.ProviderType.Atomo), "Person"))
-        cboProviderType.Properties.Items.Add(New GenLib.cGeneralObject(CInt(modEnums.ProviderType.Iatros), "Doctor"))
-        cboProviderType.Properties.Items.Add(New GenLib.cGeneralObject(CInt(modEnums.ProviderType.Odontiatros), "Dentist"))
-        cboProviderType.Properties.Items.Add(New GenLib.cGeneralObject(CInt(modEnums.ProviderType.Ergastirio), "Laboratory"))
+        For iType As Integer = 0 To ProviderTypeNames.Length - 1
+            cboProviderType.Properties.Items.Add(New GenLib.cGeneralObject(iType, ProviderTypeNames(iType)))
+        Next
         cboRole.Properties.Items.Add(New GenLib.cGeneralObject(CInt(cUserRole.Roles.Doctor), "Doctor"))
         cboRole.Properties.Items.Add(New GenLib.cGeneralObject(CInt(cUserRole.Roles.Secretary), "Secretary"))
         cboRole.Properties.Items.Add(New GenLib.cGeneralObject(CInt(cUserRole.Roles.Administrator), "Administrator"))

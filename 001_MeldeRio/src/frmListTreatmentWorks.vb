@@ -32,16 +32,6 @@ Public Class frmListTreatmentWorks
         AddBlankGridRow(GridList, e.RowIndex)
     End Sub
 
-    ''' <summary>The record whose ID is given is made the current row (no change when absent).</summary>
-    Public Sub SelectRowByID(ByVal ID As String)
-        For Each oRow As DataGridViewRow In GridList.Rows
-            If Not IsDBNull(oRow.Cells("ID").Value) AndAlso CStr(oRow.Cells("ID").Value) = ID Then
-                GridList.CurrentCell = oRow.Cells(1)
-                Exit For
-            End If
-        Next
-    End Sub
-
     ''' <summary>Writes the added, changed and deleted rows and reads the list again (new rows get their IDs).</summary>
     Private Function SaveChanges() As Boolean
         Try
