@@ -129,7 +129,7 @@ Partial Public Class frmAsthenis
             DataSaved = True
             PubEpilegmenosAsthenis = objAsthenis
             UpdateFormTitle()
-            ' The open patient list (and the picker that copies it) shows the saved patient.
+            ' The open patient list (and the picker that copies it) shows the saved patient; a delete reloads it too.
             If PubFrmLstAstheneis IsNot Nothing Then PubFrmLstAstheneis.CtlListAstheneis1.LoadGridData(False)
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, rm.GetString("CANNOT_SAVE"))
@@ -142,6 +142,7 @@ Partial Public Class frmAsthenis
             If MessageBox.Show(rm.GetString("Q_SURE_DELETE_PATIENT"), rm.GetString("DELETE_PATIENT"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Exit Sub
             objAsthenis.DiagrafiAstheniKaiSxetikwnEgrafwn(objAsthenis.ID)
             If PubEpilegmenosAsthenis IsNot Nothing AndAlso PubEpilegmenosAsthenis.ID = objAsthenis.ID Then PubEpilegmenosAsthenis = Nothing
+            If PubFrmLstAstheneis IsNot Nothing Then PubFrmLstAstheneis.CtlListAstheneis1.LoadGridData(False)
             DataSaved = True
             Close()
         Catch ex As Exception

@@ -102,16 +102,11 @@ Public Class frmListPayees
     End Sub
 
     Private Sub frmListPayees_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Unsaved rows: Yes saves them (a failed save keeps the window open), No drops them.
+        ' Unsaved rows: Yes closes without them, No keeps the window open, as in the other windows.
         EndGridEdit(GridList)
         EndGridEdit(GridPayments)
         If m_Table Is Nothing OrElse (m_Table.GetChanges() Is Nothing AndAlso (m_Payments Is Nothing OrElse m_Payments.GetChanges() Is Nothing)) Then Exit Sub
-        Select Case MessageBox.Show(rm.GetString("Q_SAVE_CLOSE_WINDOW"), PubAppName, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
-            Case Windows.Forms.DialogResult.Yes
-                e.Cancel = Not SaveChanges()
-            Case Windows.Forms.DialogResult.Cancel
-                e.Cancel = True
-        End Select
+        If MsgBox(rm.GetString("Q_SAVE_CLOSE_WINDOW"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, PubAppName) = MsgBoxResult.No Then e.Cancel = True
         If e.Cancel Then
             m_Table.Rows.Add()
             If m_Payments IsNot Nothing AndAlso CInt(m_Payments.Columns("HOSTID").DefaultValue) > 0 Then m_Payments.Rows.Add()

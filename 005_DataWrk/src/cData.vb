@@ -104,8 +104,9 @@ Public Class cData
     Private Function NewCommand(ByVal sSQL As String, ByVal Parameters As IEnumerable(Of IDbDataParameter), ByVal trans As FbTransaction) As FbCommand
         Dim cmd As New FbCommand(sSQL, m_Connection, trans)
         If Parameters IsNot Nothing Then
+            ' A copy of each: a retried query adds them again, and a parameter belongs to one command.
             For Each p As IDbDataParameter In Parameters
-                cmd.Parameters.Add(p)
+                cmd.Parameters.Add(CType(p, ICloneable).Clone())
             Next
         End If
         Return cmd

@@ -236,6 +236,25 @@ Namespace DevExpress.XtraEditors
         Public Sub New()
             AutoSize = True
         End Sub
+        ' Mono lays out an anchored control only while it is shown, so a label hidden at design
+        ' ("Saved", "Deleted") stayed at its design place when its parent was resized, out of
+        ' sight. While hidden, a label anchored to the bottom follows its parent's height.
+        Private m_Hidden As Boolean
+        Private m_ParentHeight As Integer
+        Protected Overrides Sub SetVisibleCore(value As Boolean)
+            m_Hidden = Not value
+            MyBase.SetVisibleCore(value)
+        End Sub
+        Protected Overrides Sub OnParentChanged(e As EventArgs)
+            MyBase.OnParentChanged(e)
+            If Parent Is Nothing Then Return
+            m_ParentHeight = Parent.ClientSize.Height
+            AddHandler Parent.Resize, Sub(sender As Object, ev As EventArgs)
+                                          Dim h As Integer = CType(sender, Control).ClientSize.Height
+                                          If m_Hidden AndAlso (Anchor And (AnchorStyles.Top Or AnchorStyles.Bottom)) = AnchorStyles.Bottom Then Top += h - m_ParentHeight
+                                          m_ParentHeight = h
+                                      End Sub
+        End Sub
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property StyleController As Object
         Public Property AllowHtmlString As Boolean

@@ -54,7 +54,7 @@ Public Class cDataTests
                                               raised += 1
                                               Retry = raised < 3
                                           End Sub
-        Assert.Equal(1, cut.GetDataSet("SELECT ID FROM FARMAKA").Tables(0).Rows.Count)
+        Assert.Equal(1, cut.GetDataSet("SELECT ID FROM FARMAKA WHERE ID = @ID", {New FbParameter("@ID", 1)}).Tables(0).Rows.Count)
         Assert.Equal(1, raised)
     End Sub
 End Class
