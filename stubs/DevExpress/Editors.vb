@@ -575,6 +575,28 @@ Namespace DevExpress.XtraEditors
             MyBase.OnVisibleChanged(e)
             If Visible AndAlso SelectedIndex < 0 AndAlso Items.Count > 0 Then SelectedIndex = 0
         End Sub
+        Protected Overrides Function CreateItemCollection() As ObjectCollection
+            Return New ItemCollection(Me)
+        End Function
+        Public Shadows ReadOnly Property Items As ItemCollection
+            Get
+                Return CType(MyBase.Items, ItemCollection)
+            End Get
+        End Property
+        ''' <summary>Removing the selected item selects the one that takes its place, or the last.</summary>
+        Public Class ItemCollection
+            Inherits ObjectCollection
+            Private ReadOnly owner As ListBoxControl
+            Public Sub New(owner As ListBoxControl)
+                MyBase.New(owner)
+                Me.owner = owner
+            End Sub
+            Public Shadows Sub RemoveAt(index As Integer)
+                Dim selected = owner.SelectedIndex
+                MyBase.RemoveAt(index)
+                If index = selected AndAlso Count > 0 Then owner.SelectedIndex = Math.Min(index, Count - 1)
+            End Sub
+        End Class
     End Class
 
     Public Class ListBoxDrawItemEventArgs
