@@ -322,7 +322,7 @@ Namespace DevExpress.XtraBars
         End Function
 
         Protected Friend Overridable Sub ApplyView(link As BarItemLink, v As ToolStripItem)
-            v.Text = link.Caption
+            If Not TypeOf v Is ToolStripControlHost Then v.Text = link.Caption ' an editor shows its value, not the caption
             v.Enabled = m_enabled
             v.Visible = link.Visible AndAlso (m_visibility = BarItemVisibility.Always OrElse m_visibility = BarItemVisibility.OnlyInRuntime)
             v.Image = m_glyph
