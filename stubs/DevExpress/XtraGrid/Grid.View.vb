@@ -1146,6 +1146,16 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
         End Sub
 
+        ''' <summary>Tab in the new-item row moves to its next cell (back: the one before); False at either end.</summary>
+        Friend Function TabNewRow(back As Boolean) As Boolean
+            Dim eds = m_newEditors.Values.Where(Function(c) c.Enabled).ToList()
+            Dim i = eds.FindIndex(Function(c) c.ContainsFocus)
+            Dim j = i + If(back, -1, 1)
+            If i < 0 OrElse j < 0 OrElse j >= eds.Count Then Return False
+            eds(j).Focus()
+            Return True
+        End Function
+
         ''' <summary>Clears the auto-filter row's conditions.</summary>
         Public Sub ClearColumnsFilter()
             For Each tb In m_filters.Values

@@ -216,6 +216,8 @@ Namespace DevExpress.XtraGrid
             Select Case e.KeyCode
                 Case Keys.Up, Keys.Down, Keys.PageUp, Keys.PageDown, Keys.Home, Keys.End, Keys.Enter
                     If GridView IsNot Nothing AndAlso Not GridView.CanLeaveRow() Then Return True
+                Case Keys.Tab
+                    If GridView IsNot Nothing AndAlso GridView.TabNewRow(e.Shift) Then Return True
             End Select
             Return MyBase.ProcessDataGridViewKey(e)
         End Function
