@@ -473,6 +473,9 @@ Namespace DevExpress.XtraEditors
                                             Application.AddMessageFilter(m)
                                         End Sub
             AddHandler picker.CloseUp, Sub() m.dropped = False
+            ' Mono raises no CloseUp when a day is picked, so the filter still counts the calendar as down:
+            ' once its picker is gone it would take the click closing another picker's calendar.
+            AddHandler picker.Disposed, Sub() Application.RemoveMessageFilter(m)
         End Sub
 
         Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
