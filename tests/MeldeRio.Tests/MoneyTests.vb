@@ -18,12 +18,13 @@ Public Class MoneyTests
 
     ''' <summary>
     ''' While Work runs, answers each dialog it opens (the questions with Yes, the print preview by
-    ''' closing it).
+    ''' closing it, with Mailing once its e-mail command has sent the document).
     ''' </summary>
-    Private Shared Sub AnsweringDialogs(ByVal Work As Action)
+    Private Shared Sub AnsweringDialogs(ByVal Work As Action, Optional ByVal Mailing As Boolean = False)
         Using tmr As New Timer With {.Interval = 200}
             AddHandler tmr.Tick, Sub()
                                      For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
+                                         If Mailing AndAlso TypeOf frm Is frmReportContainer Then CType(frm, frmReportContainer).PrintBarManager.Items.First(Function(i) i.Caption = "Send via E-Mail...").PerformClick()
                                          If frm.Modal AndAlso Not TypeOf frm Is frmInvoice Then frm.DialogResult = DialogResult.Yes
                                      Next
                                  End Sub
@@ -91,7 +92,16 @@ Public Class MoneyTests
     <Fact>
     Public Sub AnIssuedInvoiceGetsTheNextNumberOfItsSeriesAndIsListedWithItsTotal()
         Dim PatientID As Integer = StartWithSeries("money_issue")
-        AnsweringDialogs(Sub() NewInvoice(PatientID).CtlInvoice.btnIssueInvoice.PerformClick())
+        PubObjDB.ExecuteSQL("UPDATE ASTHENEIS SET EMAIL = 'nikos@example.com'")
+        PubObjDB.ExecuteSQL("UPDATE PRACTICE_INFO SET INVOICE_EMAIL_SUBJECT = 'Your receipt'")
+        PubPracticeInfo.LoadPracticeInfoData()
+        Global.Mail.MailClient.OutboxFolder = Path.Combine(Path.GetTempPath(), "money_issue_mail")
+        If Directory.Exists(Global.Mail.MailClient.OutboxFolder) Then Directory.Delete(Global.Mail.MailClient.OutboxFolder, True)
+        AnsweringDialogs(Sub() NewInvoice(PatientID).CtlInvoice.btnIssueInvoice.PerformClick(), True)
+        ' Sent from the issued receipt's print preview: to the patient, with the practice's subject.
+        Dim Message As String = File.ReadAllText(Directory.GetFiles(Global.Mail.MailClient.OutboxFolder, "*.eml").Single())
+        Assert.Matches("(?m)^To: .*<nikos@example\.com>\r?$", Message)
+        Assert.Matches("(?m)^Subject: Your receipt\r?$", Message)
         Dim ctlList As ctlListInvoices = PubFrmListInvoices.CtlListInvoices
         WaitFor(Function() Not ctlList.LoadingData)
 

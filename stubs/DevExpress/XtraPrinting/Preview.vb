@@ -1,6 +1,6 @@
 ' Stand-in for the vendor's DevExpress.XtraPrinting.Preview namespace (the library can't be had here): the
 ' print preview form the report forms inherit: a control painting a PrintingSystem's pages under a bar of
-' print, export, zoom and close commands.
+' print, export, e-mail, zoom and close commands.
 Imports System.ComponentModel
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraEditors
@@ -119,7 +119,8 @@ Namespace DevExpress.XtraPrinting.Preview
                 For Each c In {
                         AddCommand("Print...", Function() PrintingSystemCommand.Print, AddressOf PrintWithDialog),
                         AddCommand("Quick Print", Function() PrintingSystemCommand.PrintDirect, Sub() PrintingSystem.PrintPages()),
-                        AddCommand("Export...", Function() PrintingSystem.ExportDefault, AddressOf ExportPages)}
+                        AddCommand("Export...", Function() PrintingSystem.ExportDefault, AddressOf ExportPages),
+                        AddCommand("Send via E-Mail...", Function() PrintingSystemCommand.SendGraphic, AddressOf SendPages)}
                     file.ItemLinks.Add(c)
                     tools.AddItem(c)
                 Next
@@ -181,6 +182,20 @@ Namespace DevExpress.XtraPrinting.Preview
                     PrintingSystem.ExportToImage(fs, options)
                 End Using
             End Using
+        End Sub
+
+        ''' <summary>Sends the pages by e-mail: exported as one PNG image, as Export does, and handed to the
+        ''' mail client with the recipient, subject and body of the printing system's ExportOptions.Email.</summary>
+        Private Sub SendPages()
+            Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+            Dim file = IO.Path.Combine(IO.Directory.CreateDirectory(dir).FullName, "Document.png")
+            Using fs As New IO.FileStream(file, IO.FileMode.Create)
+                PrintingSystem.ExportToImage(fs, New ImageExportOptions)
+            End Using
+            With PrintingSystem.ExportOptions.Email
+                Global.Mail.MailClient.SendMail(.RecipientAddress, .RecipientName, .Subject, .Body, file)
+            End With
+            IO.Directory.Delete(dir, True)
         End Sub
 
         Public ReadOnly Property PrintControl As PrintControl

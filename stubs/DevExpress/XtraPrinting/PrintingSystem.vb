@@ -144,6 +144,8 @@ Namespace DevExpress.XtraPrinting
         ''' <summary>The links of the designer (kept).</summary>
         Public ReadOnly Property Links As New List(Of Object)
         Public ReadOnly Property Watermark As New Watermark
+        ''' <summary>Read by the print preview's e-mail command (a report's ExportOptions are these).</summary>
+        Public ReadOnly Property ExportOptions As New ExportOptions
         Public Property ShowMarginsWarning As Boolean = True
         ''' <summary>Raised before the pages go to the printer (not for the preview).</summary>
         Public Event StartPrint As PrintDocumentEventHandler

@@ -96,7 +96,11 @@ Namespace DevExpress.XtraReports.UI
         Public Property DataMember As String = ""
         ''' <summary>In hundredths of an inch, on A4 paper.</summary>
         Public Property Margins As New Margins(100, 100, 100, 100)
-        Public ReadOnly Property ExportOptions As New ExportOptions
+        Public ReadOnly Property ExportOptions As ExportOptions
+            Get
+                Return PrintingSystem.ExportOptions
+            End Get
+        End Property
 
         ''' <summary>Holds the report's pages once CreateDocument has run.</summary>
         Public ReadOnly Property PrintingSystem As PrintingSystem
