@@ -67,7 +67,7 @@ Partial Public Class frmAsthenis
                 SelectItemInCombo(.AsfalistikoTameioID, cboAsfalistikoTameio)
                 txtEmail.Text = .EMail
                 txtIstoselida.Text = .Istoselida
-                CtlPicPatient.picDocument.Image = If(.Photo Is Nothing, Nothing, Image.FromStream(New IO.MemoryStream(.Photo)))
+                CtlPicPatient.picDocument.Image = If(.Photo Is Nothing, Nothing, byteArrayToImage(.Photo))
                 GetFyloText()
                 SelectItemInCombo(.TheraponIatros, cboTheraponIatros)
                 ChRecall.Checked = .Remind
@@ -98,13 +98,7 @@ Partial Public Class frmAsthenis
             .AsfalistikoTameioID = If(oTameio Is Nothing, 0, oTameio.GetIDAsInteger)
             .EMail = txtEmail.Text
             .Istoselida = txtIstoselida.Text
-            .Photo = Nothing
-            If CtlPicPatient.picDocument.Image IsNot Nothing Then
-                Using ms As New IO.MemoryStream
-                    CtlPicPatient.picDocument.Image.Save(ms, Imaging.ImageFormat.Png)
-                    .Photo = ms.ToArray
-                End Using
-            End If
+            .Photo = If(CtlPicPatient.picDocument.Image Is Nothing, Nothing, imageToByteArray(CtlPicPatient.picDocument.Image, Imaging.ImageFormat.Png))
             If cboFylo.SelectedItem IsNot Nothing Then .Fylo = CType(cboFylo.SelectedItem, cFylo).Fylo
             Dim oIatros As cGeneralObject = TryCast(cboTheraponIatros.SelectedItem, cGeneralObject)
             .TheraponIatros = If(oIatros Is Nothing, 0, oIatros.GetIDAsInteger)
