@@ -90,7 +90,7 @@ Public Module modEnums
 
     ''' <summary>
     ''' An invoice's status (INVOICES.STATUS). The invoice screen names the first six; the invoice
-    ''' list names the same values ReciptDraft, Active, Finalized and Cancelled.
+    ''' list names the same values ReciptDraft, Active, Finalized, Proforma and Cancelled.
     ''' </summary>
     Public Enum InvoiceStatus
         ''' <summary>Not saved yet.</summary>
@@ -103,9 +103,9 @@ Public Module modEnums
         IssuedInvoice = 3
         Finalized = 3
         IssuedEInvoice = 4
+        Proforma = 4
         VoidedInvoice = 5
         Cancelled = 5
-        Proforma = 6
     End Enum
 
     ''' <summary>Result of a form's ValidateFields.</summary>

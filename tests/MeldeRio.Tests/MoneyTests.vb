@@ -35,6 +35,8 @@ Public Class MoneyTests
 
     ''' <summary>Starts the program with a patient (schema.sql's default series at last number 41); opens the receipts list.</summary>
     Private Shared Function StartWithSeries(ByVal Name As String) As Integer
+        ' The list of an earlier test's program, disposed with its main window, is not this one's.
+        PubFrmListInvoices = Nothing
         StartProgram(Name)
         PubObjDB.ExecuteSQL("UPDATE SERIES SET SERIAL_NUMBER = 41 WHERE ""DEFAULT"" = 1")
         PubObjDB.ExecuteSQL("INSERT INTO ASTHENEIS (EPONIMO, ONOMA) VALUES ('Papas', 'Nikos')")
@@ -133,6 +135,10 @@ Public Class MoneyTests
             Dim row As DataRow = LastInvoice()
             Assert.Equal(CInt(modEnums.InvoiceStatus.IssuedEInvoice), CInt(row("STATUS")))
             Assert.False(IsDBNull(row("EINVOICE_MARK")))
+            ' The receipts list's footer total counts the issued e-invoice.
+            Dim ctlList As ctlListInvoices = PubFrmListInvoices.CtlListInvoices
+            WaitFor(Function() Not ctlList.LoadingData)
+            Assert.Equal(50D, CDec(ctlList.colGROSS_TOTAL_SUM.Summary(0).SummaryValue))
 
             AnsweringDialogs(Sub() OpenInvoice(CInt(row("ID"))).CtlInvoice.btnVoidInvoice.PerformClick())
             row = LastInvoice()

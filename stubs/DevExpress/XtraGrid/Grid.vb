@@ -286,11 +286,14 @@ Namespace DevExpress.XtraGrid
                 Return
             End If
             If Not Visible Then Return
+            Dim v = m_grid.GridView
+            ' A view that takes no new rows (AllowAddRows False, or not editable) offers no "+".
+            Dim canAdd = v Is Nothing OrElse (v.OptionsBehavior.Editable AndAlso v.OptionsBehavior.AllowAddRows <> DefaultBoolean.False)
             For Each kv In m_ui
-                If kv.Value.Enabled <> kv.Key.Enabled Then kv.Value.Enabled = kv.Key.Enabled
+                Dim enabled = kv.Key.Enabled AndAlso (canAdd OrElse kv.Key.ButtonType <> NavigatorButtonType.Append)
+                If kv.Value.Enabled <> enabled Then kv.Value.Enabled = enabled
                 If kv.Value.Visible <> kv.Key.Visible Then kv.Value.Visible = kv.Key.Visible
             Next
-            Dim v = m_grid.GridView
             If v IsNot Nothing Then
                 Dim h = v.FocusedRowHandle
                 Dim t = String.Format(If(TextStringFormat, ""), If(h >= 0, h + 1, 0), v.RowCount)
