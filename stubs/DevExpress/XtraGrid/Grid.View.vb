@@ -950,23 +950,29 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private Sub ClearNewRow()
             m_pending.Clear()
             m_pendingStarted = False
-            m_syncing = True
-            Try
-                For Each kv In m_newEditors
-                    SetEditValue(kv.Value, Nothing)
-                Next
-            Finally
-                m_syncing = False
-            End Try
+            For Each col In m_newEditors.Keys
+                ShowNewValue(col)
+            Next
             ClearErrors()
         End Sub
 
         Private Sub ShowNewValue(column As GridColumn)
             Dim c As Control = Nothing
             If Not m_newEditors.TryGetValue(column, c) Then Return
+            Dim v As Object = Nothing
+            m_pending.TryGetValue(column, v)
             m_syncing = True
             Try
-                SetEditValue(c, m_pending(column))
+                If TypeOf c Is TextBoxBase AndAlso CType(c, TextBoxBase).ReadOnly Then
+                    ' Without an editor the cell shows as a data row's does.
+                    Dim app As New AppearanceObject()
+                    RaiseEvent RowCellStyle(Me, New RowCellStyleEventArgs(GridControl.NewItemRowHandle, column, v, app))
+                    c.Text = DisplayText(GridControl.NewItemRowHandle, column, v)
+                    c.BackColor = If(app.BackColor.IsEmpty, SystemColors.Window, app.BackColor)
+                Else
+                    SetEditValue(c, v)
+                    c.ResetBackColor()
+                End If
             Finally
                 m_syncing = False
             End Try
@@ -1063,6 +1069,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     If ev IsNot Nothing AndAlso ev.EventHandlerType Is GetType(EventHandler) Then ev.AddEventHandler(ed, changed) Else AddHandler ed.TextChanged, changed
                     AddHandler ed.Enter, Sub() BandEnter(True, col)
                     AddHandler ed.KeyDown, AddressOf NewEditor_KeyDown
+                    AddHandler ed.DoubleClick, Sub(s, e) If TypeOf ed Is TextBoxBase AndAlso CType(ed, TextBoxBase).ReadOnly Then RaiseEvent DoubleClick(Me, e)
                     If m_pending.ContainsKey(col) Then SetEditValue(ed, m_pending(col))
                     m_newEditors(col) = ed
                     m_grid.Controls.Add(ed)
@@ -1117,6 +1124,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
             m_focusedColumn = col
             CheckFocus()
+            ' A new-item cell ShowingEditor gives no editor is read-only; a double-click on it goes to the view.
+            Dim tb = If(isNew, TryCast(m_newEditors(col), TextBoxBase), Nothing)
+            If tb IsNot Nothing AndAlso tb.ReadOnly = AllowShow() Then
+                tb.ReadOnly = Not tb.ReadOnly
+                ShowNewValue(col)
+            End If
         End Sub
 
         Private Sub NewEditorChanged(col As GridColumn, ed As Control)
