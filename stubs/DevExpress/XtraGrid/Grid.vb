@@ -30,7 +30,9 @@ Namespace DevExpress.XtraGrid
         Private m_useNavigator As Boolean
         ''' <summary>The height of the view's footer (0: none).</summary>
         Friend FooterHeight As Integer
+        ''' <summary>The footer and the navigator: under the grid, in its parent (while it shows one of them).</summary>
         Friend ReadOnly BottomPanel As New Panel With {.Height = 0, .Visible = False}
+        Private m_bottomHeight As Integer
 
         Public Sub New()
             AutoGenerateColumns = False
@@ -45,7 +47,6 @@ Namespace DevExpress.XtraGrid
             ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
             EmbeddedNavigator = New GridControlNavigator(Me)
             BottomPanel.Controls.Add(EmbeddedNavigator)
-            Controls.Add(BottomPanel)
         End Sub
 
         Public ReadOnly Property RepositoryItems As New XtraBars.RepositoryItemCollection
@@ -186,18 +187,48 @@ Namespace DevExpress.XtraGrid
             If m_initCount = 0 Then Bind()
         End Sub
 
-        ''' <summary>Places the footer and the navigator at the bottom.</summary>
+        ''' <summary>Places the footer and the navigator at the bottom of the grid's space; the rows keep the rest.</summary>
         Friend Sub LayoutBottom()
             Dim h = FooterHeight + If(m_useNavigator, EmbeddedNavigator.PreferredSize.Height, 0)
+            If h <> m_bottomHeight Then
+                Dim whole = Height + m_bottomHeight
+                m_bottomHeight = h
+                MyBase.SetBoundsCore(Left, Top, Width, Math.Max(0, whole - h), BoundsSpecified.Height)
+            End If
+            Dim host = If(h > 0, Parent, Nothing)
+            If BottomPanel.Parent IsNot host Then
+                BottomPanel.Parent = host
+                BottomPanel.BringToFront()
+            End If
             EmbeddedNavigator.Top = FooterHeight
-            BottomPanel.SetBounds(0, ClientSize.Height - h, ClientSize.Width, h)
-            BottomPanel.Visible = h > 0
-            BottomPanel.BringToFront()
+            BottomPanel.SetBounds(Left, Bottom, Width, h)
+            BottomPanel.Visible = h > 0 AndAlso Visible
         End Sub
 
-        Protected Overrides Sub OnSizeChanged(e As EventArgs)
-            MyBase.OnSizeChanged(e)
+        ' Mono's grid fits its rows and scroll bar to its own height: a footer and navigator laid over its
+        ' bottom hid the last rows and the end of the scroll bar. They go under the grid, into its parent,
+        ' and the grid is that much shorter. A height given with the bounds (a docked fill, a set size) is
+        ' the whole space; Mono's layouts hand the grid's own height back to a grid docked to the top or
+        ' bottom or anchored, and measure its anchors on it.
+        Protected Overrides Sub SetBoundsCore(x As Integer, y As Integer, width As Integer, height As Integer, specified As BoundsSpecified)
+            If (specified And BoundsSpecified.Height) = 0 AndAlso Dock <> DockStyle.Fill AndAlso Dock <> DockStyle.Left AndAlso Dock <> DockStyle.Right Then height += m_bottomHeight
+            MyBase.SetBoundsCore(x, y, width, Math.Max(0, height - m_bottomHeight), specified)
             LayoutBottom()
+        End Sub
+
+        Protected Overrides Sub OnParentChanged(e As EventArgs)
+            MyBase.OnParentChanged(e)
+            LayoutBottom()
+        End Sub
+
+        Protected Overrides Sub OnVisibleChanged(e As EventArgs)
+            MyBase.OnVisibleChanged(e)
+            BottomPanel.Visible = m_bottomHeight > 0 AndAlso Visible
+        End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then BottomPanel.Dispose()
+            MyBase.Dispose(disposing)
         End Sub
 
         Public Function GetPrintTable() As DataTable Implements DevExpress.XtraPrinting.IPrintable.GetPrintTable
@@ -261,7 +292,7 @@ Namespace DevExpress.XtraGrid
             Dim all = Buttons.All()
             For i = 0 To all.Length - 1
                 Dim nb = all(i)
-                Dim b As New Button With {.Text = captions(i), .Width = 26, .Height = 22, .Margin = New Padding(1), .FlatStyle = FlatStyle.Flat}
+                Dim b As New NavigatorButtonControl With {.Text = captions(i), .Width = 26, .Height = 22, .Margin = New Padding(1), .FlatStyle = FlatStyle.Flat}
                 AddHandler b.Click, Sub() OnButtonClick(nb)
                 m_ui(nb) = b
                 Controls.Add(b)
@@ -315,6 +346,14 @@ Namespace DevExpress.XtraGrid
                 Case NavigatorButtonType.CancelEdit : v.CancelUpdateCurrentRow()
             End Select
         End Sub
+
+        ''' <summary>A button that takes no focus: the grid beside it is not left (nor its row validated) by a click.</summary>
+        Private Class NavigatorButtonControl
+            Inherits Button
+            Public Sub New()
+                SetStyle(ControlStyles.Selectable, False)
+            End Sub
+        End Class
     End Class
 
     ''' <summary>A total shown under a column or a group.</summary>
