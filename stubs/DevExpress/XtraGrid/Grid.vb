@@ -236,11 +236,17 @@ Namespace DevExpress.XtraGrid
             Return GridView.GetPrintTable()
         End Function
 
-        ''' <summary>A click on another row first validates the row being left (the view's ValidateRow).</summary>
+        ''' <summary>A click on another row first validates the row being left (the view's ValidateRow); a click on a row's header focuses the row as a click on its cell does.</summary>
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             Dim ht = HitTest(e.X, e.Y)
             If GridView IsNot Nothing AndAlso ht.RowIndex >= 0 AndAlso (CurrentCell Is Nothing OrElse ht.RowIndex <> CurrentCell.RowIndex) AndAlso Not GridView.CanLeaveRow() Then Return
             MyBase.OnMouseDown(e)
+            ' Mono's grid selects the row of a clicked header but leaves the current cell where it was; in a
+            ' window Mono does not count active (seen in the receipt window) a click leaves the focus as well.
+            If GridView IsNot Nothing AndAlso ht.Type = DataGridViewHitTestType.RowHeader AndAlso ht.RowIndex >= 0 Then
+                GridView.FocusedRowHandle = ht.RowIndex
+                Focus()
+            End If
         End Sub
 
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
