@@ -1031,9 +1031,16 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Get
         End Property
 
+        ''' <summary>Whether the view takes new rows (editable, AllowAddRows not False).</summary>
+        Friend ReadOnly Property CanAddRows As Boolean
+            Get
+                Return OptionsBehavior.Editable AndAlso OptionsBehavior.AllowAddRows <> DefaultBoolean.False
+            End Get
+        End Property
+
         Private ReadOnly Property ShowsNewItemRow As Boolean
             Get
-                Return OptionsBehavior.Editable AndAlso OptionsBehavior.AllowAddRows <> DefaultBoolean.False AndAlso OptionsView.NewItemRowPosition <> NewItemRowPosition.None
+                Return CanAddRows AndAlso OptionsView.NewItemRowPosition <> NewItemRowPosition.None
             End Get
         End Property
 

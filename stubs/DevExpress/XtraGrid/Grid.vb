@@ -325,7 +325,7 @@ Namespace DevExpress.XtraGrid
             If Not Visible Then Return
             Dim v = m_grid.GridView
             ' A view that takes no new rows (AllowAddRows False, or not editable) offers no "+".
-            Dim canAdd = v Is Nothing OrElse (v.OptionsBehavior.Editable AndAlso v.OptionsBehavior.AllowAddRows <> DefaultBoolean.False)
+            Dim canAdd = v Is Nothing OrElse v.CanAddRows
             For Each kv In m_ui
                 Dim enabled = kv.Key.Enabled AndAlso (canAdd OrElse kv.Key.ButtonType <> NavigatorButtonType.Append)
                 If kv.Value.Enabled <> enabled Then kv.Value.Enabled = enabled
