@@ -509,6 +509,7 @@ Namespace DevExpress.XtraEditors
         Public Sub New()
             core = New EditCore(Me, Function() Properties, Sub() Text = If(EditCore.IsEmpty(core.Value), "", core.Value.ToString()), Sub(e) RaiseEvent EditValueChanging(Me, e), Sub() RaiseEvent EditValueChanged(Me, EventArgs.Empty))
             Properties.OwnerEdit = Me
+            UseMnemonic = False ' the link shows its text as it is: an "&" is no access key
         End Sub
         Public ReadOnly Property Properties As New RepositoryItemHyperLinkEdit
         Public Property StyleController As Object
