@@ -21,7 +21,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private m_grid As GridControl
         Private m_initCount As Integer
-        Private m_lastFocus As Integer = GridControl.InvalidRowHandle
+        ' The focused row last told; none yet, so the first check tells it (an empty list's too).
+        Private m_lastFocus As Integer? = Nothing
         Private m_lastCount As Integer = -1
         Private m_countList As IBindingList
         Private m_focusNew, m_focusFilter As Boolean
@@ -554,7 +555,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     m_focusFilter = False
                     FocusBandEditor(m_newEditors)
                 ElseIf value = GridControl.AutoFilterRowHandle Then
-                    If Not LeaveNewRow() Then Return
+                    ' A view that shows no auto-filter row keeps its focused row.
+                    If Not OptionsView.ShowAutoFilterRow OrElse Not LeaveNewRow() Then Return
                     m_focusFilter = True
                     FocusBandEditor(m_filters.ToDictionary(Function(k) k.Key, Function(k) CType(k.Value, Control)))
                     m_grid.ClearSelection() ' no data row is focused, so none is shown selected
@@ -607,11 +609,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
         End Sub
 
-        ''' <summary>Raises FocusedRowChanged when the focused row is another one.</summary>
+        ''' <summary>Raises FocusedRowChanged when the focused row is another one, or was never told.</summary>
         Private Sub CheckFocus()
             Dim h = FocusedRowHandle
             If h = m_lastFocus Then Return
-            Dim prev = m_lastFocus
+            Dim prev = If(m_lastFocus, GridControl.InvalidRowHandle)
             m_lastFocus = h
             If Not m_focusNew Then ClearErrors()
             RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, h))
@@ -711,6 +713,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             m_editRow = h
             m_editCol = col
             ed.Bounds = m_grid.GetCellDisplayRectangle(col.DgvColumn.Index, h, False)
+            AddHandler ed.PreviewKeyDown, AddressOf Editor_PreviewKeyDown
             AddHandler ed.KeyDown, AddressOf Editor_KeyDown
             AddHandler ed.Validating, AddressOf Editor_Validating
             AddHandler ed.Leave, AddressOf Editor_Leave
@@ -792,6 +795,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
             ed.Parent?.Controls.Remove(ed)
             ed.Dispose()
             If hadFocus AndAlso m_grid IsNot Nothing Then m_grid.Focus()
+        End Sub
+
+        ''' <summary>Enter and Escape in a cell's editor go to its KeyDown (and the view's), not to the grid's or the form's dialog keys.</summary>
+        Private Sub Editor_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs)
+            If e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Escape Then e.IsInputKey = True
         End Sub
 
         Private Sub Editor_KeyDown(sender As Object, e As KeyEventArgs)
@@ -1075,6 +1083,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     Dim ev = ed.GetType().GetEvent("EditValueChanged")
                     If ev IsNot Nothing AndAlso ev.EventHandlerType Is GetType(EventHandler) Then ev.AddEventHandler(ed, changed) Else AddHandler ed.TextChanged, changed
                     AddHandler ed.Enter, Sub() BandEnter(True, col)
+                    AddHandler ed.PreviewKeyDown, AddressOf Editor_PreviewKeyDown
                     AddHandler ed.KeyDown, AddressOf NewEditor_KeyDown
                     AddHandler ed.DoubleClick, Sub(s, e) If TypeOf ed Is TextBoxBase AndAlso CType(ed, TextBoxBase).ReadOnly Then RaiseEvent DoubleClick(Me, e)
                     If m_pending.ContainsKey(col) Then SetEditValue(ed, m_pending(col))
@@ -1155,8 +1164,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Private Sub NewEditor_KeyDown(sender As Object, e As KeyEventArgs)
+            Dim col = m_focusedColumn
             RaiseEvent KeyDown(Me, e)
-            If e.Handled Then Return
+            ' A handler that moved the focus to another cell of the row took the key.
+            If e.Handled OrElse m_focusedColumn IsNot col Then Return
             If e.KeyCode = Keys.Enter Then
                 If UpdateCurrentRow() Then FocusBandEditor(m_newEditors)
                 e.Handled = True
