@@ -457,6 +457,30 @@ Namespace DevExpress.XtraPivotGrid
             Next
         End Sub
 
+        ''' <summary>Mono's grid scrolls by whole columns and rows, showing first the one its scroll bar's value falls in,
+        ''' and gives each bar, as it paints, the range of the columns' (rows') size less a page, which ends inside a column
+        ''' (row): the last column stayed cut at the right edge (and the last row could stay under the horizontal bar).
+        ''' Each range is made to end at the first column (row) from which the rest fits beside (above) the other bar,
+        ''' and the value Mono's range cut short is given back.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            Dim x = HorizontalScrollBar.Value, y = VerticalScrollBar.Value
+            MyBase.OnPaint(e)
+            FitScrollRange(HorizontalScrollBar, x, Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Select(Function(c) c.Width), HorizontalScrollBar.Width)
+            FitScrollRange(VerticalScrollBar, y, Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Visible).Select(Function(r) r.Height), VerticalScrollBar.Height - If(ColumnHeadersVisible, ColumnHeadersHeight, 0))
+        End Sub
+
+        Private Shared Sub FitScrollRange(bar As ScrollBar, value As Integer, sizes As IEnumerable(Of Integer), room As Integer)
+            If Not bar.Visible Then Return
+            Dim rest = sizes.Sum(), start = 0
+            For Each s In sizes
+                If rest <= room Then Exit For
+                rest -= s
+                start += s
+            Next
+            bar.Maximum = start + bar.LargeChange - 1
+            bar.Value = Math.Min(value, start)
+        End Sub
+
         Protected Overrides Sub OnCurrentCellChanged(e As EventArgs)
             MyBase.OnCurrentCellChanged(e)
             If Not m_building Then RaiseEvent FocusedCellChanged(Me, EventArgs.Empty)
