@@ -51,7 +51,11 @@ Public Class PatientsTests
 
     ''' <summary>Starts the program, shows the main window and opens the patient list as its Patients item does.</summary>
     Private Shared Function OpenList(ByVal Name As String) As ctlListAstheneis
-        If PubFrmLstAstheneis IsNot Nothing Then PubFrmLstAstheneis.Close()
+        If PubFrmLstAstheneis IsNot Nothing Then
+            ' The last test's save reloads its list: the reply comes before the list closes.
+            WaitFor(Function() Not PubFrmLstAstheneis.CtlListAstheneis1.LoadingData)
+            PubFrmLstAstheneis.Close()
+        End If
         StartProgram(Name)
         PubFrmMain.Show()
         PubObjDB.ExecuteSQL("INSERT INTO ASTHENEIS (ONOMA, EPONIMO, PATRONIMO, EPAGELMA, DIEFTINSI, POLI, NOMOSPERIOXI, AFM) VALUES ('Nikos', 'Pappas', '', '', '', '', '', '')")
