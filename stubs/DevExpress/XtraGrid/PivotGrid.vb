@@ -465,11 +465,11 @@ Namespace DevExpress.XtraPivotGrid
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             Dim x = HorizontalScrollBar.Value, y = VerticalScrollBar.Value
             MyBase.OnPaint(e)
-            FitScrollRange(HorizontalScrollBar, x, Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Select(Function(c) c.Width), HorizontalScrollBar.Width)
-            FitScrollRange(VerticalScrollBar, y, Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Visible).Select(Function(r) r.Height), VerticalScrollBar.Height - If(ColumnHeadersVisible, ColumnHeadersHeight, 0))
+            FitScrollRange(HorizontalScrollBar, x, Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Select(Function(c) c.Width).ToList(), HorizontalScrollBar.Width)
+            FitScrollRange(VerticalScrollBar, y, Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Visible).Select(Function(r) r.Height).ToList(), VerticalScrollBar.Height - If(ColumnHeadersVisible, ColumnHeadersHeight, 0))
         End Sub
 
-        Private Shared Sub FitScrollRange(bar As ScrollBar, value As Integer, sizes As IEnumerable(Of Integer), room As Integer)
+        Private Shared Sub FitScrollRange(bar As ScrollBar, value As Integer, sizes As List(Of Integer), room As Integer)
             If Not bar.Visible Then Return
             Dim rest = sizes.Sum(), start = 0
             For Each s In sizes
