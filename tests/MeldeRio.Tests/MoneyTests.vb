@@ -92,6 +92,36 @@ Public Class MoneyTests
     End Sub
 
     <Fact>
+    Public Sub AnIncomeCategoryAddedInTheNewRowsPopupTakesItsAmountAsIncome()
+        ' The window of an earlier test's program, disposed with its main window, is not this one's.
+        PubfrmEsodaEksoda = Nothing
+        StartProgram("money_popup")
+        PubFrmMain.Show()
+        LoadEsodaEksoda(PubFrmMain)
+        Dim ctlList As ctlListEsodaEksoda = PubfrmEsodaEksoda.CtlEsodaEksodaListAndPivotAndChart1.CtlListEsodaEksoda1
+        WaitFor(Function() Not ctlList.LoadingData)
+        ' The user enters the new row's category cell, adds an income category in its popup and picks it.
+        Dim ed As CategoriesPopupContainerEdit = ctlList.GridCtlList.Controls.OfType(Of CategoriesPopupContainerEdit).First()
+        ed.Focus()
+        ed.ShowPopup()
+        Dim ctlPopup As CategoriesPopupContainerControl = CType(ed.Properties.PopupControl, CategoriesPopupContainerControl)
+        ctlPopup.txtCategory.Text = "Whitening fees"
+        ctlPopup.btnAdd.PerformClick()
+        ed.EditValue = CInt(PubObjDB.ExecuteScalar("SELECT MAX(ID) FROM ESODA_EKSODA_CATEGORIES"))
+        ed.ClosePopup()
+        ' Enter on it moves on to the income amount.
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ed, {New KeyEventArgs(Keys.Enter)})
+
+        Assert.Same(ctlList.colESODA_AMOUNT, ctlList.GridViewList.FocusedColumn)
+        With ctlList.GridViewList
+            .SetRowCellValue(.FocusedRowHandle, ctlList.colESODA_AMOUNT, 150.0)
+            .UpdateCurrentRow()
+        End With
+        Assert.Equal(150.0, CDbl(PubObjDB.ExecuteScalar("SELECT ESODA_AMOUNT FROM ESODA_EKSODA")))
+        PubFrmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub AnIssuedInvoiceGetsTheNextNumberOfItsSeriesAndIsListedWithItsTotal()
         Dim PatientID As Integer = StartWithSeries("money_issue")
         PubObjDB.ExecuteSQL("UPDATE ASTHENEIS SET EMAIL = 'nikos@example.com'")

@@ -43,6 +43,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private m_find As TextBox
         Private ReadOnly m_filters As New Dictionary(Of GridColumn, TextBox)
         Private ReadOnly m_newEditors As New Dictionary(Of GridColumn, Control)
+        ' The new-item cell being entered: its editor is open before the focus reaches it.
+        Private m_entering As GridColumn
         Private m_syncing As Boolean
         Private m_sortedList As Object
         Private m_filterString As String = ""
@@ -672,8 +674,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Get
                 If m_editor IsNot Nothing Then Return m_editor
                 If m_focusNew Then
-                    For Each c In m_newEditors.Values
-                        If c.ContainsFocus Then Return c
+                    For Each kv In m_newEditors
+                        If kv.Value.ContainsFocus OrElse kv.Key Is m_entering Then Return kv.Value
                     Next
                 End If
                 Return Nothing
@@ -700,8 +702,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Dim c As Control = Nothing
                 If col Is Nothing OrElse Not m_newEditors.TryGetValue(col, c) Then Return
                 If Not AllowShow() Then Return
-                c.Focus()
-                RaiseEvent ShownEditor(Me, EventArgs.Empty)
+                ' Entering the cell opens its editor (BandEnter); one that has the focus already is shown again.
+                If c.ContainsFocus Then RaiseEvent ShownEditor(Me, EventArgs.Empty) Else c.Focus()
                 Return
             End If
             Dim h = FocusedRowHandle
@@ -1140,12 +1142,19 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
             m_focusedColumn = col
             CheckFocus()
-            ' A new-item cell ShowingEditor gives no editor is read-only; a double-click on it goes to the view.
-            Dim tb = If(isNew, TryCast(m_newEditors(col), TextBoxBase), Nothing)
-            If tb IsNot Nothing AndAlso tb.ReadOnly = AllowShow() Then
-                tb.ReadOnly = Not tb.ReadOnly
+            If Not isNew Then Return
+            ' Entering a new-item cell opens its editor, as ShowEditor does. A cell ShowingEditor gives no
+            ' editor is read-only; a double-click on it goes to the view.
+            Dim shown = AllowShow()
+            Dim tb = TryCast(m_newEditors(col), TextBoxBase)
+            If tb IsNot Nothing AndAlso tb.ReadOnly = shown Then
+                tb.ReadOnly = Not shown
                 ShowNewValue(col)
             End If
+            If Not shown Then Return
+            m_entering = col
+            RaiseEvent ShownEditor(Me, EventArgs.Empty)
+            m_entering = Nothing
         End Sub
 
         Private Sub NewEditorChanged(col As GridColumn, ed As Control)
