@@ -416,9 +416,11 @@ Module modPublicMethods
     ''' Heads the columns of a plain grid with rm's COL_ string of each one's field, and makes the
     ''' hidden ones read-only: Mono's grid, bound again, leaves its current cell on a hidden column,
     ''' where typing would change a row's ID. It fills the widths only at a layout, so one is made for
-    ''' the columns hidden since.
+    ''' the columns hidden since. A click on a row's header makes that row the current one.
     ''' </summary>
     Public Sub SetGridColumns(ByVal Grid As DataGridView)
+        RemoveHandler Grid.MouseDown, AddressOf GridRowHeaderMouseDown
+        AddHandler Grid.MouseDown, AddressOf GridRowHeaderMouseDown
         For Each oColumn As DataGridViewColumn In Grid.Columns
             oColumn.HeaderText = If(rm.GetString("COL_" & oColumn.DataPropertyName), oColumn.HeaderText)
             If Not oColumn.Visible Then oColumn.ReadOnly = True
@@ -426,6 +428,19 @@ Module modPublicMethods
             If Not Grid.ReadOnly AndAlso Not Grid.AllowUserToAddRows Then oColumn.SortMode = DataGridViewColumnSortMode.NotSortable
         Next
         Grid.PerformLayout()
+    End Sub
+
+    ''' <summary>
+    ''' Mono's grid moves its current cell only when a cell is clicked (it raises no row header
+    ''' events), and the lists act on their current row: a press on a row's header moves it to that
+    ''' row, in the column it was in, before the grid selects the row.
+    ''' </summary>
+    Private Sub GridRowHeaderMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Dim Grid As DataGridView = CType(sender, DataGridView)
+        Dim oHit As DataGridView.HitTestInfo = Grid.HitTest(e.X, e.Y)
+        Dim oColumn As DataGridViewColumn = Grid.CurrentCell?.OwningColumn
+        If oColumn Is Nothing OrElse Not oColumn.Visible Then oColumn = Grid.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) c.Visible)
+        If oHit.Type = DataGridViewHitTestType.RowHeader AndAlso oHit.RowIndex >= 0 AndAlso oColumn IsNot Nothing Then Grid.CurrentCell = Grid.Rows(oHit.RowIndex).Cells(oColumn.Index)
     End Sub
 
     ''' <summary>The file the grid layouts are kept in, beside the form positions.</summary>

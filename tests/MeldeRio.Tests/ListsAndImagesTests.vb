@@ -115,6 +115,27 @@ Public Class ListsAndImagesTests
     End Sub
 
     <Fact>
+    Public Sub APaymentTypedAfterAPressOnASuppliersRowHeaderIsHis()
+        ' The list of an earlier test's program, disposed with its main window, is not this one's.
+        PubFrmLstPromitheftes = Nothing
+        StartProgram("lists_header")
+        PubObjDB.ExecuteSQL("INSERT INTO PROMITHEFTES (PROMITHEFTIS) VALUES ('Alpha Dental')")
+        PubObjDB.ExecuteSQL("INSERT INTO PROMITHEFTES (PROMITHEFTIS) VALUES ('Beta Supplies')")
+        PubFrmMain.Show()
+        PubFrmMain.menuClick(PubFrmMain.BarPromitheftes.Name)
+        Dim g As DataGridView = PubFrmLstPromitheftes.GridList
+        Dim r As Rectangle = g.GetCellDisplayRectangle(-1, 1, False)
+        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)})
+        Dim tPayments As DataTable = CType(PubFrmLstPromitheftes.GridPayments.DataSource, DataTable)
+        tPayments.Rows.Add(tPayments.NewRow.ItemArray).Item("POSO") = 50
+        PubFrmLstPromitheftes.btnSave.PerformClick()
+
+        Assert.Equal("Beta Supplies", CStr(PubObjDB.ExecuteScalar("SELECT S.PROMITHEFTIS FROM PROMITHEFTIPLIRWMES P JOIN PROMITHEFTES S ON S.ID = P.HOSTID")))
+        PubFrmLstPromitheftes.Close()
+        PubFrmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub TheMailMergeCsvHasTheRenamedColumnsAndNoFinanceForARoleThatMayNotSeeIt()
         StartProgram("mailmerge")
         NewPatient("Nikos", "Alfa")
