@@ -438,9 +438,10 @@ Module modPublicMethods
     Private Sub GridRowHeaderMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
         Dim Grid As DataGridView = CType(sender, DataGridView)
         Dim oHit As DataGridView.HitTestInfo = Grid.HitTest(e.X, e.Y)
+        If oHit.Type <> DataGridViewHitTestType.RowHeader OrElse oHit.RowIndex < 0 Then Exit Sub
         Dim oColumn As DataGridViewColumn = Grid.CurrentCell?.OwningColumn
         If oColumn Is Nothing OrElse Not oColumn.Visible Then oColumn = Grid.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) c.Visible)
-        If oHit.Type = DataGridViewHitTestType.RowHeader AndAlso oHit.RowIndex >= 0 AndAlso oColumn IsNot Nothing Then Grid.CurrentCell = Grid.Rows(oHit.RowIndex).Cells(oColumn.Index)
+        If oColumn IsNot Nothing Then Grid.CurrentCell = Grid.Rows(oHit.RowIndex).Cells(oColumn.Index)
     End Sub
 
     ''' <summary>The file the grid layouts are kept in, beside the form positions.</summary>
