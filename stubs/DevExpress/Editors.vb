@@ -401,6 +401,11 @@ Namespace DevExpress.XtraEditors
             ScrollBars = Properties.ScrollBars
             WordWrap = Properties.WordWrap
         End Sub
+        ''' <summary>Without AcceptsReturn, Enter adds no line (Mono's multiline box adds one where the form has no AcceptButton).</summary>
+        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+            If e.KeyChar = ControlChars.Cr AndAlso Not AcceptsReturn Then e.Handled = True
+            MyBase.OnKeyPress(e)
+        End Sub
     End Class
 
     ''' <summary>A text box with buttons at its right edge; a click on one raises ButtonPressed.</summary>

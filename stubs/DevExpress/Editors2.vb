@@ -930,8 +930,11 @@ Namespace DevExpress.XtraEditors
             Properties.RaisePopup(Me)
         End Sub
 
+        ''' <summary>Closes the popup and gives the keyboard back to this editor.</summary>
         Public Sub ClosePopup()
-            If popupForm IsNot Nothing Then popupForm.Close()
+            If popupForm Is Nothing Then Return
+            popupForm.Close()
+            Focus()
         End Sub
 
         ''' <summary>Re-reads the value: the text shown may depend on settings that changed.</summary>
@@ -1036,7 +1039,7 @@ Namespace DevExpress.XtraEditors.Popup
         End Sub
 
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
-            If e.KeyCode = Keys.Escape Then Close()
+            If e.KeyCode = Keys.Escape Then m_owner.ClosePopup()
             MyBase.OnKeyDown(e)
         End Sub
 

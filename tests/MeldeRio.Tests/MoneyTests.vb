@@ -100,24 +100,32 @@ Public Class MoneyTests
         LoadEsodaEksoda(PubFrmMain)
         Dim ctlList As ctlListEsodaEksoda = PubfrmEsodaEksoda.CtlEsodaEksodaListAndPivotAndChart1.CtlListEsodaEksoda1
         WaitFor(Function() Not ctlList.LoadingData)
-        ' The user enters the new row's category cell, adds an income category in its popup and picks it.
+        Dim PressEnter = Sub(c As Control) GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(Keys.Enter)})
+        ' The user enters the new row's category cell, adds an income category in its popup and picks it
+        ' by Enter in its list: the cell has the keyboard again.
         Dim ed As CategoriesPopupContainerEdit = ctlList.GridCtlList.Controls.OfType(Of CategoriesPopupContainerEdit).First()
         ed.Focus()
         ed.ShowPopup()
         Dim ctlPopup As CategoriesPopupContainerControl = CType(ed.Properties.PopupControl, CategoriesPopupContainerControl)
         ctlPopup.txtCategory.Text = "Whitening fees"
         ctlPopup.btnAdd.PerformClick()
-        ed.EditValue = CInt(PubObjDB.ExecuteScalar("SELECT MAX(ID) FROM ESODA_EKSODA_CATEGORIES"))
-        ed.ClosePopup()
-        ' Enter on it moves on to the income amount.
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ed, {New KeyEventArgs(Keys.Enter)})
-
+        ctlPopup.lstCategories.SelectedIndex = 0
+        PressEnter(ctlPopup.lstCategories)
+        Assert.True(ed.Focused)
+        ' Enter on it moves on to the income amount, and Enter there to the notes.
+        PressEnter(ed)
         Assert.Same(ctlList.colESODA_AMOUNT, ctlList.GridViewList.FocusedColumn)
-        With ctlList.GridViewList
-            .SetRowCellValue(.FocusedRowHandle, ctlList.colESODA_AMOUNT, 150.0)
-            .UpdateCurrentRow()
-        End With
+        Dim Amount As Control = ctlList.GridViewList.ActiveEditor
+        Amount.Text = "150"
+        PressEnter(Amount)
+        ' That Enter's character reaches the notes, which take no line feed; Enter saves the row.
+        Dim Notes As Control = ctlList.GridViewList.ActiveEditor
+        Dim m As Message = Message.Create(Notes.Handle, &H102, New IntPtr(13), IntPtr.Zero)
+        GetType(TextBoxBase).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Notes, {m})
+        Notes.Text &= "J. Smith"
+        PressEnter(Notes)
         Assert.Equal(150.0, CDbl(PubObjDB.ExecuteScalar("SELECT ESODA_AMOUNT FROM ESODA_EKSODA")))
+        Assert.Equal("J. Smith", CStr(PubObjDB.ExecuteScalar("SELECT NOTES FROM ESODA_EKSODA")))
         PubFrmMain.Dispose()
     End Sub
 
