@@ -121,7 +121,10 @@ Public Class RepositoryItemCategoryPopupContainerEdit
         DataSource = d
         myRepo.DataSource = d
 
-        AddHandler myRepo.DataSourceChanged, AddressOf myrepoDatasourrcechange
+        If myRepo IsNot Me Then
+            RemoveHandler myRepo.DataSourceChanged, AddressOf myrepoDatasourrcechange
+            AddHandler myRepo.DataSourceChanged, AddressOf myrepoDatasourrcechange
+        End If
         RaiseEvent DataSourceChanged(d)
     End Sub
     Private Sub myrepoDatasourrcechange(d As DataTable)
