@@ -2,16 +2,16 @@ Imports System.ComponentModel
 
 Public Class ctlA
 
-    <Browsable(True), _
-    DesignerSerializationVisibility(DesignerSerializationVisibility.Content), _
-    Localizable(True), _
-    DefaultValue("dafaultLabel"), _
-    EditorBrowsable(EditorBrowsableState.Always)> _
     Private _LabelText As String = "label"
 
     ''' <summary>
     ''' Setter keeps the field and Label1 in step; the initial "label" reaches Label1 only once set.
     ''' </summary>
+    <Browsable(True), _
+    DesignerSerializationVisibility(DesignerSerializationVisibility.Visible), _
+    Localizable(True), _
+    DefaultValue("label"), _
+    EditorBrowsable(EditorBrowsableState.Always)> _
     Public Property LabelText() As String
         Set(ByVal value As String)
             _LabelText = value
