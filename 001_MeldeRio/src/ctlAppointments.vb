@@ -385,6 +385,7 @@ Public Class ctlAppointments
     ''' afterwards by matching the ID custom field.
     ''' </summary>
     Private Sub AsyncDataReciever_onDatasetReturn(oDataset As System.Data.DataSet) Handles AsyncDataReciever.onDatasetReturn
+        Dim CountedDown As Boolean = False
         Try
             Dim SelectedAppointment As DevExpress.XtraScheduler.Appointment
             Dim SelectedResourceIndex As Integer
@@ -432,6 +433,7 @@ Public Class ctlAppointments
             ' One decrement per returned dataset, including discarded ones, keeps the countdown in
             ' step with the requests made.
             Me.LoadingData() = False
+            CountedDown = True
             For Each apt As Integer In SelectedApts
                 For ctr As Integer = SchedulerStorage1.Appointments.Count - 1 To 0 Step -1
                     If CInt(SchedulerStorage1.Appointments(ctr).CustomFields("ID")) = apt Then
@@ -447,7 +449,7 @@ Public Class ctlAppointments
             End If
 
         Catch ex As Exception
-            LoadingData = True
+            If Not CountedDown Then LoadingData = False
             PubObjErr.ShowBadError(ex, "")
         Finally
             ' Pairs with BeginUpdate above, which sits inside the Try, so the scheduler is never
@@ -511,7 +513,7 @@ Public Class ctlAppointments
             ' scheduler schema at the same list position. A resource is hidden when CHHIDE is
             ' true.
             If CInt(Resource.CustomFields.Item("APPOINTMENTCOLOR")) = &HFFFFFF Then
-                Resource.Color = SchedulerControl1.ResourceColorSchemas(ctr).Cell
+                Resource.Color = SchedulerControl1.ResourceColorSchemas(ctr Mod SchedulerControl1.ResourceColorSchemas.Count).Cell
             Else
                 Resource.Color = System.Drawing.Color.FromArgb(CInt(Resource.CustomFields.Item("APPOINTMENTCOLOR")))
             End If
@@ -791,6 +793,7 @@ Public Class ctlAppointments
                 Dim hBrush As Drawing2D.HatchBrush = New Drawing2D.HatchBrush(Drawing2D.HatchStyle.BackwardDiagonal, Color.FromArgb(100, Color.Gray.R, Color.Gray.G, Color.Gray.B), Color.Transparent)
                 e.DrawDefault()
                 e.Graphics.FillRectangle(hBrush, e.Bounds)
+                hBrush.Dispose()
                 e.Handled = True
             End If
 
@@ -826,7 +829,7 @@ Public Class ctlAppointments
         ' wide text gives 90, so it is drawn at 100.
         Dim iX As Integer = e.Bounds.X + CType(Math.Round(e.Bounds.Width / 2, 0), Integer) - CType(Math.Round(textSize.Width / 2, 0), Integer)
         Dim x As Integer = CType(IIf(iX > e.Bounds.X, e.Bounds.X + CType(Math.Round(e.Bounds.Width / 2, 0), Integer) - CType(Math.Round(textSize.Width / 2, 0), Integer), e.Bounds.X), Integer)
-        e.Cache.DrawString(timeString, tc.Appearance.Font, New SolidBrush(System.Drawing.Color.White), New System.Drawing.Rectangle(x, e.Bounds.Y + CType(Math.Round(e.Bounds.Height / 2, 0), Integer) - CType(Math.Round(textSize.Height / 2, 0), Integer), CType(textSize.Width, Integer), e.Bounds.Height), StringFormat.GenericDefault)
+        e.Cache.DrawString(timeString, tc.Appearance.Font, Brushes.White, New System.Drawing.Rectangle(x, e.Bounds.Y + CType(Math.Round(e.Bounds.Height / 2, 0), Integer) - CType(Math.Round(textSize.Height / 2, 0), Integer), CType(textSize.Width, Integer), e.Bounds.Height), StringFormat.GenericDefault)
 
     End Sub
     Private Function IsResourceAvailable(ByVal Resource As DevExpress.XtraScheduler.Resource, ByVal oDate As Date) As Boolean
@@ -1084,8 +1087,8 @@ Public Class ctlAppointments
      ConvertDBNull(Of String)(vi.Appointment.CustomFields("TIL3"), ""), _
      ConvertDBNull(Of String)(vi.Appointment.CustomFields("TIL4"), "")}
         ' Phone values are paired with the PERTIL values by index.
-        tooltipTel = "<color=blue>" & MakeSearatedString(TeoArr, tooltipTeoArr, "", " , ") & "</color>"
-        textNotes = IIf(tooltipTel = "", "", "<br>" & tooltipTel).ToString & textNotes
+        tooltipTel = MakeSearatedString(TeoArr, tooltipTeoArr, "", " , ")
+        textNotes = IIf(tooltipTel = "", "", "<br><color=blue>" & tooltipTel & "</color>").ToString & textNotes
 
         e.SuperTip = New DevExpress.Utils.SuperToolTip
         With e.SuperTip

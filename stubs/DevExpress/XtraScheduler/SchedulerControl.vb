@@ -140,10 +140,14 @@ Namespace DevExpress.XtraScheduler
                 list.Add(New SchedulerColorSchema(Color.FromArgb(&HFF000000 Or c)))
             Next
         End Sub
-        ''' <summary>The schema at the place (the list repeats past its end).</summary>
         Default Public ReadOnly Property Item(index As Integer) As SchedulerColorSchema
             Get
-                Return list(Math.Abs(index) Mod list.Count)
+                Return list(index)
+            End Get
+        End Property
+        Public ReadOnly Property Count As Integer
+            Get
+                Return list.Count
             End Get
         End Property
     End Class
