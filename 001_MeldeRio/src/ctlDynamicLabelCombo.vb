@@ -28,6 +28,8 @@ Public Class ctlDynamicLabelCombo
         ' minimum.
         If posibleWidth > Me.LookUpEditMain.MinimumSize.Width Then
             Me.LookUpEditMain.Width = posibleWidth
+        Else
+            Me.LookUpEditMain.Width = Me.LookUpEditMain.MinimumSize.Width
         End If
     End Sub
 
