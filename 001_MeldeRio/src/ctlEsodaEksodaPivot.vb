@@ -224,13 +224,14 @@ Public Class ctlEsodaEksodaPivot
             xlOptions.ShowGridLines = True
             xlOptions.TextExportMode = TextExportMode.Text
 
-            Dim sfdEsodaEksodaPivot As New SaveFileDialog
-            sfdEsodaEksodaPivot.FileName = "ExpensesAndIncomesPivotTable.xls"
-            Dim result As DialogResult = sfdEsodaEksodaPivot.ShowDialog
+            Using sfdEsodaEksodaPivot As New SaveFileDialog
+                sfdEsodaEksodaPivot.FileName = "ExpensesAndIncomesPivotTable.xls"
+                Dim result As DialogResult = sfdEsodaEksodaPivot.ShowDialog
 
-            If result = Windows.Forms.DialogResult.OK AndAlso sfdEsodaEksodaPivot.FileName.Trim <> "" Then
-                Me.Grid.ExportToXls(sfdEsodaEksodaPivot.FileName, xlOptions)
-            End If
+                If result = Windows.Forms.DialogResult.OK AndAlso sfdEsodaEksodaPivot.FileName.Trim <> "" Then
+                    Me.Grid.ExportToXls(sfdEsodaEksodaPivot.FileName, xlOptions)
+                End If
+            End Using
 
             xlOptions = Nothing
 
@@ -302,6 +303,9 @@ Public Class ctlEsodaEksodaPivot
             ' set.
             Me.Controls.Remove(Me.Grid)
             Me.ParentForm.Close()
+            ' Taken out of the form, the grid is not disposed with it; it is disposed once its own
+            ' key handling is over.
+            Me.Grid.BeginInvoke(New MethodInvoker(AddressOf Me.Grid.Dispose))
         End If
 
     End Sub
