@@ -267,24 +267,29 @@ Public Property EpilegmenosAsthenis(Optional ByVal intCaller As modEnums.Source 
     ''' </summary>
     Private Sub BackgroundWorkerImgLoad_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerImgLoad.DoWork
         Dim strDatabase As String
-        Dim oDB As cData
-        With oCollDocs
-            SyncLock pubObjDB
-                strDatabase = pubObjDB.Connection.ConnectionString
-                oDB = pubObjDB.DBFace.Clone
-                oDB.CreateConnection(strDatabase, False)
-                .oDB = oDB
+        Dim oDB As cData = Nothing
+        Try
+            With oCollDocs
+                SyncLock pubObjDB
+                    strDatabase = pubObjDB.Connection.ConnectionString
+                    oDB = pubObjDB.DBFace.Clone
+                    oDB.CreateConnection(strDatabase, False)
+                    .oDB = oDB
 
-                'LOAD MOST RECENT DOCUMENTS - TotalLoadedImages declares the # of documents loaded 
-                .LoadObjectsInCollection(Me.TotalLoadedImages, Me.EpilegmenosAsthenisID)
-            End SyncLock
-            'LOAD THE REST OF THE DOCUMENTS
-            .LoadAllDocuments(CType(sender, BackgroundWorker), e)
-        End With
-        oDB.Connection.Close()
-        oDB.Connection.Dispose()
-        oDB = Nothing
-        oCollDocs = Nothing
+                    'LOAD MOST RECENT DOCUMENTS - TotalLoadedImages declares the # of documents loaded 
+                    .LoadObjectsInCollection(Me.TotalLoadedImages, Me.EpilegmenosAsthenisID)
+                End SyncLock
+                'LOAD THE REST OF THE DOCUMENTS
+                .LoadAllDocuments(CType(sender, BackgroundWorker), e)
+            End With
+        Finally
+            If oDB IsNot Nothing AndAlso oDB.Connection IsNot Nothing Then
+                oDB.Connection.Close()
+                oDB.Connection.Dispose()
+            End If
+            oDB = Nothing
+            oCollDocs = Nothing
+        End Try
     End Sub
 
     ''' <summary>
@@ -663,7 +668,7 @@ Public Property EpilegmenosAsthenis(Optional ByVal intCaller As modEnums.Source 
                         Select Case Obj.DocumentType
                             Case modEnums.Document.Synedria
                                 Obj.RelatedPatientTreatment.oDB = pubObjDB
-                                Obj.RelatedPatientTreatment.LipsiStixeiwn(Obj.ID)
+                                Obj.RelatedPatientTreatment.LipsiStixeiwn(Obj.RelatedPatientTreatment.ID)
                                 Obj.isImage = True
                                 CtlPicEdit.oDocument = Obj
                                 CtlPicEdit.isImage = True
@@ -953,85 +958,90 @@ Public Property EpilegmenosAsthenis(Optional ByVal intCaller As modEnums.Source 
             oDB = pubObjDB.DBFace.Clone
 
         End SyncLock
-        oDB.CreateConnection(strDatabase, False)
+        Try
+            oDB.CreateConnection(strDatabase, False)
 
-        Dim s As Integer = 0
+            Dim s As Integer = 0
 
-        For Each Fi In NewFiles
-            If Me.BackgroundWorkerFileAdd.CancellationPending Then
-                e.Cancel = True
-                Exit For
-            End If
-            Doc = New cDocument()
-            InsertAsImage = Fi.isImage
-            Fl = Fi.File
-            Asthenis = Fi.Asthenis
-
-            s += 1
-            With Doc
-                .objDB = oDB
-                If InsertAsImage Then
-                    .DocumentType = modEnums.Document.Eikona
-                Else
-                    .DocumentType = modEnums.Document.Undefined
+            For Each Fi In NewFiles
+                If Me.BackgroundWorkerFileAdd.CancellationPending Then
+                    e.Cancel = True
+                    Exit For
                 End If
-                .RelatedPatient.ID = cDocument.GetRelatedPatientID(Asthenis)
+                Doc = New cDocument()
+                InsertAsImage = Fi.isImage
+                Fl = Fi.File
+                Asthenis = Fi.Asthenis
 
-                ' Entries without a File carry an in-memory bitmap in Fi.bmp. These, and valid
-                ' image files, are re-encoded as JPEG with a 500x500 thumbnail, while anything
-                ' else is stored as raw file bytes with an extension icon as its thumbnail.
-                If IsValidImage(Fi.File) OrElse Fi.File Is Nothing Then
-                    If Fi.File Is Nothing Then
-                        Img = Fi.bmp
+                s += 1
+                With Doc
+                    .objDB = oDB
+                    If InsertAsImage Then
+                        .DocumentType = modEnums.Document.Eikona
                     Else
-                        Img = DirectCast(System.Drawing.Bitmap.FromFile(Fi.File.FullName), Bitmap)
+                        .DocumentType = modEnums.Document.Undefined
                     End If
+                    .RelatedPatient.ID = cDocument.GetRelatedPatientID(Asthenis)
 
-                    .DocumentBLOB = imageToByteArray(Img, System.Drawing.Imaging.ImageFormat.Jpeg)
-                    .ImageStoreLargeThumb = GetScaledBitmap(New Bitmap(Img), New Size(500, 500))
+                    ' Entries without a File carry an in-memory bitmap in Fi.bmp. These, and valid
+                    ' image files, are re-encoded as JPEG with a 500x500 thumbnail, while anything
+                    ' else is stored as raw file bytes with an extension icon as its thumbnail.
+                    If IsValidImage(Fi.File) OrElse Fi.File Is Nothing Then
+                        If Fi.File Is Nothing Then
+                            Img = Fi.bmp
+                        Else
+                            Img = DirectCast(System.Drawing.Bitmap.FromFile(Fi.File.FullName), Bitmap)
+                        End If
 
-                    .isImage = True
-                Else
-                    Img = getBitmapFromExtension(Fi.File.Extension, True)
-                    .DocumentBLOB = FileToByteArray(Fl)
-                    .ImageStoreLargeThumb = GetCenteredImage(Img, New Rectangle(0, 0, 500, 500), New Rectangle(0, 0, Img.Width * 5, Img.Height * 5), System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic, GraphicsUnit.Pixel, 0, 0)
-                    .isImage = False
-                End If
-                ' When File is Nothing, Img is Fi.bmp itself, so the caller's bitmap is disposed
-                ' here.
-                Img.Dispose()
-                Img = Nothing
-                .RelatedPatient = IIf(Asthenis Is Nothing, .RelatedPatient, Asthenis)
-                If Not Fl Is Nothing Then
-                    .FileNameWithoutExtension = IO.Path.GetFileNameWithoutExtension(Fl.FullName)
-                    .FileExtension = Fl.Extension
-                Else
-                    .FileNameWithoutExtension = cDocument.GetFileTitle(Nothing)
-                    .FileExtension = cDocument.GetFileExtension(Nothing)
-                End If
-                ' For images this is the JPEG length, not the size of the source file.
-                Doc.FileSize = Doc.DocumentBLOB.Length
-                Dim uParameters2(3) As Object
-                uParameters2(0) = "WillAddFile"
-                uParameters2(1) = cDocument.GetFileName(Doc)
-                uParameters2(2) = s
-                uParameters2(3) = NewFiles.Count
-                Me.BackgroundWorkerFileAdd.ReportProgress(100, uParameters2)
+                        .DocumentBLOB = imageToByteArray(Img, System.Drawing.Imaging.ImageFormat.Jpeg)
+                        .ImageStoreLargeThumb = GetScaledBitmap(New Bitmap(Img), New Size(500, 500))
 
-                Doc.Insert()
-            End With
-            ' The blob and the connection reference are dropped before the document goes to the UI
-            ' thread, and oDB is closed after the loop.
-            Doc.DocumentBLOB = Nothing
-            Doc.objDB = Nothing
-            Dim uParameters(1) As Object
-            uParameters(0) = "FileAdded"
-            uParameters(1) = Doc
-            Me.BackgroundWorkerFileAdd.ReportProgress(0, uParameters)
-        Next
-        oDB.Connection.Close()
-        oDB.Connection.Dispose()
-        oDB = Nothing
+                        .isImage = True
+                    Else
+                        Img = getBitmapFromExtension(Fi.File.Extension, True)
+                        .DocumentBLOB = FileToByteArray(Fl)
+                        .ImageStoreLargeThumb = GetCenteredImage(Img, New Rectangle(0, 0, 500, 500), New Rectangle(0, 0, Img.Width * 5, Img.Height * 5), System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic, GraphicsUnit.Pixel, 0, 0)
+                        .isImage = False
+                    End If
+                    ' When File is Nothing, Img is Fi.bmp itself, so the caller's bitmap is disposed
+                    ' here.
+                    Img.Dispose()
+                    Img = Nothing
+                    .RelatedPatient = IIf(Asthenis Is Nothing, .RelatedPatient, Asthenis)
+                    If Not Fl Is Nothing Then
+                        .FileNameWithoutExtension = IO.Path.GetFileNameWithoutExtension(Fl.FullName)
+                        .FileExtension = Fl.Extension
+                    Else
+                        .FileNameWithoutExtension = cDocument.GetFileTitle(Nothing)
+                        .FileExtension = cDocument.GetFileExtension(Nothing)
+                    End If
+                    ' For images this is the JPEG length, not the size of the source file.
+                    Doc.FileSize = Doc.DocumentBLOB.Length
+                    Dim uParameters2(3) As Object
+                    uParameters2(0) = "WillAddFile"
+                    uParameters2(1) = cDocument.GetFileName(Doc)
+                    uParameters2(2) = s
+                    uParameters2(3) = NewFiles.Count
+                    Me.BackgroundWorkerFileAdd.ReportProgress(100, uParameters2)
+
+                    Doc.Insert()
+                End With
+                ' The blob and the connection reference are dropped before the document goes to the UI
+                ' thread, and oDB is closed after the loop.
+                Doc.DocumentBLOB = Nothing
+                Doc.objDB = Nothing
+                Dim uParameters(1) As Object
+                uParameters(0) = "FileAdded"
+                uParameters(1) = Doc
+                Me.BackgroundWorkerFileAdd.ReportProgress(0, uParameters)
+            Next
+        Finally
+            If oDB.Connection IsNot Nothing Then
+                oDB.Connection.Close()
+                oDB.Connection.Dispose()
+            End If
+            oDB = Nothing
+        End Try
     End Sub
 
     Private Sub BackgroundWorkerFileAdd_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorkerFileAdd.ProgressChanged
