@@ -26,7 +26,7 @@ Public Class ctlIstorikoBase
 
     Public Function SaveIfDirty() As Boolean
         If IsDirty Then
-            Save()
+            If Not Save() Then Return False
             IsDirty = False
             Return True
         End If
@@ -169,11 +169,12 @@ Public Class ctlIstorikoBase
         ' Without a database object nothing is loaded and the counter stays 0.
         If PubObjDB Is Nothing Then Exit Sub
         Dim selectSQL As String = GetLoadDataSQL()
-        Dim dr As System.Data.IDataReader = PubObjDB.GetDataReader(selectSQL, Nothing)
-        While dr.Read
-            UpdatesCounter = dr("UPDATES_COUNTER")
-            GetMyUserControls(Controls, dr)
-        End While
+        Using dr As System.Data.IDataReader = PubObjDB.GetDataReader(selectSQL, Nothing)
+            While dr.Read
+                UpdatesCounter = dr("UPDATES_COUNTER")
+                GetMyUserControls(Controls, dr)
+            End While
+        End Using
     End Sub
 
     Public Property LastModified As Date?
