@@ -13,9 +13,11 @@ Public Class ctlLabelDateMemo
     Public Overrides Sub LoadData(ByVal record As System.Data.IDataReader)
         MyBase.LoadData(record)
         ' The column is the control name plus a suffix, e.g. a control named Notes reads
-        ' Notes_DATE1. A null date leaves the editor's current value untouched.
+        ' Notes_DATE1. A null date clears the editor.
         If Not record.IsDBNull(record.GetOrdinal(Name & "_DATE1")) Then
             DateEditMain.EditValue = CDate(record.Item(Name & "_DATE1"))
+        Else
+            DateEditMain.EditValue = Nothing
         End If
     End Sub
 
