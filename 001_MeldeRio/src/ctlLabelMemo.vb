@@ -11,9 +11,11 @@ Public Class ctlLabelMemo
 
     Public Overrides Sub LoadData(ByVal record As System.Data.IDataReader)
         MyBase.LoadData(record)
-        ' A null column keeps whatever the editor already held instead of clearing it.
+        ' A null column clears whatever the editor already held.
         If Not record.IsDBNull(record.GetOrdinal(Name & "_MEMO1")) Then
             MemoEdit.EditValue = CStr(record.Item(Name & "_MEMO1"))
+        Else
+            MemoEdit.EditValue = Nothing
         End If
     End Sub
 
