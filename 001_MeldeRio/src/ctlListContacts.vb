@@ -133,7 +133,7 @@ Public Class ctlListContacts
 
                 GridViewListContacts.FocusedRowHandle = -999997
                 GridViewListContacts.FocusedColumn = colLASTNAME
-                If Me.ParentForm.Focused Then GridViewListContacts.ShowEditor()
+                If Me.ParentForm.ContainsFocus Then GridViewListContacts.ShowEditor()
 
             End If
 
