@@ -640,7 +640,7 @@ Public Class ctlListEsodaEksoda
         Else
             PanelTop.Width = Me.btnPrint.Right - btnExport.Left
         End If
-        PanelTop.Left = Me.Right - PanelTop.Width - 5
+        PanelTop.Left = Me.ClientSize.Width - PanelTop.Width - 5
     End Sub
 
     Private Sub GridViewList_ShownEditor(sender As System.Object, e As System.EventArgs) Handles GridViewList.ShownEditor
