@@ -279,7 +279,9 @@ Public Class ctlListInvoices
         If e.SummaryProcess = CustomSummaryProcess.Calculate Then
             Dim objInvoiceStatus As InvoiceStatus = CType(GridViewList.GetRowCellValue(e.RowHandle, colSTATUS), InvoiceStatus)
             If objInvoiceStatus = InvoiceStatus.Finalized OrElse objInvoiceStatus = InvoiceStatus.Proforma Then
-                grand_total_sum += CType(e.FieldValue, Decimal)
+                If e.FieldValue IsNot Nothing AndAlso Not IsDBNull(e.FieldValue) Then
+                    grand_total_sum += CType(e.FieldValue, Decimal)
+                End If
             End If
         End If
 
@@ -380,6 +382,15 @@ Public Class ctlListInvoices
 
     End Sub
 
+    Private _CancelledStatusFont As Font = Nothing
+
+    Private Sub ctlListInvoices_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If _CancelledStatusFont IsNot Nothing Then
+            _CancelledStatusFont.Dispose()
+            _CancelledStatusFont = Nothing
+        End If
+    End Sub
+
     Private Sub GridViewList_RowCellStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles GridViewList.RowCellStyle
 
         If e.Column Is colSTATUS Then
@@ -390,7 +401,10 @@ Public Class ctlListInvoices
                     e.Appearance.ForeColor = Color.Green
                 Case InvoiceStatus.Cancelled
                     e.Appearance.ForeColor = Color.Red
-                    e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                    If _CancelledStatusFont Is Nothing Then
+                        _CancelledStatusFont = New Font(e.Appearance.Font, FontStyle.Bold)
+                    End If
+                    e.Appearance.Font = _CancelledStatusFont
                 Case InvoiceStatus.Proforma
                     e.Appearance.ForeColor = Color.Green
                 Case InvoiceStatus.ReciptDraft
