@@ -170,7 +170,7 @@ Public Class frmPerioExam
     ''' </summary>
     Private Sub frmPerioExam_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Dim retVal As MsgBoxResult
-        Dim Buttons As MsgBoxStyle = MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or _
+        Dim Buttons As MsgBoxStyle = MsgBoxStyle.YesNo Or _
         MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2
 
         If Not DataSaved Then
