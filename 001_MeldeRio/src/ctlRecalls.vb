@@ -214,7 +214,7 @@ Public Class ctlRecalls
     Private Sub AsyncDataReciever_onDatasetReturn(ByVal oDataset As System.Data.DataSet) Handles AsyncDataReciever.onDatasetReturn
         Try
             GridCtlRecalls.BeginUpdate()
-            Dim iFocusedRow As Integer = 0
+            Dim iFocusedRow As Integer = DevExpress.XtraGrid.GridControl.InvalidRowHandle
             If GridViewRecalls.GetFocusedRowCellValue(colID) IsNot Nothing Then
                 iFocusedRow = GridViewRecalls.FocusedRowHandle
             End If
@@ -369,9 +369,10 @@ Public Class ctlRecalls
     End Sub
 
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
+        Dim popCols As New List(Of GridColumn)
+        Dim popFixed As New List(Of Boolean)
         Try
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-            Dim popCols As New List(Of GridColumn)
             Dim options As New DevExpress.XtraPrinting.XlsExportOptions
             options.ShowGridLines = True
             options.TextExportMode = DevExpress.XtraPrinting.TextExportMode.Text
@@ -386,6 +387,7 @@ Public Class ctlRecalls
                     For Each Col As GridColumn In GridViewRecalls.Columns
                         If Not Col.Visible Then
                             popCols.Add(Col)
+                            popFixed.Add(Col.OptionsColumn.FixedWidth)
                             Col.Visible = True
 
 
@@ -401,15 +403,16 @@ Public Class ctlRecalls
                 End If
             End If
 
-            'Make invisible columns invisible again
             options = Nothing
-            For Each Col As GridColumn In popCols
-                Col.Visible = False
-            Next
-            popCols = Nothing
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, "")
         Finally
+            'Make invisible columns invisible again
+            For i As Integer = 0 To popCols.Count - 1
+                popCols(i).Visible = False
+                popCols(i).OptionsColumn.FixedWidth = popFixed(i)
+            Next
+            popCols = Nothing
             System.Windows.Forms.Cursor.Current = Cursors.Default
         End Try
     End Sub
