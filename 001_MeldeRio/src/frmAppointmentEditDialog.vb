@@ -66,6 +66,7 @@ Public Class frmAppointmentEditDialog
                 frm.StartPosition = FormStartPosition.CenterScreen
                 frm.CtlListAstheneis1.InitControl(MainWrk.modEnums.ListType.AstheneisAppointments)
                 frm.ShowDialog()
+                frm.Dispose()
             End If
         Catch ex As Exception
             PubObjErr.ShowBadError(ex)
@@ -164,7 +165,9 @@ Public Class frmAppointmentEditDialog
             Dim g As System.Drawing.Graphics = Graphics.FromImage(bmp)
 
             g.DrawRectangle(System.Drawing.Pens.DarkGray, 0.0F, 0.0F, width - 1, height - 1)
-            g.FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(row.COLOR)), 1.0F, 1.0F, width - 2, height - 2)
+            Using brush As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(row.COLOR))
+                g.FillRectangle(brush, 1.0F, 1.0F, width - 2, height - 2)
+            End Using
             g.Dispose()
             SmallImages.AddImage(bmp)
             ' The image added just before is the last one, so the item and its swatch stay paired.
@@ -597,7 +600,7 @@ Public Class frmAppointmentEditDialog
     ''' applying changes, and No keeps the dialog open.
     ''' </summary>
     Private Sub frmAppointmentEditDialog_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim msgbx As MsgBoxStyle = MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2
+        Dim msgbx As MsgBoxStyle = MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2
         Dim ans As MsgBoxResult
         If Not DataSaved Then
             ans = MsgBox(rm.GetString("Q_SAVE_CLOSE_WINDOW"), msgbx, PubAppName)
