@@ -184,9 +184,10 @@ Partial Public Class frmAsthenis
         If IsDate(txtGenisi.Text) Then
             ToolTip.SetToolTip(txtGenisi, CType(txtGenisi.Text, Date).ToLongDateString)
             ToolTip.SetToolTip(txtHlikiaAstheni, CType(txtGenisi.Text, Date).ToLongDateString)
-            ' DateDiff by year counts calendar-year boundaries, not birthdays. Someone born in
-            ' December and checked the following January shows as 1 year old.
+            ' DateDiff by year counts calendar-year boundaries, not birthdays, so one year is taken
+            ' off while this year's birthday has not come yet.
             Dim intHlikiaAstheni As Long = DateDiff(DateInterval.Year, CType(txtGenisi.Text, Date), Now)
+            If CType(txtGenisi.Text, Date).AddYears(CInt(intHlikiaAstheni)) > Now.Date Then intHlikiaAstheni -= 1
             If intHlikiaAstheni > 1 Then txtHlikiaAstheni.Text = intHlikiaAstheni & rm.GetString("YEAR_OLD_MORE") 'years old
             If intHlikiaAstheni = 1 Then txtHlikiaAstheni.Text = intHlikiaAstheni & rm.GetString("YEAR_OLD_1") 'year old
             ' Ages below 1, including birth dates in the future, leave the age box empty.
@@ -216,7 +217,10 @@ Partial Public Class frmAsthenis
 
             SourcePictureImageScaledRect = GetScaledRectangle(New Rectangle(0, 0, SourcePictureImage.Width, SourcePictureImage.Height), New Rectangle(0, 0, CtlPicPatient.picDocument.Width, CtlPicPatient.picDocument.Height))
 
+            Dim OldPictureImage As Image = CtlPicPatient.picDocument.Image
             CtlPicPatient.picDocument.Image = GetCenteredImage(SourcePictureImage, New Rectangle(0, 0, CtlPicPatient.picDocument.Width, CtlPicPatient.picDocument.Height), SourcePictureImageScaledRect, System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic, System.Drawing.GraphicsUnit.Pixel, 1, 1)
+            SourcePictureImage.Dispose()
+            If OldPictureImage IsNot Nothing Then OldPictureImage.Dispose()
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, "")
         Finally
@@ -300,60 +304,63 @@ Partial Public Class frmAsthenis
         ' A patient with no ID yet has no appointments to load.
         If ID = "" Then Exit Sub
         GridRandevouV2.BeginUpdate()
+        Try
 
-        selectedAptID = 0
-        ' Remembers the focused appointment ID before the grid is cleared, so focus can be
-        ' restored after the reload.
-        If GridRandevouViewV2.GetFocusedRowCellValue(colID) IsNot Nothing Then selectedAptID = CType(GridRandevouViewV2.GetFocusedRowCellValue(colID), Integer)
-        Randevou1.Clear()
-        sql = "SELECT ID, Enarksi, Liksi, Simioseis,IDAstheni,Katastasi,AR_VIVLIOU_ASTHENWN" _
-            & " FROM AsthenwnRandevou"
-        ' Val then CLng forces a number into the SQL. An ID with no leading digits becomes 0.
-        sql = sql & " WHERE IDAstheni=" & CLng(Val(objAsthenis.ID))
-        sql = sql & " ORDER BY Enarksi Desc"
-        'DataBase Access Point
-        DS = PubObjDB.GetDataSet(sql)
-        ' The table is renamed so Merge fills the typed table of that name. Under any other name,
-        ' Merge would add a separate table.
-        DS.Tables(0).TableName = "AsthenwnRandevou"
-        'DataWrk always return DataTable as a first table in DataSet
-        Randevou1.Merge(DS.Tables(0))
-        DS.Dispose()
-        DS = Nothing
-        'done
+            selectedAptID = 0
+            ' Remembers the focused appointment ID before the grid is cleared, so focus can be
+            ' restored after the reload.
+            If GridRandevouViewV2.GetFocusedRowCellValue(colID) IsNot Nothing Then selectedAptID = CType(GridRandevouViewV2.GetFocusedRowCellValue(colID), Integer)
+            Randevou1.Clear()
+            sql = "SELECT ID, Enarksi, Liksi, Simioseis,IDAstheni,Katastasi,AR_VIVLIOU_ASTHENWN" _
+                & " FROM AsthenwnRandevou"
+            ' Val then CLng forces a number into the SQL. An ID with no leading digits becomes 0.
+            sql = sql & " WHERE IDAstheni=" & CLng(Val(objAsthenis.ID))
+            sql = sql & " ORDER BY Enarksi Desc"
+            'DataBase Access Point
+            DS = PubObjDB.GetDataSet(sql)
+            ' The table is renamed so Merge fills the typed table of that name. Under any other name,
+            ' Merge would add a separate table.
+            DS.Tables(0).TableName = "AsthenwnRandevou"
+            'DataWrk always return DataTable as a first table in DataSet
+            Randevou1.Merge(DS.Tables(0))
+            DS.Dispose()
+            DS = Nothing
+            'done
 
-        objAstheniRandevou = New cAstheniRandevou
-        objAstheniRandevou.oObjDB = PubObjDB
-        lblFirstRandevou.Text = objAstheniRandevou.FirstRandevou(ID)
-        lblLastRandevou.Text = objAstheniRandevou.LastRandevou(ID)
-        lblNextRandevou.Text = objAstheniRandevou.NextRandevou(ID)
-        objAstheniRandevou = Nothing
+            objAstheniRandevou = New cAstheniRandevou
+            objAstheniRandevou.oObjDB = PubObjDB
+            lblFirstRandevou.Text = objAstheniRandevou.FirstRandevou(ID)
+            lblLastRandevou.Text = objAstheniRandevou.LastRandevou(ID)
+            lblNextRandevou.Text = objAstheniRandevou.NextRandevou(ID)
+            objAstheniRandevou = Nothing
 
-        ' Delete and print are enabled only when the patient has at least one appointment.
-        If GridRandevouViewV2.RowCount > 0 Then
-            btnDeleteRandevou.Enabled = True
-            btnPrintRandevou.Enabled = True
-        Else
-            btnDeleteRandevou.Enabled = False
-            btnPrintRandevou.Enabled = False
-        End If
-        ' The global recall screen is refreshed only when asked for and only for patients marked
-        ' Remind.
-        If ReloadAllRecalls AndAlso CType(objAsthenis, cPerson).Remind Then
-            If PubFrmRecalls IsNot Nothing Then
-                'reload recalls in all screen
-                PubFrmRecalls.UpdateGridData(False)
+            ' Delete and print are enabled only when the patient has at least one appointment.
+            If GridRandevouViewV2.RowCount > 0 Then
+                btnDeleteRandevou.Enabled = True
+                btnPrintRandevou.Enabled = True
+            Else
+                btnDeleteRandevou.Enabled = False
+                btnPrintRandevou.Enabled = False
             End If
-        End If
+            ' The global recall screen is refreshed only when asked for and only for patients marked
+            ' Remind.
+            If ReloadAllRecalls AndAlso CType(objAsthenis, cPerson).Remind Then
+                If PubFrmRecalls IsNot Nothing Then
+                    'reload recalls in all screen
+                    PubFrmRecalls.UpdateGridData(False)
+                End If
+            End If
 
-        'ksana foxaros sthn eggrafh pou eimaste afou exei ginei T.U.
-        'Update Grid Banner
-        If selectedAptID > 0 Then
-            ' Looks the remembered ID up again, because row handles change after Clear and Merge.
-            focusedRowHandle = GridRandevouViewV2.LocateByValue(0, colID, selectedAptID)
-            GridRandevouViewV2.FocusedRowHandle = focusedRowHandle
-        End If
-        GridRandevouV2.EndUpdate()
+            'ksana foxaros sthn eggrafh pou eimaste afou exei ginei T.U.
+            'Update Grid Banner
+            If selectedAptID > 0 Then
+                ' Looks the remembered ID up again, because row handles change after Clear and Merge.
+                focusedRowHandle = GridRandevouViewV2.LocateByValue(0, colID, selectedAptID)
+                GridRandevouViewV2.FocusedRowHandle = focusedRowHandle
+            End If
+        Finally
+            GridRandevouV2.EndUpdate()
+        End Try
 
     End Sub
 
@@ -472,6 +479,7 @@ Partial Public Class frmAsthenis
                 ofrmRecall.CallerForm = Me
                 ofrmRecall.StartPosition = FormStartPosition.CenterScreen
                 ofrmRecall.ShowDialog()
+                ofrmRecall.Dispose()
             End If
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, "")
@@ -497,6 +505,7 @@ Partial Public Class frmAsthenis
         ofrmRecall.objRecall = ObjRecall
         ofrmRecall.CallerForm = Me
         ofrmRecall.ShowDialog()
+        ofrmRecall.Dispose()
 
     End Sub
 

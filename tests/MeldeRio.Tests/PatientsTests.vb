@@ -79,6 +79,9 @@ Public Class PatientsTests
         Dim frm As frmAsthenis = PubFrmMain.MdiChildren.OfType(Of frmAsthenis).Single
         frm.LookUpEponimo.Text = "Georgiou"
         frm.LookUpOnoma.Text = "Eleni"
+        ' Born thirty years ago tomorrow, she is 29 until then.
+        frm.txtGenisi.Text = Date.Today.AddYears(-30).AddDays(1).ToShortDateString
+        Assert.StartsWith("29 ", frm.txtHlikiaAstheni.Text)
         Answering(DialogResult.OK, Sub() frm.btnSave.PerformClick())
         Assert.True(frm.DataSaved)
         Assert.Contains("Georgiou", Refresh(ctl))
