@@ -14,6 +14,9 @@ Public Class frmBackup
 #Region "Form Events"
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCreateBackup.Click
         Try
+            ' The box shows the last run's messages after the path; it is set back to the path
+            ' before the checks read it.
+            LoadTXTSelectedPath()
             ' With no path set, the folder chooser opens instead and the user has to press again.
             If txtSelectedPath.Text.Trim = "" Then
                 Button1_Click(sender, e)
