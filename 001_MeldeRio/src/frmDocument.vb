@@ -74,6 +74,7 @@ Public Class frmDocument
                 frm.StartPosition = FormStartPosition.CenterScreen
                 frm.CtlListAstheneis1.InitControl(MainWrk.modEnums.ListType.Selection)
                 frm.ShowDialog()
+                frm.Dispose()
             End If
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, "")
@@ -251,15 +252,14 @@ Public Class frmDocument
     End Sub
 
     Private Sub frmDocument_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Const MB_ICONSTOP = 16
         Const MB_ICONQUESTION = 32
         Const MB_DEFBUTTON2 = 256
         Const MB_YESNO = 4
         Dim intAns As MsgBoxStyle
 
-        ' The flags sum to 308 (4 + 16 + 32 + 256), a Yes/No box whose default button is the
+        ' The flags sum to 292 (4 + 32 + 256), a Yes/No box whose default button is the
         ' second one, No.
-        intAns = MB_YESNO + MB_ICONSTOP + MB_ICONQUESTION + MB_DEFBUTTON2
+        intAns = MB_YESNO + MB_ICONQUESTION + MB_DEFBUTTON2
         If DataSaved = False Then
             Select Case MsgBox(rm.GetString("Q_SAVE_CLOSE_WINDOW"), intAns, PubAppName)
                 Case MsgBoxResult.No
