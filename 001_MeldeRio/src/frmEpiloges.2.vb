@@ -89,7 +89,8 @@ Partial Public Class frmEpiloges
             If PracticeInfo.GoogleCalendarName.Trim <> "" Then
                 Dim grItem As New cGeneralObject(PracticeInfo.GoogleCalendarGUID, PracticeInfo.GoogleCalendarName)
                 ' Items.Add returns the new index, so the stored calendar is appended and selected
-                ' in one step. The list is not cleared first, so each call appends another entry.
+                ' in one step. The list is cleared first so a repeated call does not list it twice.
+                cboGoogleCalendar.Properties.Items.Clear()
                 cboGoogleCalendar.SelectedIndex = cboGoogleCalendar.Properties.Items.Add(grItem)
             End If
         End If
