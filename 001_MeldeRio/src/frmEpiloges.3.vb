@@ -109,7 +109,8 @@ Partial Class frmEpiloges
             If boolDBSettingsChanged Then CreateDBConnection()
 
             'Bridge stuff
-            If ValidateBridgeData() = Windows.Forms.DialogResult.OK Then
+            Dim bridgeValidation As DialogResult = ValidateBridgeData()
+            If bridgeValidation = Windows.Forms.DialogResult.OK Then
                 Dim oBrg As cGeneralObject = CType(lstBridges.SelectedItem, cGeneralObject)
                 Dim oBridge As cBridge = Nothing
                 Dim oNewBrgGeneralObject As cGeneralObject
@@ -146,6 +147,8 @@ Partial Class frmEpiloges
                 End If
 
                 LoadBridgeButtons()
+            ElseIf bridgeValidation = Windows.Forms.DialogResult.No Then
+                btnSave.Enabled = True
             End If
 
             If LoadDatabaseObjects Then
@@ -453,7 +456,7 @@ Partial Class frmEpiloges
         If e.KeyCode = Keys.Delete Then
             Dim oBrg As cGeneralObject = CType(lstBridges.SelectedValue, cGeneralObject)
             ' The placeholder "-1" entry cannot be deleted.
-            If oBrg.Id <> "-1" Then
+            If oBrg IsNot Nothing AndAlso oBrg.Id <> "-1" Then
                 'CONFIRM
                 If MessageBox.Show(rm.GetString("Q_DELETE"), rm.GetString("DELETE"), MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes Then
                     Dim oBridge As cBridge = CType(oBrg.Obj, cBridge)
