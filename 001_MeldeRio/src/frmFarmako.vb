@@ -128,7 +128,7 @@ txtDescription.TextChanged
     ''' open.
     ''' </summary>
     Private Sub frmAsfalistikoTameio_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Dim Style As MsgBoxStyle = MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2
+        Dim Style As MsgBoxStyle = MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2
         If Not Me.DataSaved Then
             Select Case MsgBox(rm.GetString("Q_SAVE_CLOSE_WINDOW"), Style, PubAppName)
                 Case MsgBoxResult.No
