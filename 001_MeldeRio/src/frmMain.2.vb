@@ -28,7 +28,7 @@ Partial Public Class frmMain
                 ChanMon = CType(ut.Tag, cIRCChannelMonitor)
                 If Not ChanMon Is Nothing Then
                     If ChanMon.isPrivate Then
-                        If ChanMon.SenderNick = NewUserInfo.Nick Then
+                        If ChanMon.SenderNick = OldUserInfo.Nick Then
 
                             ut.Text = NewUserInfo.Nick
 
