@@ -58,8 +58,10 @@ Partial Public Class frmMain
 
                 Catch ex As Exception
                     PubObjErr.ShowBadError(ex, "")
-                    PubFrmUserPermissions.Dispose()
-                    PubFrmUserPermissions = Nothing
+                    If PubFrmUserPermissions IsNot Nothing Then
+                        PubFrmUserPermissions.Dispose()
+                        PubFrmUserPermissions = Nothing
+                    End If
                 Finally
                     Cursor.Current = Cursors.Default
                 End Try
@@ -271,8 +273,10 @@ Partial Public Class frmMain
                     End If
                 Catch ex As Exception
                     PubObjErr.ShowBadError(ex, "")
-                    PubFrmLstAsfalistikaTameia.Dispose()
-                    PubFrmLstAsfalistikaTameia = Nothing
+                    If PubFrmLstAsfalistikaTameia IsNot Nothing Then
+                        PubFrmLstAsfalistikaTameia.Dispose()
+                        PubFrmLstAsfalistikaTameia = Nothing
+                    End If
 
                 Finally
                     Cursor.Current = Cursors.Default
@@ -532,6 +536,7 @@ Partial Public Class frmMain
                 End Try
             Case BarMailMerge.Name
                 'ΜΑΖΙΚΗ ΑΛΛΗΛΟΓΡΑΦΙΑ
+                Dim pProgress As Process = Nothing
                 Try
                     Dim SFD As New SaveFileDialog
                     With SFD
@@ -540,7 +545,7 @@ Partial Public Class frmMain
                         If .ShowDialog = Windows.Forms.DialogResult.OK Then
                             Application.DoEvents()
                             Cursor.Current = Cursors.WaitCursor
-                            Dim pProgress As New Process
+                            pProgress = New Process
                             pProgress.StartInfo.FileName = My.Computer.FileSystem.CombinePath(PubAppPath, "Progress.exe")
                             pProgress.StartInfo.Arguments = String.Format("/lang {0} /timeout 180000 /showmarquee", Threading.Thread.CurrentThread.CurrentUICulture.Name)
                             pProgress.Start()
@@ -586,6 +591,15 @@ Partial Public Class frmMain
                 Catch ex As Exception
                     PubObjErr.ShowBadError(ex, "")
                 Finally
+                    If pProgress IsNot Nothing Then
+                        Try
+                            If pProgress.HasExited = False Then
+                                pProgress.Kill()
+                            End If
+                        Catch
+                        End Try
+                        pProgress.Dispose()
+                    End If
                     Cursor.Current = Cursors.Default
                 End Try
             Case BarStatistika_Randevou_Asthenwn.Name
