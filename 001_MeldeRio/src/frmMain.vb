@@ -365,6 +365,7 @@ Partial Public Class frmMain
             ' UI thread, and the caller resumes only after the tab exists.
             ar = Me.BeginInvoke(dlg, args)
             Me.EndInvoke(ar)
+            DoNotAddMonitor = CBool(args(1))
 
         Catch ex As Exception
 
@@ -465,6 +466,7 @@ Partial Public Class frmMain
             args = New Object() {channelMonitor, DoNotAddMonitor}
             ar = Me.BeginInvoke(dlg, args)
             Me.EndInvoke(ar)
+            DoNotAddMonitor = CBool(args(1))
 
         Catch ex As Exception
 
