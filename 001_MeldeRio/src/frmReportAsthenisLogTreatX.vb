@@ -75,10 +75,6 @@ Public Class frmReportAsthenisLogTreatΧ
 
     Report.txtName.Text = EpilegmenosAsthenis(MainWrk.modEnums.Source.Report).Onoma & " " & EpilegmenosAsthenis(MainWrk.modEnums.Source.Report).Eponimo
 
-    ' Clearing a checked box raises CheckedChanged, which runs cmdReportClick and so LoadReport
-    ' again before this call goes on.
-    chExistingTreatment.Checked = False
-
     With Report 'me xrisi With to quick access stus properties.
       Me.PrintControl.Zoom = 1
       ' Each line removes one preview command from the toolbar and menus.
