@@ -117,6 +117,7 @@ Public Class frmReportProteinomenoSxedioTherapeias
             With Report
 
                 ' Set the event handler for a PrintingSystem.StartPrint event.
+                RemoveHandler .PrintingSystem.StartPrint, AddressOf ReportOnStartPrint
                 AddHandler .PrintingSystem.StartPrint, AddressOf ReportOnStartPrint
 
                 DirectCast(.XrTableStoixeiaIatreiou, DevExpress.XtraReports.UI.XRControl).Visible = Me.ChStoixeiaIatreiou.Checked
@@ -248,7 +249,7 @@ Public Class frmReportProteinomenoSxedioTherapeias
             MsgBox(rm.GetString("PLEASE_SELECT_PATIENT"), MsgBoxStyle.Exclamation, PubAppName)
             txtProepilegmenosAsthenis.Focus()
             Return 1
-        ElseIf CType(dateEws.Text, Date) < CType(dateApo.Text, Date) Then
+        ElseIf Not optPliri.Checked AndAlso CType(dateEws.Text, Date) < CType(dateApo.Text, Date) Then
             MsgBox(rm.GetString("END_BIG_EQUAL_THAN_START_DATE"), MsgBoxStyle.Exclamation, PubAppName)
             Return 1
         End If
