@@ -41,6 +41,7 @@ Partial Public Class frmUpdater
     Public Property AppName As String
 
     Private AdminProcess As New Process
+    Private blnAdminStarted As Boolean
     Private objErr As New cErrorHandling
 
     Private WithEvents Downloader As New Network.cDownloader
@@ -81,7 +82,7 @@ Partial Public Class frmUpdater
 
     Private Sub frmUpdater_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
-            If Not String.IsNullOrEmpty(AdminProcess.StartInfo.FileName) AndAlso Not AdminProcess.HasExited Then
+            If blnAdminStarted AndAlso Not String.IsNullOrEmpty(AdminProcess.StartInfo.FileName) AndAlso Not AdminProcess.HasExited Then
                 AdminProcess.Kill()
             End If
         Catch ex As Exception
@@ -352,7 +353,7 @@ Partial Public Class frmUpdater
 
                     .StartInfo.Arguments = args
 
-                    .Start()
+                    blnAdminStarted = .Start()
 
                     Do
                         Application.DoEvents()
@@ -498,7 +499,9 @@ Partial Public Class frmUpdater
                 nDays = rm.GetString("DAY")
             End If
 
-            If DynArr(4) = 0 And DynArr(3) > 0 Then
+            If DynArr(4) > 0 Then
+                sStr = DynArr(4).ToString & " " & nDays & " " & DynArr(3).ToString & " " & nHours & rm.GetString("AND_1") & DynArr(2).ToString & " " & nMinutes
+            ElseIf DynArr(4) = 0 And DynArr(3) > 0 Then
                 sStr = DynArr(3).ToString & " " & nHours & " " & DynArr(2).ToString & " " & nMinutes & rm.GetString("AND_1") & DynArr(1).ToString & rm.GetString("SEC")
             ElseIf DynArr(2) > 0 And DynArr(3) = 0 And DynArr(4) = 0 Then
                 sStr = DynArr(2).ToString & " " & nMinutes & rm.GetString("AND_1") & DynArr(1).ToString & rm.GetString("SEC")
