@@ -142,7 +142,7 @@ Namespace ReportAstheneisXrewseisPlirwmesDatasetTableAdapters
                 ", ASTHENEIS.EMAIL, ASTHENEIS.GENISI, ASTHENEIS.PERTIL1, ASTHENEIS.PERTIL2, ASTH"& _ 
                 "ENEIS.PERTIL3, ASTHENEIS.PERTIL4, "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                      ASTHENEIS.TIL1, ASTHENEIS.TIL2, ASTHENEIS.T"& _ 
                 "IL3, ASTHENEIS.TIL4, ChargesJoin.SumXrewseis, PaymentsJoin.SumPlirwmes, "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"            "& _ 
-                "          ChargesJoin.SumXrewseis - PaymentsJoin.SumPlirwmes AS BALANCE"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"FROM         A"& _ 
+                "          COALESCE(ChargesJoin.SumXrewseis, 0) - COALESCE(PaymentsJoin.SumPlirwmes, 0) AS BALANCE"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"FROM         A"& _ 
                 "stheneis LEFT OUTER JOIN"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                          (SELECT     HostID, SUM(Charges.Th"& _ 
                 "eValue) AS SumXrewseis"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                            FROM          Charges"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                  "& _ 
                 "          WHERE      (Charges.TransactionDate >= '1900-01-01') AND (Charges.T"& _ 
