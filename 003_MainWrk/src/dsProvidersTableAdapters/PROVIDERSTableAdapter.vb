@@ -717,7 +717,7 @@ Namespace dsProvidersTableAdapters
             Me._adapter.InsertCommand.Parameters.Add(param)
             param = New FirebirdSql.Data.FirebirdClient.FbParameter()
             param.ParameterName = "@PASSWORD"
-            param.Size = 30
+            param.Size = 32
             param.IsNullable = True
             param.SourceColumn = "PASSWORD"
             Me._adapter.InsertCommand.Parameters.Add(param)
