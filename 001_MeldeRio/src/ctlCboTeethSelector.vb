@@ -50,9 +50,11 @@ Public Class ctlCboTeethSelector
                                     Me.cboTeeth.Margin.Right
 
         ' The editor takes the rest of the row only when that space is wider than its minimum.
-        ' Otherwise it keeps its current width.
+        ' Otherwise it falls back to its minimum.
         If posibleWidth > Me.cboTeeth.MinimumSize.Width Then
             Me.cboTeeth.Width = posibleWidth
+        Else
+            Me.cboTeeth.Width = Me.cboTeeth.MinimumSize.Width
         End If
     End Sub
 
