@@ -166,7 +166,7 @@ Public Class ctlListAstheneis
                 If GridViewListAstheneis.FocusedRowHandle <> DevExpress.XtraGrid.GridControl.AutoFilterRowHandle Then
                     GridViewListAstheneis.FocusedRowHandle = DevExpress.XtraGrid.GridControl.AutoFilterRowHandle
                     GridViewListAstheneis.FocusedColumn = colEPONIMO
-                    If Me.ParentForm.Focused Then GridViewListAstheneis.ShowEditor()
+                    If Me.ParentForm.ContainsFocus Then GridViewListAstheneis.ShowEditor()
                 End If
             End If
         Catch ex As Exception

@@ -186,7 +186,7 @@ Public Class ctlListEsodaEksoda
                 If GridViewList.FocusedRowHandle <> GridControl.AutoFilterRowHandle Then
                     GridViewList.FocusedRowHandle = GridControl.AutoFilterRowHandle
                     GridViewList.FocusedColumn = colCATEGORY
-                    If Me.ParentForm.Focused Then GridViewList.ShowEditor()
+                    If Me.ParentForm.ContainsFocus Then GridViewList.ShowEditor()
                 End If
                 IsEsodaEksodaLoaded = True
             End If
@@ -204,7 +204,7 @@ Public Class ctlListEsodaEksoda
                 If GridViewList.FocusedRowHandle <> GridControl.AutoFilterRowHandle Then
                     GridViewList.FocusedRowHandle = GridControl.AutoFilterRowHandle
                     GridViewList.FocusedColumn = colCATEGORY
-                    If Me.ParentForm.Focused Then GridViewList.ShowEditor()
+                    If Me.ParentForm.ContainsFocus Then GridViewList.ShowEditor()
                 End If
                 IsEsodaEksodaCategoriesLoaded = True
             End If

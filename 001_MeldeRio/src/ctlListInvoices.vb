@@ -190,7 +190,7 @@ Public Class ctlListInvoices
                     ' With no previous row to restore, focus is moved off all rows.
                     GridViewList.FocusedRowHandle = GridControl.InvalidRowHandle
                     GridViewList.FocusedColumn = colID
-                    If Me.ParentForm.Focused Then
+                    If Me.ParentForm.ContainsFocus Then
                         GridViewList.ShowEditor()
                     End If
                 End If

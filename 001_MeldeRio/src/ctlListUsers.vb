@@ -91,7 +91,7 @@ Public Class ctlListUsers
             ElseIf GridViewListUsers.FocusedRowHandle <> DevExpress.XtraGrid.GridControl.AutoFilterRowHandle Then
                 GridViewListUsers.FocusedRowHandle = DevExpress.XtraGrid.GridControl.AutoFilterRowHandle
                 GridViewListUsers.FocusedColumn = colLAST_NAME
-                If Me.ParentForm.Focused Then GridViewListUsers.ShowEditor()
+                If Me.ParentForm.ContainsFocus Then GridViewListUsers.ShowEditor()
             End If
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, "")

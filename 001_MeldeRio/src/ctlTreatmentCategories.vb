@@ -112,7 +112,7 @@ Public Class ctlTreatmentCategories
                 GridViewTreatCat.FocusedRowHandle = DevExpress.XtraGrid.GridControl.NewItemRowHandle
                 GridViewTreatCat.FocusedColumn = colDESCRIPTION
                 ' The editor opens only when the parent form has focus.
-                If Me.ParentForm.Focused Then GridViewTreatCat.ShowEditor()
+                If Me.ParentForm.ContainsFocus Then GridViewTreatCat.ShowEditor()
             End If
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, "")
