@@ -25,7 +25,7 @@ Partial Public Class frmAsthenis
 
 #Region "Events"
     Private Sub frmAsthenis_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        Dim Style As MsgBoxStyle = MsgBoxStyle.DefaultButton2 Or MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical
+        Dim Style As MsgBoxStyle = MsgBoxStyle.DefaultButton2 Or MsgBoxStyle.Question Or MsgBoxStyle.YesNo
         'elegxos an exoun kanei allages kai zitisi epiveveosi An thelei na kanei save i cancel ta allagmena
         If Not DataSaved Then
             Dim AnswerCloseWithOutSave = MsgBox(rm.GetString("Q_SAVE_CLOSE_WINDOW"), Style, PubAppName)

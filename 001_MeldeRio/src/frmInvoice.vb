@@ -7,7 +7,7 @@ Public Class frmInvoice
     ''' window open. Yes closes without saving.
     ''' </summary>
     Private Sub frmInvoice_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim Style As MsgBoxStyle = MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2
+        Dim Style As MsgBoxStyle = MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2
         If Me.CtlInvoice.IsDirty Then
             Select Case MsgBox(rm.GetString("Q_SAVE_CLOSE_WINDOW"), Style, PubAppName)
                 Case MsgBoxResult.No

@@ -7,7 +7,7 @@ Public Class frmUserInfo
         Dim MsgResult As Integer, MsgStyle As Integer
 
         ' Check to see if it is needed to save before closing the window
-        MsgStyle = MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2
+        MsgStyle = MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2
 
         If Me.CtlUserInfo.DataSaved = False Then
             MsgResult = MsgBox(rm.GetString("Q_SAVE_CLOSE_WINDOW"), MsgStyle, PubAppName)
