@@ -102,6 +102,7 @@ Public Class ctlAppointments
         myForm.StartPosition = FormStartPosition.CenterScreen
         myForm.CtlListAstheneis1.InitControl(ListType.SelectPerson)
         myForm.ShowDialog()
+        myForm.Dispose()
     End Sub
 #End Region
 

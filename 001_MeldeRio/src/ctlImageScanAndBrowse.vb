@@ -826,6 +826,7 @@ Public Property EpilegmenosAsthenis(Optional ByVal intCaller As modEnums.Source 
         objFrmListAsth.CtlListAstheneis1.InitControl(modEnums.ListType.Astheneis)
 
         objFrmListAsth.ShowDialog()
+        objFrmListAsth.Dispose()
     End Sub
 
     Private Sub RepositoryBarSelectedPatient_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RepositoryBarSelectedPatient.MouseUp

@@ -334,6 +334,7 @@ Public Class ctlInvoice
         myForm.StartPosition = FormStartPosition.CenterScreen
         myForm.CtlListAstheneis1.InitControl(modEnums.ListType.ListAstheneisForSelection)
         myForm.ShowDialog()
+        myForm.Dispose()
     End Sub
 
     Private Function ValidateInvoice() As Boolean

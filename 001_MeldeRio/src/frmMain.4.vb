@@ -23,6 +23,7 @@ Partial Class frmMain
         frm.StartPosition = FormStartPosition.CenterScreen
         frm.CtlListAstheneis1.InitControl(modEnums.ListType.ListAstheneisForSelection)
         frm.ShowDialog(Me)
+        frm.Dispose()
     End Sub
 
     ''' <summary>The ellipsis picks the current patient, Delete clears him.</summary>

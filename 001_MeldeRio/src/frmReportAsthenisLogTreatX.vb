@@ -202,6 +202,7 @@ Public Class frmReportAsthenisLogTreatΧ
       oForm.StartPosition = FormStartPosition.CenterScreen
       oForm.CtlListAstheneis1.InitControl(MainWrk.modEnums.ListType.ForPatientList)
       oForm.ShowDialog()
+      oForm.Dispose()
 
     Catch ex As Exception
       PubObjErr.ShowBadError(ex, "")

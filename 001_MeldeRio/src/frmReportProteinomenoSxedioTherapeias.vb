@@ -274,6 +274,7 @@ Public Class frmReportProteinomenoSxedioTherapeias
             oListPatientsFrm.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
             oListPatientsFrm.CtlListAstheneis1.InitControl(MainWrk.modEnums.ListType.ComboboxSingleSelect)
             oListPatientsFrm.ShowDialog()
+            oListPatientsFrm.Dispose()
 
         Catch ex As Exception
             PubObjErr.ShowBadError(ex)
