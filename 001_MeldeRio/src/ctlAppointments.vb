@@ -486,7 +486,9 @@ Public Class ctlAppointments
             oBitmap = New System.Drawing.Bitmap(CInt(Width), CInt(Height))
             g = Graphics.FromImage(oBitmap)
             g.DrawRectangle(Pens.DarkGray, 0, 0, Width - 1, Height - 1)
-            g.FillRectangle(New SolidBrush(Color.FromArgb(Label.COLOR)), 1, 1, Width - 2, Height - 2)
+            Using brush As New SolidBrush(Color.FromArgb(Label.COLOR))
+                g.FillRectangle(brush, 1, 1, Width - 2, Height - 2)
+            End Using
             g.Dispose()
             bbi.PaintStyle = BarItemPaintStyle.CaptionGlyph
             bbi.Glyph = oBitmap
