@@ -143,8 +143,8 @@ Public Class frmReportAsfalistikaTameiaSynolla
     Private Function ValidateFields() As Validation
 
         ' Compares the displayed picker texts rather than their values, so time of day is ignored
-        ' and equal dates pass. This check runs even when the all-dates option is chosen.
-        If CDate(Me.dateEws.Text) < CDate(Me.dateApo.Text) Then
+        ' and equal dates pass. The all-dates option reads no picker and skips the check.
+        If Not Me.optPliri.Checked AndAlso CDate(Me.dateEws.Text) < CDate(Me.dateApo.Text) Then
 
             MsgBox(rm.GetString("END_BIG_EQUAL_THAN_START_DATE"), MsgBoxStyle.Exclamation, PubAppName)
             Return Validation.ERROR_NO_FOCUS_CONTROL

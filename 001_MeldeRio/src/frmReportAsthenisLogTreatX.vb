@@ -178,7 +178,7 @@ Public Class frmReportAsthenisLogTreatΧ
       MsgBox(rm.GetString("PLEASE_SELECT_PATIENT"), MsgBoxStyle.Exclamation, PubAppName)
       txtProepilegmenosAsthenis.Focus()
       Return GenLib.modEnums.Validation.Failed
-    ElseIf CDate(dateEws.Text) < CDate(dateApo.Text) Then
+    ElseIf Not optPliri.Checked AndAlso CDate(dateEws.Text) < CDate(dateApo.Text) Then
       MsgBox(rm.GetString("END_BIG_EQUAL_THAN_START_DATE"), MsgBoxStyle.Exclamation, PubAppName)
       Return GenLib.modEnums.Validation.Failed
     End If

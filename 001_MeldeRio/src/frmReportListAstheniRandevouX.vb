@@ -17,7 +17,7 @@ Public Class frmReportListAstheniRandevouX
 
     ''' <summary>Builds the report for the chosen range.</summary>
     Public Sub LoadReport()
-        If EpilegmenosAsthenis Is Nothing OrElse BadPeriod(dateApo, dateEws) Then Exit Sub
+        If EpilegmenosAsthenis Is Nothing OrElse (Not optPliri.Checked AndAlso BadPeriod(dateApo, dateEws)) Then Exit Sub
         If optPliri.Checked Then
             Report.DataSource = ReportListAsthenwnRandevou.GetAsthenwnRandevou(PubObjDB, Date.MinValue, Date.MaxValue, EpilegmenosAsthenis.ID, False)
             Report.txtPeriodos.Text = ""

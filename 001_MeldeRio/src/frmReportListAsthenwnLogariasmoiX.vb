@@ -17,7 +17,7 @@ Public Class frmReportListAsthenwnLogariasmoiX
 
     ''' <summary>Builds the report for the chosen range.</summary>
     Public Sub LoadReport()
-        If BadPeriod(dateApo, dateEws) Then Exit Sub
+        If Not optPliri.Checked AndAlso BadPeriod(dateApo, dateEws) Then Exit Sub
         If optPliri.Checked Then
             Report.DataSource = GetAsthenwnLogariasmoi(PubObjDB, Date.MinValue, Date.MaxValue)
             Report.txtPeriodos.Text = ""

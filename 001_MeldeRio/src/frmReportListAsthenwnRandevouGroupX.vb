@@ -14,7 +14,7 @@ Public Class frmReportListAsthenwnRandevouGroupX
 
     ''' <summary>Builds the report for the chosen range.</summary>
     Public Sub LoadReport()
-        If BadPeriod(dateApo, dateEws) Then Exit Sub
+        If Not optPliri.Checked AndAlso BadPeriod(dateApo, dateEws) Then Exit Sub
         If optPliri.Checked Then
             Report.DataSource = ReportListAsthenwnRandevou.GetAsthenwnRandevou(PubObjDB, Date.MinValue, Date.MaxValue, "", True)
             Report.txtPeriodos.Text = ""

@@ -16,7 +16,7 @@ Public Class frmReportOdontiatrikesErgasiesSynola
 
     ''' <summary>Builds the report for the chosen range.</summary>
     Public Sub LoadReport()
-        If BadPeriod(dateApo, dateEws) Then Exit Sub
+        If Not optPliri.Checked AndAlso BadPeriod(dateApo, dateEws) Then Exit Sub
         If optPliri.Checked Then
             Report.DataSource = GetOdontiatrikesErgasiesSynola(PubObjDB, Date.MinValue, Date.MaxValue)
             Report.txtPeriodos.Text = ""
