@@ -423,13 +423,14 @@ Public Class ctlListAstheneis
             xls_options.ShowGridLines = True
             xls_options.TextExportMode = DevExpress.XtraPrinting.TextExportMode.Text
 
-            Dim sfd As New SaveFileDialog
-            sfd.FileName = "Patients.xls"
-            If sfd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                ' A blank file name cancels the export.
-                If sfd.FileName.Trim = "" Then Exit Sub
-                GridViewListAstheneis.ExportToXls(sfd.FileName, xls_options)
-            End If
+            Using sfd As New SaveFileDialog
+                sfd.FileName = "Patients.xls"
+                If sfd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    ' A blank file name cancels the export.
+                    If sfd.FileName.Trim = "" Then Exit Sub
+                    GridViewListAstheneis.ExportToXls(sfd.FileName, xls_options)
+                End If
+            End Using
             xls_options = Nothing
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, "")

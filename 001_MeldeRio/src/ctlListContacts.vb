@@ -377,14 +377,15 @@ Public Class ctlListContacts
 
             opt.TextExportMode = DevExpress.XtraPrinting.TextExportMode.Text
 
-            Dim FileSaveDialog As New SaveFileDialog()
+            Using FileSaveDialog As New SaveFileDialog()
 
-            FileSaveDialog.FileName = "Contacts.xls"
+                FileSaveDialog.FileName = "Contacts.xls"
 
-            ' A blank or whitespace-only file name skips the export.
-            If FileSaveDialog.ShowDialog() = DialogResult.OK AndAlso FileSaveDialog.FileName.Trim() <> "" Then
-                GridViewListContacts.ExportToXls(FileSaveDialog.FileName, opt)
-            End If
+                ' A blank or whitespace-only file name skips the export.
+                If FileSaveDialog.ShowDialog() = DialogResult.OK AndAlso FileSaveDialog.FileName.Trim() <> "" Then
+                    GridViewListContacts.ExportToXls(FileSaveDialog.FileName, opt)
+                End If
+            End Using
 
             opt = Nothing
         Catch ex As Exception

@@ -534,11 +534,12 @@ Public Class ctlListEsodaEksoda
             ' Text mode writes cells as their display text, including the payment descriptions,
             ' rather than as typed values.
             exportOpt.TextExportMode = DevExpress.XtraPrinting.TextExportMode.Text
-            Dim dlg As New SaveFileDialog
-            dlg.FileName = "ExpensesAndIncomes.xls"
-            If dlg.ShowDialog() = DialogResult.OK AndAlso dlg.FileName.Trim <> "" Then
-                GridViewList.ExportToXls(dlg.FileName, exportOpt)
-            End If
+            Using dlg As New SaveFileDialog
+                dlg.FileName = "ExpensesAndIncomes.xls"
+                If dlg.ShowDialog() = DialogResult.OK AndAlso dlg.FileName.Trim <> "" Then
+                    GridViewList.ExportToXls(dlg.FileName, exportOpt)
+                End If
+            End Using
             exportOpt = Nothing
         Catch ex As Exception
             PubObjErr.ShowBadError(ex, "")

@@ -549,14 +549,15 @@ Public Class ctlListInvoices
             opts.ShowGridLines = True
             opts.TextExportMode = DevExpress.XtraPrinting.TextExportMode.Text
 
-            Dim sfd As New SaveFileDialog
-            sfd.FileName = "Invoices.xls"
+            Using sfd As New SaveFileDialog
+                sfd.FileName = "Invoices.xls"
 
-            If sfd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                If sfd.FileName.Trim <> "" Then
-                    GridViewList.ExportToXls(sfd.FileName, opts)
+                If sfd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    If sfd.FileName.Trim <> "" Then
+                        GridViewList.ExportToXls(sfd.FileName, opts)
+                    End If
                 End If
-            End If
+            End Using
 
             opts = Nothing
 

@@ -376,32 +376,33 @@ Public Class ctlRecalls
             Dim options As New DevExpress.XtraPrinting.XlsExportOptions
             options.ShowGridLines = True
             options.TextExportMode = DevExpress.XtraPrinting.TextExportMode.Text
-            Dim sfd As New SaveFileDialog
-            sfd.FileName = "Recalls.xls"
-            Dim dr As System.Windows.Forms.DialogResult = sfd.ShowDialog()
+            Using sfd As New SaveFileDialog
+                sfd.FileName = "Recalls.xls"
+                Dim dr As System.Windows.Forms.DialogResult = sfd.ShowDialog()
 
-            If dr = Windows.Forms.DialogResult.OK Then
-                If sfd.FileName.Trim <> "" Then
+                If dr = Windows.Forms.DialogResult.OK Then
+                    If sfd.FileName.Trim <> "" Then
 
-                    'Make invisible columns visible
-                    For Each Col As GridColumn In GridViewRecalls.Columns
-                        If Not Col.Visible Then
-                            popCols.Add(Col)
-                            popFixed.Add(Col.OptionsColumn.FixedWidth)
-                            Col.Visible = True
-
-
+                        'Make invisible columns visible
+                        For Each Col As GridColumn In GridViewRecalls.Columns
+                            If Not Col.Visible Then
+                                popCols.Add(Col)
+                                popFixed.Add(Col.OptionsColumn.FixedWidth)
+                                Col.Visible = True
 
 
-                            Col.OptionsColumn.FixedWidth = True
-                            Col.Width = 100
 
-                        End If
-                    Next
 
-                    GridViewRecalls.ExportToXls(sfd.FileName, options)
+                                Col.OptionsColumn.FixedWidth = True
+                                Col.Width = 100
+
+                            End If
+                        Next
+
+                        GridViewRecalls.ExportToXls(sfd.FileName, options)
+                    End If
                 End If
-            End If
+            End Using
 
             options = Nothing
         Catch ex As Exception

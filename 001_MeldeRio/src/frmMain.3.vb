@@ -538,56 +538,57 @@ Partial Public Class frmMain
                 'ΜΑΖΙΚΗ ΑΛΛΗΛΟΓΡΑΦΙΑ
                 Dim pProgress As Process = Nothing
                 Try
-                    Dim SFD As New SaveFileDialog
-                    With SFD
-                        .FileName = AddDateAndTimeToString("MailMerge") & ".csv"
-                        .Filter = rm.GetString("CSV_FILE_TYPE")
-                        If .ShowDialog = Windows.Forms.DialogResult.OK Then
-                            Application.DoEvents()
-                            Cursor.Current = Cursors.WaitCursor
-                            pProgress = New Process
-                            pProgress.StartInfo.FileName = My.Computer.FileSystem.CombinePath(PubAppPath, "Progress.exe")
-                            pProgress.StartInfo.Arguments = String.Format("/lang {0} /timeout 180000 /showmarquee", Threading.Thread.CurrentThread.CurrentUICulture.Name)
-                            pProgress.Start()
-                            Dim colAstheneis As New cColAstheneis()
-                            colAstheneis.oDB = PubObjDB
-                            Dim MailMergeDataTable As DataTable
-                            If PubActiveUserRole.EsodaEksoda = cUserRole.EsodaEksodaRights.NoPermission Then
-                                MailMergeDataTable = colAstheneis.GetAstheneisMailMerge(False)
-                            Else
-                                MailMergeDataTable = colAstheneis.GetAstheneisMailMerge(True)
+                    Using SFD As New SaveFileDialog
+                        With SFD
+                            .FileName = AddDateAndTimeToString("MailMerge") & ".csv"
+                            .Filter = rm.GetString("CSV_FILE_TYPE")
+                            If .ShowDialog = Windows.Forms.DialogResult.OK Then
+                                Application.DoEvents()
+                                Cursor.Current = Cursors.WaitCursor
+                                pProgress = New Process
+                                pProgress.StartInfo.FileName = My.Computer.FileSystem.CombinePath(PubAppPath, "Progress.exe")
+                                pProgress.StartInfo.Arguments = String.Format("/lang {0} /timeout 180000 /showmarquee", Threading.Thread.CurrentThread.CurrentUICulture.Name)
+                                pProgress.Start()
+                                Dim colAstheneis As New cColAstheneis()
+                                colAstheneis.oDB = PubObjDB
+                                Dim MailMergeDataTable As DataTable
+                                If PubActiveUserRole.EsodaEksoda = cUserRole.EsodaEksodaRights.NoPermission Then
+                                    MailMergeDataTable = colAstheneis.GetAstheneisMailMerge(False)
+                                Else
+                                    MailMergeDataTable = colAstheneis.GetAstheneisMailMerge(True)
+                                End If
+                                Dim Columns As New Dictionary(Of String, String)
+                                Columns.Add("Onoma", "FirstName")
+                                Columns.Add("Eponimo", "LastName")
+                                Columns.Add("Patronimo", "MiddleName")
+                                Columns.Add("Dieftinsi", "Address")
+                                Columns.Add("NomosPerioxi", "StateOrRegion")
+                                Columns.Add("Poli", "City")
+                                Columns.Add("TK", "PostalCode")
+                                Columns.Add("Fylo", "Sex")
+                                Columns.Add("Epagelma", "Profession")
+                                Columns.Add("Taftotita", "IdentityNumber")
+                                Columns.Add("Genisi", "BirthDate")
+                                Columns.Add("PerTil1", "PhoneDescription1")
+                                Columns.Add("PerTil2", "PhoneDescription2")
+                                Columns.Add("PerTil3", "PhoneDescription3")
+                                Columns.Add("PerTil4", "PhoneDescription4")
+                                Columns.Add("Til1", "PhoneNumber1")
+                                Columns.Add("Til2", "PhoneNumber2")
+                                Columns.Add("Til3", "PhoneNumber3")
+                                Columns.Add("Til4", "PhoneNumber4")
+                                Columns.Add("Istoselida", "WebPage")
+                                Columns.Add("Sistisas", "Referrer")
+                                Columns.Add("Remind", "Recall")
+                                CreateCSVFile(MailMergeDataTable, .FileName, Columns)
+                                If pProgress.HasExited = False Then
+                                    pProgress.Kill()
+                                End If
+                                Me.Focus()
+                                MessageBox.Show(rm.GetString("EXPORT_COMPLETED"), PubAppName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             End If
-                            Dim Columns As New Dictionary(Of String, String)
-                            Columns.Add("Onoma", "FirstName")
-                            Columns.Add("Eponimo", "LastName")
-                            Columns.Add("Patronimo", "MiddleName")
-                            Columns.Add("Dieftinsi", "Address")
-                            Columns.Add("NomosPerioxi", "StateOrRegion")
-                            Columns.Add("Poli", "City")
-                            Columns.Add("TK", "PostalCode")
-                            Columns.Add("Fylo", "Sex")
-                            Columns.Add("Epagelma", "Profession")
-                            Columns.Add("Taftotita", "IdentityNumber")
-                            Columns.Add("Genisi", "BirthDate")
-                            Columns.Add("PerTil1", "PhoneDescription1")
-                            Columns.Add("PerTil2", "PhoneDescription2")
-                            Columns.Add("PerTil3", "PhoneDescription3")
-                            Columns.Add("PerTil4", "PhoneDescription4")
-                            Columns.Add("Til1", "PhoneNumber1")
-                            Columns.Add("Til2", "PhoneNumber2")
-                            Columns.Add("Til3", "PhoneNumber3")
-                            Columns.Add("Til4", "PhoneNumber4")
-                            Columns.Add("Istoselida", "WebPage")
-                            Columns.Add("Sistisas", "Referrer")
-                            Columns.Add("Remind", "Recall")
-                            CreateCSVFile(MailMergeDataTable, .FileName, Columns)
-                            If pProgress.HasExited = False Then
-                                pProgress.Kill()
-                            End If
-                            Me.Focus()
-                            MessageBox.Show(rm.GetString("EXPORT_COMPLETED"), PubAppName, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        End If
-                    End With
+                        End With
+                    End Using
                 Catch ex As Exception
                     PubObjErr.ShowBadError(ex, "")
                 Finally
