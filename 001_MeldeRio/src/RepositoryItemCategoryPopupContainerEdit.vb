@@ -122,12 +122,12 @@ Public Class RepositoryItemCategoryPopupContainerEdit
         myRepo.DataSource = d
 
         If myRepo IsNot Me Then
-            RemoveHandler myRepo.DataSourceChanged, AddressOf myrepoDatasourrcechange
-            AddHandler myRepo.DataSourceChanged, AddressOf myrepoDatasourrcechange
+            RemoveHandler myRepo.DataSourceChanged, AddressOf myRepo_DataSourceChanged
+            AddHandler myRepo.DataSourceChanged, AddressOf myRepo_DataSourceChanged
         End If
         RaiseEvent DataSourceChanged(d)
     End Sub
-    Private Sub myrepoDatasourrcechange(d As DataTable)
+    Private Sub myRepo_DataSourceChanged(d As DataTable)
         RaiseEvent DataSourceChanged(d)
     End Sub
 

@@ -12,20 +12,20 @@ Public Class frmBackup
     End Sub
 
 #Region "Form Events"
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCreateBackup.Click
+    Private Sub cmdCreateBackup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCreateBackup.Click
         Try
             ' The box shows the last run's messages after the path; it is set back to the path
             ' before the checks read it.
             LoadTXTSelectedPath()
             ' With no path set, the folder chooser opens instead and the user has to press again.
             If txtSelectedPath.Text.Trim = "" Then
-                Button1_Click(sender, e)
+                cmdChooseDestination_Click(sender, e)
                 Exit Sub
             End If
             ' The box path and the target built below both come from BackupRestorePath, so they
             ' name the same file. Answering No reopens the chooser.
             If IO.File.Exists(txtSelectedPath.Text) AndAlso MessageBox.Show(String.Format(rm.GetString("FILE_EXIST"), "DBackup.zip") & vbNewLine & rm.GetString("Q_REPLACE_FILE"), rm.GetString("BACKUP"), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
-                Button1_Click(sender, e)
+                cmdChooseDestination_Click(sender, e)
                 Exit Sub
             End If
             ' While this flag is set, FormClosing refuses to close. Finally clears it, so a failed
@@ -93,7 +93,7 @@ Public Class frmBackup
 
 #End Region
 #Region "Event Methods"
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdChooseDestination.Click
+    Private Sub cmdChooseDestination_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdChooseDestination.Click
         Try
             With FolderBrowserDialog1
                 .Description = rm.GetString("BACKUP_CHOOSE_DESTINATION")
