@@ -24,7 +24,6 @@ Partial Public Class frmMain
             ' Only private tabs are renamed. Any error is ignored so that a nick change never
             ' interrupts the chat.
             For Each ut As Infragistics.Win.UltraWinTabControl.UltraTab In UltraTabIRC.Tabs
-                ChanMon = New cIRCChannelMonitor
                 ChanMon = CType(ut.Tag, cIRCChannelMonitor)
                 If Not ChanMon Is Nothing Then
                     If ChanMon.isPrivate Then
