@@ -369,8 +369,7 @@ Public Class ctlRecalls
     End Sub
 
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
-        Dim popCols As New List(Of GridColumn)
-        Dim popFixed As New List(Of Boolean)
+        Dim popCols As New Dictionary(Of GridColumn, Boolean)
         Try
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             Dim options As New DevExpress.XtraPrinting.XlsExportOptions
@@ -386,8 +385,7 @@ Public Class ctlRecalls
                         'Make invisible columns visible
                         For Each Col As GridColumn In GridViewRecalls.Columns
                             If Not Col.Visible Then
-                                popCols.Add(Col)
-                                popFixed.Add(Col.OptionsColumn.FixedWidth)
+                                popCols.Add(Col, Col.OptionsColumn.FixedWidth)
                                 Col.Visible = True
 
 
@@ -409,9 +407,9 @@ Public Class ctlRecalls
             PubObjErr.ShowBadError(ex, "")
         Finally
             'Make invisible columns invisible again
-            For i As Integer = 0 To popCols.Count - 1
-                popCols(i).Visible = False
-                popCols(i).OptionsColumn.FixedWidth = popFixed(i)
+            For Each Col As KeyValuePair(Of GridColumn, Boolean) In popCols
+                Col.Key.Visible = False
+                Col.Key.OptionsColumn.FixedWidth = Col.Value
             Next
             popCols = Nothing
             System.Windows.Forms.Cursor.Current = Cursors.Default
