@@ -82,7 +82,7 @@ Partial Public Class frmUpdater
 
     Private Sub frmUpdater_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
-            If blnAdminStarted AndAlso Not String.IsNullOrEmpty(AdminProcess.StartInfo.FileName) AndAlso Not AdminProcess.HasExited Then
+            If blnAdminStarted AndAlso Not AdminProcess.HasExited Then
                 AdminProcess.Kill()
             End If
         Catch ex As Exception
