@@ -83,6 +83,13 @@ Public Class ReportsTests
             Call New cReportAsfalistikaTameiaSynolla(PubObjDB).GetAsfalistikaTameiaSynolla(#3/10/2020 3:00:00 PM#, #4/1/2020 9:00:00 AM#, Ds)
             Dim Totals = Ds.AsfalistikaTameiaSynolla.Rows.Cast(Of DataRow).Select(Function(r) String.Format("{0} {1} {2} {3}", r("DESCRIPTION"), r("SUMXREWSEIS"), r("SUMPLIRWMES"), r("BALANCE")))
             Assert.Equal({"IKA 100 30 70", "OGA 80 80 0"}, Totals)
+            ' The range option chosen in the form is the one it opens with next time.
+            Dim f As frmReportAsfalistikaTameiaSynolla = CType(OpenFromMenu(PubFrmMain.BarAnaforaAsfalistikwnTameiwnSynolla), frmReportAsfalistikaTameiaSynolla)
+            Dim Period As Boolean = Not f.optPeriod.Checked
+            f.optPeriod.Checked = Period
+            f.optPliri.Checked = Not Period
+            f.Close()
+            Assert.Equal(Period, CType(OpenFromMenu(PubFrmMain.BarAnaforaAsfalistikwnTameiwnSynolla), frmReportAsfalistikaTameiaSynolla).optPeriod.Checked)
         Finally
             PubFrmMain.Dispose()
         End Try
